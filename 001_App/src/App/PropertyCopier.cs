@@ -1,0 +1,57 @@
+namespace App
+{
+    using System;
+    using System.Linq;
+    using System.Reflection;
+
+    public static class PropertyCopier
+    {
+        /// <summary>
+        /// Copies public instance property values onto target properties with the same name,
+        /// ignoring case and "ignorednamepart"; a null source or target does nothing.
+        /// </summary>
+        public static void CopyProperties(object source, object target)
+        {
+            if ((source == null) || (target == null))
+            {
+                return;
+            }
+            PropertyInfo[] sourceProperties = source.GetType().GetProperties(BindingFlags.Instance | BindingFlags.Public);
+            PropertyInfo[] targetProperties = target.GetType().GetProperties(BindingFlags.Instance | BindingFlags.Public | BindingFlags.SetProperty);
+            foreach (PropertyInfo sourceProperty in sourceProperties.Where(p => p.PropertyType.Name != "ExcludedTypeName"))
+            {
+                PropertyInfo current = sourceProperty;
+                // SingleOrDefault throws InvalidOperationException if two target properties match
+                // after this normalising, such as names differing only in case.
+                PropertyInfo targetProperty = targetProperties.SingleOrDefault(p => p.Name.ToLower().Replace("ignorednamepart", "") == current.Name.ToLower().Replace("ignorednamepart", ""));
+                object value = source.GetType().GetProperty(current.Name).GetValue(source, null);
+                if (targetProperty != null)
+                {
+                    if (value != null)
+                    {
+                        Type targetType = Nullable.GetUnderlyingType(targetProperty.PropertyType) ?? targetProperty.PropertyType;
+                        Type valueType = Nullable.GetUnderlyingType(value.GetType()) ?? value.GetType();
+                        // Types are compared by Name with Nullable unwrapped, so an int value goes
+                        // straight into an int? target.
+                        if (targetType.Name == valueType.Name)
+                        {
+                            targetProperty.SetValue(target, value, null);
+                        }
+                        else
+                        {
+                            // Convert.ChangeType throws when the value cannot be converted, such
+                            // as "abc" to int.
+                            object converted = Convert.ChangeType(value, targetProperty.PropertyType);
+                            targetProperty.SetValue(target, converted, null);
+                        }
+                    }
+                    else
+                    {
+                        // A value-type target receives its default, 0 for an int.
+                        targetProperty.SetValue(target, null, null);
+                    }
+                }
+            }
+        }
+    }
+}

@@ -1,0 +1,145 @@
+namespace Cyritia.Reports.Karot
+{
+    using System;
+    using System.Linq;
+    using DevExpress.XtraReports.UI;
+
+    using vwGrafikKarotRow = Cyritia.DataSets.DsGrafik.vwGrafikKarotRow;
+    using CommonUtilities;
+    using Helpers;
+
+    public partial class RptKarotBasincDeney : BaseReport
+    {
+
+        private static double SelectValue(vwGrafikKarotRow t)
+        {
+            try
+            {
+                {
+                    return t.Cap;
+                }
+            }
+            catch (Exception i)
+            {
+                ErrorReporter.LogError(i, t);
+                // The row is logged, and the same exception is rethrown to the caller.
+                throw;
+            }
+        }
+        private sealed class RowIndexFilter
+        {
+            public int index;
+            public bool MatchesIndex(DataPoint t)
+            {
+                try
+                {
+                    bool f;
+                    if (t.SondajNo == index)
+                    {
+                        {
+                            // Only the row with Sira 0 matches, so each SondajNo yields at most
+                            // one point.
+                            f = t.Sira == 0;
+                        }
+                    }
+                    else
+                    {
+                        {
+                            f = false;
+                        }
+                    }
+                    return f;
+                }
+                catch (Exception i)
+                {
+                    ErrorReporter.LogError(i, this, t);
+                    throw;
+                }
+            }
+        }
+        private static KeyedAverage<string, double> AverageByGroup(IGrouping<string, vwGrafikKarotRow> g)
+        {
+            try
+            {
+                // AverageSelector is set once and then reused by every later call, because it is
+                // static.
+                if (AverageSelector == null)
+                {
+                    AverageSelector = SelectValue;
+                }
+                // Average throws on an empty group. Every row of the group counts equally toward
+                // the average stored under the group's key.
+                return new KeyedAverage<string, double>(g.Key, g.Average(AverageSelector));
+            }
+            catch (Exception i)
+            {
+                ErrorReporter.LogError(i, g);
+                throw;
+            }
+        }
+        private sealed class GroupValueBinder
+        {
+            public KeyedAverage<string, double> Average;
+            public void ApplyAverage(vwGrafikKarotRow t)
+            {
+                try
+                {
+                    // Every row in the matching group gets the same group average, which
+                    // overwrites its own Uzunluk.
+                    t.Uzunluk = Average.Value.ToDouble();
+                }
+                catch (Exception i)
+                {
+                    ErrorReporter.LogError(i, this, t);
+                    throw;
+                }
+            }
+            public bool MatchesGroup(vwGrafikKarotRow t)
+              {
+                  try
+                  {
+                      // Rows are matched to the group by text, so Kaz must format exactly as the
+                      // group key does.
+                      return t.Kaz.ToString() == Average.Kaz;
+                  }
+                  catch (Exception i)
+                  {
+                      ErrorReporter.LogError(i, this, t);
+                      throw;
+                  }
+              }
+        }
+        internal sealed class ChartPageFilter
+        {
+            public XRChart chart;
+            public PrintOnPageEventArgs PrintArgs;
+            public bool MatchesChartPage(ChartPageData t)
+            {
+                try
+                {
+                    {
+                        // A data row belongs to this chart only when both the page being printed
+                        // and the chart name match.
+                        if (t.Pno == this.PrintArgs.PageIndex)
+                        {
+                            {
+                                return t.ZemName == this.chart.Name;
+                            }
+                        }
+                        else
+                        {
+                            {
+                                return false;
+                            }
+                        }
+                    }
+                }
+                catch (Exception i)
+                {
+                    ErrorReporter.LogError(i, this, t);
+                    throw;
+                }
+            }
+        }
+    }
+}

@@ -1,0 +1,121 @@
+using System;
+using System.Collections.Generic;
+using System.Linq;
+
+namespace Helpers
+{
+    public partial class ChartBuilder
+    {
+        private sealed class BandGroup
+        {
+            public BarTable owner;
+
+            public double FirstValue;
+
+            public double SecondValue;
+
+            public bool MatchesFirst(DataPoint point)
+            {
+                // Uses a 1e-13 tolerance rather than exact equality on doubles.
+                return Math.Abs(point.Yuk - FirstValue) < 1e-13;
+            }
+
+            public bool MatchesSecond(DataPoint point)
+            {
+                // Zero or negative loads never match the second value.
+                if (point.Yuk > 0d)
+                {
+                    return Math.Abs(point.Yuk - SecondValue) < 1e-13;
+                }
+
+                return false;
+            }
+        }
+
+        private sealed class ScaleAssigner
+        {
+            public double Factor;
+
+            /// <summary>
+            /// Scales Zaman in place, so applying it twice to the same point multiplies twice.
+            /// </summary>
+            public void Apply(DataPoint point)
+            {
+                point.Zaman = point.Zaman * Factor;
+            }
+        }
+
+        private sealed class SectionContext
+        {
+            public double TotalFlow;
+
+            public double MaxVelocity;
+
+            public int FirstIndex;
+
+            public double MaxDischarge;
+
+            public int LastIndex;
+
+            public double Items;
+
+            public bool IsLoadAboveItems(DataPoint point)
+            {
+                return point.Yuk > Items;
+            }
+
+            public bool IsTimeAboveTotal(DataPoint point)
+            {
+                return point.Zaman > TotalFlow;
+            }
+
+            /// <summary>
+            /// Exact equality, so only a point holding the identical stored maximum matches.
+            /// </summary>
+            public bool IsTimeAtMax(DataPoint point)
+            {
+                return point.Zaman == MaxVelocity;
+            }
+
+            public bool IsAfterFirstIndex(DataPoint point)
+            {
+                return point.Index > FirstIndex;
+            }
+
+            public bool IsLoadAtMax(DataPoint point)
+            {
+                return point.Yuk == MaxDischarge;
+            }
+
+            public bool IsAfterLastIndexBelowLimit(DataPoint point)
+            {
+                // Needs both an index strictly after LastIndex and a load below 420.
+                if (point.Index > LastIndex)
+                {
+                    return point.Yuk < 420d;
+                }
+
+                return false;
+            }
+
+            public bool IsLoadAboveItemsAgain(DataPoint point)
+            {
+                return point.Yuk > Items;
+            }
+        }
+
+        private sealed class DictionaryFilter
+        {
+            public Dictionary<int, double> thresholds;
+
+            /// <summary>
+            /// An index counts as free unless a positive threshold is keyed to it. Zero or negative
+            /// entries don't block it, and null thresholds throws.
+            /// </summary>
+            public bool IsFree(int index)
+            {
+                return !thresholds.Any(pair => pair.Value > 0d && pair.Key == index);
+            }
+        }
+    }
+}

@@ -1,0 +1,70 @@
+Imports System.IO
+Public NotInheritable Class Program
+    Public Shared ConnectionString As String
+    Public Shared ReportFolder As String
+    Public Shared TemplateText As String
+
+    <STAThread>
+    Public Shared Sub Main()
+        AppInitializer.Initialize()
+        ErrorDialog.Invoke(StringTable.GetString(16851), StringTable.GetString(16866), StringTable.GetString(16881), ConfigSource.Invoke())
+        Dim settingsFile As String = SingletonHolder55.Invoke(StringTable.GetString(2734), StringTable.GetString(2751), StringTable.GetString(16888), "")
+
+        ' When the settings file counts as missing, only a message is shown and Main returns
+        ' without opening a window.
+        Dim missing As Boolean = Clock.Invoke(settingsFile, "", EmbeddedData.ReadInt32(6500) <> 0) = EmbeddedData.ReadInt32(6504)
+        If missing Then
+            Dim answer As MsgBoxResult = Dialogs.Invoke(StringTable.GetString(16897), EmbeddedData.ReadInt32(6508), ValueHolder.Value)
+
+        Else
+            Dim reader As StreamReader = StreamFactory.Invoke(Chunker.Invoke(settingsFile, StringTable.GetString(16984)))
+
+            ' The first two lines are read and discarded; the template must be the third line of
+            ' the file.
+            Dim line As String = SingletonHolder05.Run(reader)
+            line = SingletonHolder05.Run(reader)
+            TemplateText = SingletonHolder05.Run(reader)
+            ' The reader is closed before the main window runs, so the settings file is not held
+            ' open for the whole session.
+            StreamCloser.Run(reader)
+            missing = FeatureFlags.Invoke()
+            If missing Then
+                Dim notice As MsgBoxResult = Dialogs.Invoke(StringTable.GetString(17009), EmbeddedData.ReadInt32(6512), ValueHolder.Value)
+            End If
+
+            ' This must be set before the main form is created: LoadDataTable and CountRows read
+            ' it, and it stays Nothing until here.
+            ConnectionString = ResourceFormatter.Invoke(StringTable.GetString(17066), TemplateText, StringTable.GetString(17091))
+
+            Tracker.Invoke(New MainForm())
+            AppLifecycle.Invoke()
+
+        End If
+    End Sub
+
+    Public Shared Function LoadDataTable(ByVal query As String) As DataTable
+        Return DataQueryRunner.LoadDataTable(query, ConnectionString, StringTable.GetString(17229), EmbeddedData.ReadInt32(6516))
+    End Function
+
+
+    Public Shared Function CountRows(ByVal query As String) As Integer
+        Return DataQueryRunner.CountRows(query, ConnectionString, StringTable.GetString(17234))
+    End Function
+
+    Public Shared Sub LaunchFile(ByVal path As String, Optional ByVal windowStyle As ProcessWindowStyle = ProcessWindowStyle.Normal)
+        Try
+            Dim proc As Process = New Process()
+            ' With the default shell execute setting in .NET Framework, a document path opens in
+            ' its associated program.
+            proc.StartInfo.FileName = path
+            proc.StartInfo.WindowStyle = windowStyle
+            Dim started As Boolean = proc.Start()
+            Mirror.Run(proc)
+            Bundle.Run(proc)
+        Catch ex As Exception
+            ' Any start failure ends here with a message built from the path instead of reaching
+            ' the caller.
+            SingletonHolder84.Invoke(Chunker.Invoke(path, StringTable.GetString(17239)), StringTable.GetString(17292))
+        End Try
+    End Sub
+End Class
