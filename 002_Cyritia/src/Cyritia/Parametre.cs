@@ -156,6 +156,15 @@ namespace Cyritia
         // Rapora dip not eklemek
         public int? RaporDipNotId { get; set; }
 
+        // Firmaya özel beton grafiği ("BlokKur")
+        public string GrafikTipi { get; set; }
+
+        // Ortalama dayanımın bölündüğü dayanım sınıfı oranı
+        public double DayanimSinifOran { get; set; }
+
+        // 28 günlük Fck grafiği için dip not
+        public int? BetonGrafikFckId { get; set; }
+
         public DevExpress.XtraPrinting.PdfJpegImageQuality PdfJpegImageQuality
         {
             get

@@ -35,7 +35,7 @@ namespace Helpers
                 chart.PaletteName = ResourceStrings.GetMessage(47626);
             }
 
-            foreach (var item in printData.SystemBpDicList)
+            foreach (var item in printData.IndexMap)
             {
                 // holder carries the current pair, and its Matches method picks this group's
                 // points out of SystemBpList.
@@ -51,7 +51,7 @@ namespace Helpers
                 chart.Series.Add(s);
                 // The series is added to the chart before its points, so its index in chart.Series
                 // is final when the callout colour is looked up below.
-                s.Points.AddRange(printData.SystemBpList.Where(holder.Matches).Select(p => ToSeriesPoint(p)).ToArray());
+                s.Points.AddRange(printData.Points.Where(holder.Matches).Select(p => ToSeriesPoint(p)).ToArray());
 
                 // An empty group has no last point for its callout to anchor to, so the build
                 // fails here rather than at the index below.
@@ -62,7 +62,7 @@ namespace Helpers
                     // The test time range is attached to the exception, and the exception is
                     // logged before it is thrown. The log entry is written even when a caller
                     // catches it.
-                    ExceptionDataSetter.SetData(exception, Convert.ToString(printData.TestTimeRange), printData.TestTimeRange);
+                    ExceptionDataSetter.SetData(exception, Convert.ToString(printData.Name), printData.Name);
                     Logger.WriteLog(exception);
                     throw exception;
                 }
@@ -97,13 +97,13 @@ namespace Helpers
                 var index = chart.Annotations.Add(textAnnotation);
             }
 
-            var maxSys = printData.SystemBpList.Max(p => ReadArgument(p));
-            var maxDia = printData.SystemBpList.Max(p => ReadValue(p));
+            var maxSys = printData.Points.Max(p => ReadArgument(p));
+            var maxDia = printData.Points.Max(p => ReadValue(p));
 
             if (ReportSettings.Current.IsShowAvgLineInBloodPressureChart)
             {
-                var avgSys = printData.SystemBpList.Average(p => ReadArgumentChecked(p));
-                var avgDia = printData.SystemBpList.Average(p => ReadValueChecked(p));
+                var avgSys = printData.Points.Average(p => ReadArgumentChecked(p));
+                var avgDia = printData.Points.Average(p => ReadValueChecked(p));
 
                 //the first
                 var singleSys = new Series(ResourceStrings.GetMessage(47797), ViewType.SwiftPlot);
@@ -167,12 +167,12 @@ namespace Helpers
                 var indexOfAnnoAvg2 = chart.Annotations.Add(textAnnotationDbpAvg);
             }
 
-            var maxValue = printData.SystemBpList.Max(p => ReadValueSafe(p));
+            var maxValue = printData.Points.Max(p => ReadValueSafe(p));
 
             var diagram = (SwiftPlotDiagram)chart.Diagram;
             diagram.AxisX.Label.Font = new Font(diagram.AxisX.Label.Font.FontFamily, 7f);
             diagram.AxisX.Title.Text = ReportSettings.Current.IsPrintWithEnglishSystem
-                ? string.Format(ResourceStrings.GetMessage(47897), printData.TestTimeRange)
+                ? string.Format(ResourceStrings.GetMessage(47897), printData.Name)
                 : ResourceStrings.GetMessage(47932);
             diagram.AxisX.Title.Font = new Font(diagram.AxisX.Title.Font.FontFamily, 6f);
             diagram.AxisX.Title.Visibility = DefaultBoolean.True;

@@ -13,7 +13,7 @@ namespace Helpers
     public partial class ChartBuilder
     {
         /// <summary>
-        /// Rebuilds the chart from scratch on each call. parameter.list must not be empty: Max and
+        /// Rebuilds the chart from scratch on each call. parameter.Points must not be empty: Max and
         /// the trailing-character Remove below throw on an empty list.
         /// </summary>
         public static void BuildChartSeries(ref XRChart chart1, ChartPageData parameter)
@@ -36,7 +36,7 @@ namespace Helpers
                 chart1.PaletteName = "Grayscale";
             }
 
-            foreach (KeyValuePair<int, int> item in parameter.dictDxbh)
+            foreach (KeyValuePair<int, int> item in parameter.IndexMap)
             {
                 Series series = new Series(string.Format("{0}", item.Value), ViewType.SwiftPlot);
                 series.ArgumentDataMember = "Argument";
@@ -48,8 +48,8 @@ namespace Helpers
                 int index = chart1.Series.Add(series);
                 // A point belongs to a line only when both its dxbh and jcxdm match the dictionary
                 // pair.
-                var list = parameter.list.Where(r => r.dxbh == item.Key && r.jcxdm == item.Value).ToArray();
-                chart1.Series[index].Points.AddRange(list.Select(r => new SeriesPoint(r.jcsj, r.nd)).ToArray());
+                var list = parameter.Points.Where(r => r.Id == item.Key && r.Index == item.Value).ToArray();
+                chart1.Series[index].Points.AddRange(list.Select(r => new SeriesPoint(r.Zaman, r.Yuk)).ToArray());
 
                 // Last with a predicate throws InvalidOperationException when no point matches, so
                 // each line needs at least one matching point.
@@ -73,13 +73,13 @@ namespace Helpers
                 relativePosition.ConnectorLength = 10;
                 txA.ShapePosition = relativePosition;
             }
-            var dictDxbh = parameter.list.Select(r => r.dxbh.ToString()).Distinct();
+            var dictDxbh = parameter.Points.Select(r => r.Id.ToString()).Distinct();
             string labels = dictDxbh.Aggregate("", JoinWithSuffix);
             labels = labels.Remove(labels.Length - 1);
             // Integer division: for a 5-character label string this is 5/2 + 8 = 10 spaces.
             string padding = "".PadLeft(labels.Length / 2 + "浓度/mg/m3".Length, ' ');
-            double maxArgument = parameter.list.Max(r => r.ysed);
-            double maxValue = parameter.list.Max(r => r.nd);
+            double maxArgument = parameter.Points.Max(r => r.Zaman);
+            double maxValue = parameter.Points.Max(r => r.Yuk);
 
             SwiftPlotDiagram diagram = (SwiftPlotDiagram)chart1.Diagram;
             diagram.AxisX.Label.Font = new Font(diagram.AxisX.Label.Font.FontFamily, 7f);
@@ -103,7 +103,7 @@ namespace Helpers
             diagram.AxisX.VisualRange.SideMarginsValue = 0;
 
             diagram.AxisY.Label.Font = new Font(diagram.AxisY.Label.Font.FontFamily, 7f);
-            diagram.AxisY.Title.Text = string.Format("速度/m/s{0}", parameter.type);
+            diagram.AxisY.Title.Text = string.Format("速度/m/s{0}", parameter.Name);
             diagram.AxisY.Title.Font = new Font(diagram.AxisY.Title.Font.FontFamily, 7f);
             diagram.AxisY.Title.Visibility = DefaultBoolean.True;
             diagram.AxisY.GridLines.Visible = true;
@@ -122,7 +122,7 @@ namespace Helpers
             secondaryAxisY.WholeRange.AlwaysShowZeroLevel = false;
             secondaryAxisY.WholeRange.Auto = false;
             // With maxValue 250 and bjbz 40, the maximum is 250*40/1000 + 5 = 15.
-            secondaryAxisY.WholeRange.MaxValue = maxValue * parameter.bjbz / 1000 + 5;
+            secondaryAxisY.WholeRange.MaxValue = maxValue * parameter.Area / 1000 + 5;
             secondaryAxisY.WholeRange.MinValue = 0;
             diagram.AxisY.VisualRange.SideMarginsValue = 0.5;
             secondaryAxisY.NumericScaleOptions.GridSpacing = 10;

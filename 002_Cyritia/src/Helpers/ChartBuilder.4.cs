@@ -1,4 +1,5 @@
 using System;
+using Sample = Helpers.DataPoint;
 using System.Collections.Generic;
 using System.IO;
 using System.Linq;
@@ -80,7 +81,7 @@ namespace Helpers
                 var lin = o.FirstOrDefault(ef.MatchesLabel);
                 if (lin is null)
                 {
-                    o.Insert(0, new Sample() { Number = ef.expectedIndex, Value = 0d, Position = 0d, FileName = eg.label });
+                    o.Insert(0, new Sample() { Id = ef.expectedIndex, Yuk = 0d, Zaman = 0d, DosyaPath = eg.label });
                 }
 
                 // Only a record's first token starts a point: the third token is its position and
@@ -90,7 +91,7 @@ namespace Helpers
                     int? x1 = ConvertHelper.ToNullableInt32(by[@do]);
                     if (x1.HasValue)
                     {
-                        o.Add(new Sample() { Number = ef.expectedIndex, Value = ConvertHelper.ToDouble(by[@do + 3].Replace('.', ',')) / Scale, Position = ConvertHelper.ToDouble(by[@do + 2].Replace('.', ',')), FileName = eg.label });
+                        o.Add(new Sample() { Id = ef.expectedIndex, Yuk = ConvertHelper.ToDouble(by[@do + 3].Replace('.', ',')) / Scale, Zaman = ConvertHelper.ToDouble(by[@do + 2].Replace('.', ',')), DosyaPath = eg.label });
                     }
                 }
 
@@ -137,10 +138,10 @@ namespace Helpers
             double ed = 0d;
             var ee = @as.Skip(16 - 1).ToArray();
             // The series opens with a zero point, and each reading sits 0.33 further along.
-            o.Add(new Sample() { Number = 1, Value = 0d, Position = 0d, FileName = e });
+            o.Add(new Sample() { Id = 1, Yuk = 0d, Zaman = 0d, DosyaPath = e });
             foreach (string ef in ee)
             {
-                o.Add(new Sample() { Number = 1, Value = ConvertHelper.ToDouble(ef.Replace('.', ',')) / Scale, Position = ed, FileName = e });
+                o.Add(new Sample() { Id = 1, Yuk = ConvertHelper.ToDouble(ef.Replace('.', ',')) / Scale, Zaman = ed, DosyaPath = e });
                 ed += 0.33d;
             }
 
@@ -223,7 +224,7 @@ namespace Helpers
             int eg = -1;
             foreach (int eh in ed)
             {
-                o.Insert(0, new Sample() { Number = eh, Value = 0d, Position = 0d, FileName = e });
+                o.Insert(0, new Sample() { Id = eh, Yuk = 0d, Zaman = 0d, DosyaPath = e });
                 // Series n reads the 1000 records from index 741 + (n - 1) * 1000, so series 1
                 // covers indexes 741 to 1740.
                 int ei = 742 - 1 + (eh - 1) * 1000;
@@ -248,7 +249,7 @@ namespace Helpers
                     double ek = ConvertHelper.ToDouble(ec[ei].Replace('.', ','));
                     if (ek >= 0d && ek <= ef)
                     {
-                        o.Add(new Sample() { Number = eh, Value = ek, Position = ej, FileName = e, Row = ei });
+                        o.Add(new Sample() { Id = eh, Yuk = ek, Zaman = ej, DosyaPath = e, Index = ei });
                     }
 
                     ei += 1;

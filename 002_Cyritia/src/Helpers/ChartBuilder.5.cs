@@ -60,13 +60,13 @@ namespace Helpers
                 var okTxts = txts.Skip(15).ToArray();
 
                 // The leading zero point anchors the series at the origin.
-                points.Insert(0, new DataPoint() { Issue = 1, Balance = 0, Amount = 0, Message = fileContent });
+                points.Insert(0, new DataPoint() { Id = 1, Yuk = 0, Zaman = 0, DosyaPath = fileContent });
 
                 for (int i = 0; i < okTxts.Length; i++)
                 {
                     string item = okTxts[i];
                     // A '.' in the reading is swapped for ',' before conversion.
-                    points.Add(new DataPoint() { Issue = 1, Balance = item.Replace('.', ',').ToDouble(), Amount = position, Message = fileContent });
+                    points.Add(new DataPoint() { Id = 1, Yuk = item.Replace('.', ',').ToDouble(), Zaman = position, DosyaPath = fileContent });
 
                     // Readings are spaced 0.79 apart, so the third reading sits at 1.58.
                     position += 0.79;
@@ -164,7 +164,7 @@ namespace Helpers
             {
                 // Each channel's zero point is inserted at the front. The zero points therefore
                 // end up in reverse channel order, ahead of all readings.
-                points.Insert(0, new DataPoint() { Issue = item, Balance = 0, Amount = 0, Message = fileContent });
+                points.Insert(0, new DataPoint() { Id = item, Yuk = 0, Zaman = 0, DosyaPath = fileContent });
                 // Each channel owns a block of 10000 lines read as pairs (balance, amount).
                 // Channel 2 starts at fIssue + 10000. A "\0" in either half of a pair ends that
                 // channel early.
@@ -181,7 +181,7 @@ namespace Helpers
                     if (txts[i + 1].Trim() == "\0")
                         break;
 
-                    points.Add(new DataPoint() { Issue = item, Balance = txts[i].Replace('.', ',').ToDouble() / Scale, Amount = txts[i + 1].Replace('.', ',').ToDouble(), Message = fileContent });
+                    points.Add(new DataPoint() { Id = item, Yuk = txts[i].Replace('.', ',').ToDouble() / Scale, Zaman = txts[i + 1].Replace('.', ',').ToDouble(), DosyaPath = fileContent });
                 }
             }
 
@@ -243,7 +243,7 @@ namespace Helpers
             var okTxts = txts.Skip(43).ToArray();
             int fIssue = txts[18].Replace(ResourceStrings.GetMessage(48451), ResourceStrings.GetMessage(48454)).Trim().ToInt();
 
-            points.Insert(0, new DataPoint() { Issue = fIssue, Balance = 0, Amount = 0, Message = fileContent });
+            points.Insert(0, new DataPoint() { Id = fIssue, Yuk = 0, Zaman = 0, DosyaPath = fileContent });
 
             for (int i = 0; i < okTxts.Length; i++)
             {
@@ -278,7 +278,7 @@ namespace Helpers
                         points.Clear();
                         return points;
                     }
-                    points.Add(new DataPoint() { Issue = fIssue, Balance = parts[2].Replace(ResourceStrings.GetMessage(48451), ResourceStrings.GetMessage(48454)).Trim().ToDouble() / Scale, Amount = parts[1].Replace(ResourceStrings.GetMessage(48451), ResourceStrings.GetMessage(48454)).Trim().ToDouble(), Message = fileContent });
+                    points.Add(new DataPoint() { Id = fIssue, Yuk = parts[2].Replace(ResourceStrings.GetMessage(48451), ResourceStrings.GetMessage(48454)).Trim().ToDouble() / Scale, Zaman = parts[1].Replace(ResourceStrings.GetMessage(48451), ResourceStrings.GetMessage(48454)).Trim().ToDouble(), DosyaPath = fileContent });
                 }
             }
             return points;

@@ -111,10 +111,10 @@ namespace Helpers
             foreach (int dayOfMonth in uselessDays)
             {
                 DataPoint dMax = new DataPoint();
-                dMax.DayVal = dayOfMonth;
-                dMax.PowVal = 0;
-                dMax.mSecTicks = 0;
-                dMax.fileNameVal = FileName;
+                dMax.Id = dayOfMonth;
+                dMax.Yuk = 0;
+                dMax.Zaman = 0;
+                dMax.DosyaPath = FileName;
                 // Each group gets a zero marker point at the front, so the markers end up in
                 // reverse group order ahead of all readings.
                 dList.Insert(0, dMax);
@@ -132,11 +132,11 @@ namespace Helpers
                         if (vv <= barTable.thresholds[dayOfMonth])
                         {
                             dMax = new DataPoint();
-                            dMax.DayVal = dayOfMonth;
-                            dMax.PowVal = vv;
-                            dMax.mSecTicks = 0;
-                            dMax.fileNameVal = FileName;
-                            dMax.IndexVal = i;
+                            dMax.Id = dayOfMonth;
+                            dMax.Yuk = vv;
+                            dMax.Zaman = 0;
+                            dMax.DosyaPath = FileName;
+                            dMax.Index = i;
                             dList.Add(dMax);
                         }
                     }
@@ -163,7 +163,7 @@ namespace Helpers
                     double aVal = 0;
                     foreach (var val in group)
                     {
-                        val.mSecTicks = aVal;
+                        val.Zaman = aVal;
                         aVal += tVal;
                     }
                 }
@@ -257,20 +257,20 @@ namespace Helpers
 
                 DataPoint dMax = new DataPoint();
                 // Group numbers follow row order, starting at 1.
-                dMax.DayVal = i + 1;
-                dMax.PowVal = 0;
-                dMax.mSecTicks = 0;
-                dMax.fileNameVal = FileName;
+                dMax.Id = i + 1;
+                dMax.Yuk = 0;
+                dMax.Zaman = 0;
+                dMax.DosyaPath = FileName;
                 dList.Insert(0, dMax);
 
                 for (ss = 0; ss < (int)strPars.Length / 2; ss++)
                 {
                     dMax = new DataPoint();
                     // Only the value is divided by Scale; the time is taken as is.
-                    dMax.PowVal = Convert.ToDouble((strPars[2 * ss])) / Scale;
-                    dMax.mSecTicks = Convert.ToDouble((strPars[2 * ss + 1]));
-                    dMax.fileNameVal = FileName;
-                    dMax.DayVal = i + 1;
+                    dMax.Yuk = Convert.ToDouble((strPars[2 * ss])) / Scale;
+                    dMax.Zaman = Convert.ToDouble((strPars[2 * ss + 1]));
+                    dMax.DosyaPath = FileName;
+                    dMax.Id = i + 1;
                     dList.Add(dMax);
                 }
             }

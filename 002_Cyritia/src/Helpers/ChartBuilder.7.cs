@@ -53,10 +53,10 @@ namespace Helpers
                 if (reading > 5000d)
                 {
                     DataPoint point = new DataPoint();
-                    point.Frequency = frequency;
-                    point.Density = reading / area;
-                    point.Value = Convert.ToDouble(parts[1]);
-                    point.SourceFile = filePath;
+                    point.Id = frequency;
+                    point.Yuk = reading / area;
+                    point.Zaman = Convert.ToDouble(parts[1]);
+                    point.DosyaPath = filePath;
                     points.Add(point);
                 }
                 lineIndex++;
@@ -70,7 +70,7 @@ namespace Helpers
 
             ScaleAssigner scale = new ScaleAssigner();
             // With referenceValue 200 and a last value of 50, the factor is 4.
-            scale.Factor = referenceValue / points.Last().Value;
+            scale.Factor = referenceValue / points.Last().Zaman;
             points.ForEach(scale.Apply);
             return points;
         }
@@ -137,11 +137,11 @@ namespace Helpers
                 }
 
                 DataPoint point = new DataPoint();
-                point.Frequency = frequency;
+                point.Id = frequency;
                 // Field 1 × 1000 / area, rounded to 2 decimals.
-                point.Density = Math.Round(Convert.ToDouble(parts[1]) * 1000d / area, 2);
-                point.Value = Convert.ToDouble(parts[0].Replace('.', ','));
-                point.SourceFile = filePath;
+                point.Yuk = Math.Round(Convert.ToDouble(parts[1]) * 1000d / area, 2);
+                point.Zaman = Convert.ToDouble(parts[0].Replace('.', ','));
+                point.DosyaPath = filePath;
                 points.Add(point);
             }
 
@@ -161,21 +161,21 @@ namespace Helpers
             int index = 0;
             foreach (DataPoint point in points)
             {
-                point.RawValue = point.Value;
-                point.Offset = baseline;
+                point.OrgZaman = point.Zaman;
+                point.Baseline = baseline;
                 // With total 50 and percent 25, the baseline is 200. A value of 100 gives 300 /
                 // 250 × 1.25 = 1.5, so the result is 50.0. A value equal to the total always gives
                 // exactly the percent.
-                point.Value = (baseline + point.Value) / (baseline + context.TotalFlow) * ratio;
-                if (point.Value > 1d)
+                point.Zaman = (baseline + point.Zaman) / (baseline + context.TotalFlow) * ratio;
+                if (point.Zaman > 1d)
                 {
-                    point.Value = (point.Value - 1d) * 100d;
+                    point.Zaman = (point.Zaman - 1d) * 100d;
                 }
                 else
                 {
-                    point.Value = 0d;
+                    point.Zaman = 0d;
                 }
-                point.Value = Math.Round(point.Value, 1);
+                point.Zaman = Math.Round(point.Zaman, 1);
                 point.Index = index++;
             }
 
@@ -243,11 +243,11 @@ namespace Helpers
                 }
 
                 DataPoint point = new DataPoint();
-                point.Frequency = frequency;
-                point.Level = 0;
-                point.Density = Convert.ToDouble(parts[1].Replace('.', ',')) / area * 1000d;
-                point.Value = Convert.ToDouble(parts[2].Replace('.', ','));
-                point.SourceFile = filePath;
+                point.Id = frequency;
+                point.RowIndex = 0;
+                point.Yuk = Convert.ToDouble(parts[1].Replace('.', ',')) / area * 1000d;
+                point.Zaman = Convert.ToDouble(parts[2].Replace('.', ','));
+                point.DosyaPath = filePath;
                 points.Add(point);
                 rowIndex++;
             }

@@ -1,4 +1,5 @@
 using System;
+using Sample = Helpers.DataPoint;
 using System.Collections.Generic;
 using System.Data.OleDb;
 using System.IO;
@@ -47,11 +48,11 @@ namespace Helpers
 					// The decimal point is swapped for a comma, so parsing relies on a current
 					// culture that uses a comma as decimal separator.
 					measurement = new Sample() { 
-					MeasurementsIndex = Convert.ToInt32(arrWorkingString[iIndex].Trim()) + 1,
-					ConcentrationMWert = 0,
-					AbsolutePressMWert = Convert.ToDouble(arrWorkingString[iIndex + 3].Replace('.', ',')),
-					MainPressMWert = Convert.ToDouble(arrWorkingString[iIndex + 2].Replace('.', ',')),
-					Hours = sFormattedString
+					Id = Convert.ToInt32(arrWorkingString[iIndex].Trim()) + 1,
+					RowIndex = 0,
+					Yuk = Convert.ToDouble(arrWorkingString[iIndex + 3].Replace('.', ',')),
+					Zaman = Convert.ToDouble(arrWorkingString[iIndex + 2].Replace('.', ',')),
+					DosyaPath = sFormattedString
 					};
 					m_Measuerments.Add(measurement);
 
@@ -198,10 +199,10 @@ namespace Helpers
 					// A zero-valued sample carrying only the channel number opens each channel's
 					// series, even if no values follow.
 					m_Header = new Sample();
-					m_Header.AbsolutePressMWert = 0;
-					m_Header.MainPressMWert = 0;
-					m_Header.Hours = sFormattedString;
-					m_Header.MeasurementsIndex = iCombination;
+					m_Header.Yuk = 0;
+					m_Header.Zaman = 0;
+					m_Header.DosyaPath = sFormattedString;
+					m_Header.Id = iCombination;
 					m_Measuerments.Add(m_Header);
 
                     // Each channel owns a block of 1000 records starting at record 704; channel 2
@@ -233,10 +234,10 @@ namespace Helpers
 							{
 								m_OnlineResult1 = new Sample();
 								
-								m_OnlineResult1.MeasurementsIndex = iCombination;
-								m_OnlineResult1.AbsolutePressMWert = dConcentration / Scale;
-								m_OnlineResult1.MainPressMWert = dIndex;
-								m_OnlineResult1.Hours = sFormattedString;
+								m_OnlineResult1.Id = iCombination;
+								m_OnlineResult1.Yuk = dConcentration / Scale;
+								m_OnlineResult1.Zaman = dIndex;
+								m_OnlineResult1.DosyaPath = sFormattedString;
 								// Index keeps the record position of the value.
 								m_OnlineResult1.Index = iValueIndex;
 								m_Measuerments.Add(m_OnlineResult1);
@@ -360,13 +361,13 @@ namespace Helpers
                     m_BetonGrafikRow = (DsAccess.BetonGrafikRow)m_DataTable.Rows[iIndex];
                     // A row with empty raw data ends the read with an empty list and an empty
                     // error text.
-                    if (String.IsNullOrEmpty(m_BetonGrafikRow.RohgaseROHGASE))                    
+                    if (String.IsNullOrEmpty(m_BetonGrafikRow.f1t32))                    
                     {                        
                         m_Measuerments.Clear();
                         return m_Measuerments;
                     }
 
-                    values = m_BetonGrafikRow.RohgaseROHGASE.Split(new string[] { ";" }, StringSplitOptions.RemoveEmptyEntries);
+                    values = m_BetonGrafikRow.f1t32.Split(new string[] { ";" }, StringSplitOptions.RemoveEmptyEntries);
                     if (values.Length == 0)
                     {                        
                         m_Measuerments.Clear();
@@ -378,11 +379,11 @@ namespace Helpers
                     for(iInnerIndex = 0; iInnerIndex < (values.Length/2); iInnerIndex++)
                     {
                         measurements = new Sample();
-                        measurements.AbsolutePressMWert = Convert.ToDouble(values[2*iInnerIndex])/Scale;
-                        measurements.MainPressMWert = Convert.ToDouble(values[2 * iInnerIndex + 1]);
-                        measurements.Hours = sFormattedString;               
+                        measurements.Yuk = Convert.ToDouble(values[2*iInnerIndex])/Scale;
+                        measurements.Zaman = Convert.ToDouble(values[2 * iInnerIndex + 1]);
+                        measurements.DosyaPath = sFormattedString;               
                         // Each row becomes its own series, numbered from 1.
-                        measurements.MeasurementsIndex = iIndex + 1;
+                        measurements.Id = iIndex + 1;
                         m_Measuerments.Add(measurements);
                     }                    
                 }

@@ -10,22 +10,22 @@ namespace Helpers
         {
             public BarTable owner;
 
-            public double FirstValue;
+            public double maxValue;
 
-            public double SecondValue;
+            public double minValue;
 
-            public bool MatchesFirst(DataPoint point)
+            public bool IsMaxPoint(DataPoint point)
             {
                 // Uses a 1e-13 tolerance rather than exact equality on doubles.
-                return Math.Abs(point.Yuk - FirstValue) < 1e-13;
+                return Math.Abs(point.Yuk - maxValue) < 1e-13;
             }
 
-            public bool MatchesSecond(DataPoint point)
+            public bool IsMinPoint(DataPoint point)
             {
                 // Zero or negative loads never match the second value.
                 if (point.Yuk > 0d)
                 {
-                    return Math.Abs(point.Yuk - SecondValue) < 1e-13;
+                    return Math.Abs(point.Yuk - minValue) < 1e-13;
                 }
 
                 return false;
@@ -59,12 +59,12 @@ namespace Helpers
 
             public double Items;
 
-            public bool IsLoadAboveItems(DataPoint point)
+            public bool MatchesFirstFilter(DataPoint point)
             {
                 return point.Yuk > Items;
             }
 
-            public bool IsTimeAboveTotal(DataPoint point)
+            public bool MatchesSecondFilter(DataPoint point)
             {
                 return point.Zaman > TotalFlow;
             }
@@ -72,22 +72,22 @@ namespace Helpers
             /// <summary>
             /// Exact equality, so only a point holding the identical stored maximum matches.
             /// </summary>
-            public bool IsTimeAtMax(DataPoint point)
+            public bool IsFirstCandidate(DataPoint point)
             {
                 return point.Zaman == MaxVelocity;
             }
 
-            public bool IsAfterFirstIndex(DataPoint point)
+            public bool MatchesFirstIndex(DataPoint point)
             {
                 return point.Index > FirstIndex;
             }
 
-            public bool IsLoadAtMax(DataPoint point)
+            public bool IsLastCandidate(DataPoint point)
             {
                 return point.Yuk == MaxDischarge;
             }
 
-            public bool IsAfterLastIndexBelowLimit(DataPoint point)
+            public bool MatchesLastIndex(DataPoint point)
             {
                 // Needs both an index strictly after LastIndex and a load below 420.
                 if (point.Index > LastIndex)
@@ -98,7 +98,7 @@ namespace Helpers
                 return false;
             }
 
-            public bool IsLoadAboveItemsAgain(DataPoint point)
+            public bool MatchesFinalFilter(DataPoint point)
             {
                 return point.Yuk > Items;
             }

@@ -1,8 +1,8 @@
-using DevExpress.Data;
 using DevExpress.XtraCharts;
 using DevExpress.XtraPrinting;
 using FormsHelper;
 using System;
+using Sample = Helpers.DataPoint;
 using System.Collections.Generic;
 using System.Linq;
 using System.Windows.Forms;
@@ -31,7 +31,7 @@ namespace Helpers {
                     return result;
                 }
                 lines = StyleMarker.InvokeOn(text, new[] { SingletonHolder013.Invoke() }, StringSplitOptions.None);
-                Scale = (double)InstanceHolder95.Invoke(GatewayReader.Invoke(ConvertHelper.ToDecimal(AuditProvider.InvokeOn(lines[74], ResourceStrings.GetMessage(48451), ResourceStrings.GetMessage(48454)), 10m)));
+                Scale = (double)InstanceHolder95.Invoke(GatewayReader.Invoke(ConvertHelper.ToDecimal(AuditProvider.InvokeOn(lines[74], ResourceStrings.GetMessage(48451), ResourceStrings.GetMessage(48454))), 10m));
                 // The scale must be positive, because every first value is divided by it. A zero
                 // or negative scale stops parsing.
                 if (Scale <= 0d) {

@@ -10,6 +10,12 @@ namespace Helpers
     {
         private const string PercentAxisTitle = "Uzama (%)";
         private double Scale;
+        // Delegates of CalculateSections, made on first use.
+        private static Predicate<DataPoint> isValidRow;
+        private static Func<DataPoint, double> getDeviation;
+        private static Func<DataPoint, int> getCategoryIndex;
+        private static Func<DataPoint, double> dischargeSelector;
+        private static Func<DataPoint, int> getOrder;
         public List<DataPoint> LoadSeries(int format, string source, out string message)
         {
             try
@@ -172,6 +178,10 @@ namespace Helpers
                 Logger.WriteLog(ex);
                 throw;
             }
+        }
+        private static string GetOleDBExceptionDescription(System.Data.OleDb.OleDbException e)
+        {
+            return e.Message;
         }
         private static string FilterCharacters(string text)
         {

@@ -87,7 +87,7 @@ namespace Cyritia.Reports.Celik
                 {
                     // SingleOrDefault throws when two entries name the same chart. A chart with no
                     // entry gets the fallback setting instead.
-                    ChartPageData foundHelper = _grafikList.SingleOrDefault(t => t.chart == chart.Name);
+                    ChartPageData foundHelper = _grafikList.SingleOrDefault(t => t.ChartName == chart.Name);
                     if (foundHelper != null)
                     {
                         ChartBuilder.BuildChartSeries(ref chart, foundHelper);

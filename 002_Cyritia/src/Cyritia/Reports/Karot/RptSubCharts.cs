@@ -85,18 +85,18 @@ namespace Cyritia.Reports.Karot
                 {
                     // SingleOrDefault throws if two entries share this Tablo. When no entry
                     // matches, the chart is hidden.
-                    ChartPageData graf = _grafikList.SingleOrDefault(t => t.Tablo == chart.Name);
+                    ChartPageData graf = _grafikList.SingleOrDefault(t => t.ChartName == chart.Name);
                     
                     if (graf != null)
                     {
                         if (_dosyaProgram == 6)
                         {
-                            var yon = graf.Alan;
+                            var yon = graf.Name;
                             // If the marker is missing, IndexOf gives -1 and Substring(0) keeps
                             // the whole text.
                             int ind = yon.IndexOf(ResourceStrings.GetMessage(43497), StringComparison.Ordinal);
                             // This rewrites the caller's ChartPageData in place.
-                            graf.Alan = yon.Substring(ind + 1).Replace(ResourceStrings.GetMessage(43500), "");
+                            graf.Name = yon.Substring(ind + 1).Replace(ResourceStrings.GetMessage(43500), "");
                         }
 
                         _chartHelper.BuildSwiftPlotChart(ref chart, graf);
