@@ -8,5 +8,203 @@
 --
 --
 -- ===== 002_Cyritia: DsGrafik views =====
+-- Each DsGrafik table is filled from the view of the same name (RaporNo selects the report). The views read one table
+-- per test kind. Dates are text (yyyy-MM-dd). vwGrafikKarot holds each column once: its lower-case twins (onaylayan, aks,
+-- dosya, karotno) cannot sit beside Onaylayan, Aks, Dosya, KarotNo in SQLite, which compares names case-insensitively.
+
+CREATE TABLE BetonNumune (
+    "LabNo" TEXT,
+    "RaporNo" TEXT,
+    "BakRNo" TEXT,
+    "RaporTarihi" TEXT,
+    "AdaPaftaParsel" TEXT,
+    "SantiyeAdresi" TEXT,
+    "YibfNo" INTEGER,
+    "MuteahhitFirma" TEXT,
+    "YapiSahibi" TEXT,
+    "DeneyIsteyenFirma" TEXT,
+    "UreticiFirma" TEXT,
+    "Sinifi" TEXT,
+    "AlinisTarihi" TEXT,
+    "SekliVeBoyutu" TEXT,
+    "AlindigiYer" TEXT,
+    "AlinisSaati" TEXT,
+    "OrtamSicaklik" REAL,
+    "BetonSicaklik" REAL,
+    "BetonYasi" REAL,
+    "DeneyTarihi" TEXT,
+    "KirilmaYuku" REAL,
+    "BasincDayanimi" REAL,
+    "Fck" REAL,
+    "Fck-1" REAL,
+    "Fck-3" REAL,
+    "DeneyiYapan" TEXT,
+    "AciklamaId" REAL,
+    "Aciklama" TEXT,
+    "DosyaSira" TEXT,
+    "DosyaProgram" TEXT,
+    "NumuneyiAlan" TEXT,
+    "Baslik1" TEXT NOT NULL DEFAULT '',
+    "Slamp" REAL NOT NULL DEFAULT 0,
+    "irsaliye" TEXT,
+    "Agirlik" REAL,
+    "CokmeSinifi" TEXT,
+    "MikserOrtalama" REAL,
+    "Belediye" TEXT,
+    "NumuneAdet" INTEGER,
+    "KontrolFirma" TEXT,
+    "BirimAgirlik" REAL,
+    "MikserPlaka" TEXT,
+    "MikserCikisSaati" TEXT,
+    "MikserSantral" TEXT,
+    "Miktar" REAL,
+    "Onaylayan" TEXT,
+    "Dosya" TEXT
+);
+
+-- The chart readers take the program code (Program), the data file (MuayeneSiraNo), the sample number (SiraNo) and
+-- the age in days (Gun) by these names.
+CREATE VIEW vwGrafik AS
+    SELECT *, CAST(DosyaProgram AS INTEGER) AS Program, Dosya AS MuayeneSiraNo, CAST(DosyaSira AS INTEGER) AS SiraNo,
+        CAST(BetonYasi AS INTEGER) AS Gun
+    FROM BetonNumune;
+
+CREATE TABLE CelikNumune (
+    "LabNo" TEXT,
+    "RaporNo" TEXT,
+    "BakRNo" TEXT,
+    "RaporTarihi" TEXT,
+    "AdaPaftaParsel" TEXT,
+    "SantiyeAdresi" TEXT,
+    "YibfNo" INTEGER,
+    "MuteahhitFirma" TEXT,
+    "YapiSahibi" TEXT,
+    "DeneyIsteyenFirma" TEXT,
+    "DeneyiYapan" TEXT,
+    "Onaylayan" TEXT,
+    "NumuneyiAlan" TEXT,
+    "AlinmaTarihi" TEXT,
+    "Irsaliye" TEXT,
+    "KullanildigiYer" TEXT,
+    "TeminYeri" TEXT,
+    "Ihzarat" REAL,
+    "AnmaCap" REAL,
+    "Tipi" TEXT,
+    "Akma" REAL,
+    "Cekme" REAL,
+    "CekmeAkmaOrani" REAL,
+    "Ract" REAL,
+    "Kopuz" REAL,
+    "Kutle" REAL,
+    "AkmaMin" REAL,
+    "CekmeMin" REAL,
+    "CekmeAkmaMin" REAL,
+    "RactMax" REAL,
+    "KopuzMin" REAL,
+    "AnkutMin" REAL,
+    "AnkutMax" REAL,
+    "Dosya" TEXT,
+    "DosyaSira" TEXT,
+    "DosyaProgram" TEXT,
+    "Baslik1" TEXT,
+    "numune_notu" TEXT,
+    "UzamaMiktari" REAL,
+    "HesapCap" REAL,
+    "Belediye" TEXT,
+    "NumuneAdet" INTEGER,
+    "KontrolFirma" TEXT,
+    "ToplamIhzarat" REAL
+);
+
+CREATE VIEW vwGrafikCelik AS SELECT * FROM CelikNumune;
+
+CREATE TABLE KarotNumune (
+    "LabNo" TEXT,
+    "RaporNo" TEXT,
+    "BakRNo" TEXT,
+    "RaporTarihi" TEXT,
+    "AdaPaftaParsel" TEXT,
+    "SantiyeAdresi" TEXT,
+    "YibfNo" INTEGER,
+    "MuteahhitFirma" TEXT,
+    "YapiSahibi" TEXT,
+    "DeneyIsteyenFirma" TEXT,
+    "DeneyiYapan" TEXT,
+    "Onaylayan" TEXT,
+    "IlgiliIdare" TEXT,
+    "NumuneyiAlan" TEXT,
+    "AlinmaTarihi" TEXT,
+    "BetonSinifi" TEXT,
+    "NumuneCapi" REAL,
+    "BlokKat" TEXT,
+    "Aks" TEXT,
+    "BlokKatAks" TEXT,
+    "KirilmaYükü" REAL,
+    "BasincMukavemeti" REAL,
+    "Ortalama" REAL,
+    "Dosya" TEXT,
+    "DosyaSira" TEXT,
+    "DosyaProgram" TEXT,
+    "Baslik1" TEXT,
+    "DokumTarihi" TEXT,
+    "BetonFirma" TEXT,
+    "KarotNo" INTEGER,
+    "Belediye" TEXT,
+    "NumuneAdet" INTEGER,
+    "KontrolFirma" TEXT,
+    "KarotKatOrtalama" REAL,
+    "KarotEleman" TEXT,
+    "KirimTarih" TEXT
+);
+
+CREATE VIEW vwGrafikKarot AS SELECT * FROM KarotNumune;
+
+CREATE TABLE TestCekiciNumune (
+    "TNSayi" INTEGER NOT NULL PRIMARY KEY,
+    "Belediye" TEXT,
+    "LabNo" TEXT,
+    "RaporNo" TEXT,
+    "BakRNo" TEXT,
+    "RaporTarihi" TEXT,
+    "AdaPaftaParsel" TEXT,
+    "SantiyeAdresi" TEXT,
+    "YibfNo" INTEGER,
+    "MuteahhitFirma" TEXT,
+    "YapiSahibi" TEXT,
+    "DeneyIsteyenFirma" TEXT,
+    "DeneyiYapan" TEXT,
+    "Onaylayan" TEXT,
+    "IlgiliIdare" TEXT,
+    "NumuneyiAlan" TEXT,
+    "AlinmaTarihi" TEXT,
+    "DeneyTarihi" TEXT,
+    "BetonYasi" REAL,
+    "BlokKat" TEXT,
+    "Aks" TEXT,
+    "BlokKatAks" TEXT,
+    "VurusAcisi" TEXT,
+    "ROrtalama" REAL,
+    "OrtalamaBasincDayanimi" REAL,
+    "Baslik1" TEXT,
+    "deneyno" REAL,
+    "KontrolFirma" TEXT,
+    "MinimumBasincDayanimi" REAL
+);
+
+CREATE VIEW vwGrafikTestCekici AS SELECT * FROM TestCekiciNumune;
+
+-- Report footnotes (Tip: 1 Beton, 2 Celik, 3 Karot, 4 TestCekici) and, in file_content, a stored report layout (file_type 4).
+CREATE TABLE RaporDipNot (
+    "Id" INTEGER PRIMARY KEY,
+    "RaporNo" TEXT,
+    "Tip" INTEGER,
+    "GrafikNo" INTEGER,
+    "FirmaId" TEXT,
+    "DipNot" TEXT,
+    "file_type" INTEGER,
+    "file_content" BLOB
+);
+
+CREATE VIEW vwRaporDipNot AS SELECT * FROM RaporDipNot;
 
 -- (end of 002_Cyritia views)
