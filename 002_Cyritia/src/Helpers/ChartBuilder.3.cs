@@ -76,8 +76,8 @@ namespace Helpers
             var dictDxbh = parameter.Points.Select(r => r.Id.ToString()).Distinct();
             string labels = dictDxbh.Aggregate("", JoinWithSuffix);
             labels = labels.Remove(labels.Length - 1);
-            // Integer division: for a 5-character label string this is 5/2 + 8 = 10 spaces.
-            string padding = "".PadLeft(labels.Length / 2 + "浓度/mg/m3".Length, ' ');
+            // Integer division: for a 5-character label string this is 5/2 + 9 = 11 spaces.
+            string padding = "".PadLeft(labels.Length / 2 + PercentAxisTitle.Length, ' ');
             double maxArgument = parameter.Points.Max(r => r.Zaman);
             double maxValue = parameter.Points.Max(r => r.Yuk);
 
@@ -85,11 +85,11 @@ namespace Helpers
             diagram.AxisX.Label.Font = new Font(diagram.AxisX.Label.Font.FontFamily, 7f);
             if (ReportSettings.Current.MultiLineTitle)
             {
-                diagram.AxisX.Title.Text = string.Format("{0}{2}{1}{3}", "浓度/mg/m3", padding, Environment.NewLine, labels);
+                diagram.AxisX.Title.Text = string.Format("{0}{2}{1}{3}", PercentAxisTitle, padding, Environment.NewLine, labels);
             }
             else
             {
-                diagram.AxisX.Title.Text = string.Format("{0}{1}", "浓度/mg/m3", padding);
+                diagram.AxisX.Title.Text = string.Format("{0}{1}", PercentAxisTitle, padding);
             }
             diagram.AxisX.Title.Alignment = StringAlignment.Center;
             diagram.AxisX.Title.Font = new Font(diagram.AxisX.Title.Font.FontFamily, 6f);

@@ -79,7 +79,7 @@ namespace Helpers
                 ef.capture = eg;
                 ef.expectedIndex = ConvertHelper.ToInt32(by[@do]) + 1;
                 var lin = o.FirstOrDefault(ef.MatchesLabel);
-                if (lin is null)
+                if (@do % 4 == 0 && lin is null)
                 {
                     o.Insert(0, new Sample() { Id = ef.expectedIndex, Yuk = 0d, Zaman = 0d, DosyaPath = eg.label });
                 }

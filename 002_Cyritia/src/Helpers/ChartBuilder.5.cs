@@ -170,7 +170,7 @@ namespace Helpers
                 // channel early.
                 for (int i = fIssue + (item - 1) * 10000; i < fIssue + item * 10000; i += 2)
                 {
-                    if (i >= lengt)
+                    if (i + 1 >= lengt)
                     {
                         error = string.Format(ResourceStrings.GetMessage(49721), Path.GetFileName(fileContent), i);
                         throw new Exception(error);

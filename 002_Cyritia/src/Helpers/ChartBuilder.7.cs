@@ -110,8 +110,7 @@ namespace Helpers
             }
 
             string[] lines = text.Split(new string[] { Environment.NewLine }, StringSplitOptions.None);
-            int length = text.Length;
-            // This is a length in characters, not in lines.
+            int length = lines.Length;
             if (length < 999)
             {
                 message = string.Format(ResourceStrings.GetMessage(51653), filePath, length);

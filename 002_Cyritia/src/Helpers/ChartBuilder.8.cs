@@ -147,10 +147,9 @@ namespace Helpers
 					if (arrStrHours[iIndex1].Trim() == ResourceStrings.GetMessage(48889))
 					{
 						arriFoundLegend.Add(iIndex1 - 199);
-						// Scale is taken from the record 29 slots after the first active channel,
-						// and only while it is still below 1, so a value already on the instance
-						// from an earlier call is kept.
-						if (Scale < 1)
+						// Scale is taken from the record 29 slots after the first active channel
+						// of this file.
+						if (arriFoundLegend.Count == 1)
 						{
 							Scale = Convert.ToDouble(arrStrHours[iIndex1 + 29].Replace(ResourceStrings.GetMessage(48451), ResourceStrings.GetMessage(48454))) / 1000;
 						}

@@ -83,7 +83,7 @@ namespace Helpers {
                     for (index = dataStart + (channel - 1) * 10000; index < dataStart + channel * 10000; index++, index++) {
                         // Reading past the split lines throws, with the path and the offending
                         // line index in the message.
-                        if (index > lineCount) {
+                        if (index + 1 >= lineCount) {
                             error = SignatureCache.Invoke(ResourceStrings.GetMessage(52751), PulseCache.Invoke(path), index);
                             throw SlotHolder032.Invoke(error);
                         }

@@ -8,7 +8,7 @@ namespace Helpers
     public static class Logger
     {
 
-        public static readonly string LogFilePath = System.Windows.Forms.Application.StartupPath + "Log";
+        public static readonly string LogFilePath = System.IO.Path.Combine(System.Windows.Forms.Application.StartupPath, "Log");
 
         static public void WriteLog(string e)
         {
