@@ -33,7 +33,7 @@ namespace Helpers
 
     internal static class SharedHolder021
     {
-        public static Encoding Invoke() { return Encoding.Default; }
+        public static Encoding Invoke() { return Encoding.UTF8; }
     }
 
     internal static class SingletonHolder013
