@@ -46,5 +46,33 @@ namespace Cyritia.Tests
                 Assert.Equal(2, ds.vwRaporDipNot[0].Id);
             }
         }
+    
+        [Fact]
+        public void SteelCoreAndReboundHammerViewsFillTheirTypedRows()
+        {
+            using (LabDatabase db = new LabDatabase())
+            {
+                db.Execute("INSERT INTO CelikNumune (RaporNo, AnmaCap, Akma, DosyaSira) VALUES ('R1', 12, 420.5, '2')");
+                db.Execute("INSERT INTO CelikNumune (RaporNo, AnmaCap, Akma, DosyaSira) VALUES ('R1', 10, 410, '1')");
+                db.Execute("INSERT INTO KarotNumune (RaporNo, KarotNo, Aks, \"KirilmaYükü\") VALUES ('R1', 3, 'A-1', 250.5)");
+                db.Execute("INSERT INTO TestCekiciNumune (TNSayi, RaporNo, YibfNo, Aks, ROrtalama) VALUES (7, 'R1', 1234, 'B', 31.5)");
+                DsGrafik ds = new DsGrafik();
+
+                new vwGrafikCelikTableAdapter().FillByGroupFooter(ds.vwGrafikCelik, "R1");
+                new vwGrafikKarotTableAdapter().Fill(ds.vwGrafikKarot, "R1");
+                vwGrafikTestCekiciTableAdapter hammer = new vwGrafikTestCekiciTableAdapter { ClearBeforeFill = true };
+                hammer.Fill(ds.vwGrafikTestCekici, "R1");
+                hammer.Fill(ds.vwGrafikTestCekici, "R1");
+
+                Assert.Equal(new[] { "1", "2" }, new[] { ds.vwGrafikCelik[0].DosyaSira, ds.vwGrafikCelik[1].DosyaSira });
+                Assert.Equal(420.5f, ds.vwGrafikCelik[1].Akma);
+                Assert.Equal(3, ds.vwGrafikKarot[0].KarotNo);
+                Assert.Equal("A-1", ds.vwGrafikKarot[0].Aks);
+                Assert.Equal(250.5, ds.vwGrafikKarot[0].KirilmaYükü);
+                Assert.Single(ds.vwGrafikTestCekici);
+                Assert.Equal(1234, ds.vwGrafikTestCekici.FindByTNSayi(7).BuildingPermitNo);
+                Assert.Equal("B", ds.vwGrafikTestCekici[0].GridAxis);
+            }
+        }
     }
 }
