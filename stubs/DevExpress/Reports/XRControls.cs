@@ -113,20 +113,8 @@ namespace DevExpress.XtraReports.UI
         public string FormatString { get; set; }
     }
 
-    public partial class XRBindingCollection : IEnumerable<XRBinding>
+    public partial class XRBindingCollection : ItemList<XRBinding>
     {
-        private readonly List<XRBinding> items = new List<XRBinding>();
-
-        public int Count
-        {
-            get { return items.Count; }
-        }
-
-        public XRBinding this[int index]
-        {
-            get { return items[index]; }
-        }
-
         public void Add(XRBinding binding)
         {
             items.Add(binding);
@@ -141,16 +129,6 @@ namespace DevExpress.XtraReports.UI
         {
             items.Clear();
         }
-
-        public IEnumerator<XRBinding> GetEnumerator()
-        {
-            return items.GetEnumerator();
-        }
-
-        IEnumerator IEnumerable.GetEnumerator()
-        {
-            return items.GetEnumerator();
-        }
     }
 
     public partial class XRSummary
@@ -163,24 +141,13 @@ namespace DevExpress.XtraReports.UI
     }
 
     /// <summary>Child controls of a control or band, found by index or Name.</summary>
-    public partial class XRControlCollection : IEnumerable<XRControl>
+    public partial class XRControlCollection : ItemList<XRControl>
     {
         private readonly XRControl owner;
-        private readonly List<XRControl> items = new List<XRControl>();
 
         internal XRControlCollection(XRControl owner)
         {
             this.owner = owner;
-        }
-
-        public int Count
-        {
-            get { return items.Count; }
-        }
-
-        public XRControl this[int index]
-        {
-            get { return items[index]; }
         }
 
         /// <summary>The first child with that name, or null.</summary>
@@ -224,16 +191,6 @@ namespace DevExpress.XtraReports.UI
                 control.Parent = null;
             }
             items.Clear();
-        }
-
-        public IEnumerator<XRControl> GetEnumerator()
-        {
-            return items.GetEnumerator();
-        }
-
-        IEnumerator IEnumerable.GetEnumerator()
-        {
-            return items.GetEnumerator();
         }
     }
 
@@ -670,28 +627,11 @@ namespace DevExpress.XtraReports.UI
         public XRColumnSortOrder SortOrder { get; set; }
     }
 
-    public partial class GroupFieldCollection : IEnumerable<GroupField>
+    public partial class GroupFieldCollection : ItemList<GroupField>
     {
-        private readonly List<GroupField> items = new List<GroupField>();
-
-        public int Count
-        {
-            get { return items.Count; }
-        }
-
         public void AddRange(GroupField[] fields)
         {
             items.AddRange(fields);
-        }
-
-        public IEnumerator<GroupField> GetEnumerator()
-        {
-            return items.GetEnumerator();
-        }
-
-        IEnumerator IEnumerable.GetEnumerator()
-        {
-            return items.GetEnumerator();
         }
     }
 
@@ -714,15 +654,8 @@ namespace DevExpress.XtraReports.UI
         }
     }
 
-    public partial class FormattingRuleSheet
+    public partial class FormattingRuleSheet : ItemList<FormattingRule>
     {
-        private readonly List<FormattingRule> items = new List<FormattingRule>();
-
-        public int Count
-        {
-            get { return items.Count; }
-        }
-
         public void AddRange(FormattingRule[] rules)
         {
             items.AddRange(rules);

@@ -131,19 +131,13 @@ namespace DevExpress.XtraCharts
         }
     }
 
-    public partial class SeriesPointAnnotationCollection : IEnumerable<TextAnnotation>
+    public partial class SeriesPointAnnotationCollection : ItemList<TextAnnotation>
     {
         private readonly SeriesPoint point;
-        private readonly List<TextAnnotation> items = new List<TextAnnotation>();
 
         internal SeriesPointAnnotationCollection(SeriesPoint point)
         {
             this.point = point;
-        }
-
-        public int Count
-        {
-            get { return items.Count; }
         }
 
         public TextAnnotation AddTextAnnotation(string name, string text)
@@ -154,65 +148,21 @@ namespace DevExpress.XtraCharts
             items.Add(annotation);
             return annotation;
         }
+    }
 
-        public IEnumerator<TextAnnotation> GetEnumerator()
+    public partial class SeriesPointCollection : ItemList<SeriesPoint>
+    {
+        public void AddRange(SeriesPoint[] points)
         {
-            return items.GetEnumerator();
-        }
-
-        IEnumerator IEnumerable.GetEnumerator()
-        {
-            return items.GetEnumerator();
+            items.AddRange(points);
         }
     }
 
-    public partial class SeriesPointCollection : IEnumerable<SeriesPoint>
+    public partial class ValueDataMemberCollection : ItemList<string>
     {
-        private readonly List<SeriesPoint> points = new List<SeriesPoint>();
-
-        public int Count
+        public void AddRange(string[] members)
         {
-            get { return points.Count; }
-        }
-
-        public SeriesPoint this[int index]
-        {
-            get { return points[index]; }
-        }
-
-        public void AddRange(SeriesPoint[] items)
-        {
-            points.AddRange(items);
-        }
-
-        public IEnumerator<SeriesPoint> GetEnumerator()
-        {
-            return points.GetEnumerator();
-        }
-
-        IEnumerator IEnumerable.GetEnumerator()
-        {
-            return points.GetEnumerator();
-        }
-    }
-
-    public partial class ValueDataMemberCollection
-    {
-        private readonly List<string> members = new List<string>();
-
-        public int Count
-        {
-            get { return members.Count; }
-        }
-
-        public string this[int index]
-        {
-            get { return members[index]; }
-        }
-
-        public void AddRange(string[] items)
-        {
-            members.AddRange(items);
+            items.AddRange(members);
         }
     }
 
@@ -265,20 +215,8 @@ namespace DevExpress.XtraCharts
         public bool ShowInLegend { get; set; }
     }
 
-    public partial class SeriesCollection : IEnumerable<Series>
+    public partial class SeriesCollection : ItemList<Series>
     {
-        private readonly List<Series> items = new List<Series>();
-
-        public int Count
-        {
-            get { return items.Count; }
-        }
-
-        public Series this[int index]
-        {
-            get { return items[index]; }
-        }
-
         public int Add(Series series)
         {
             items.Add(series);
@@ -306,16 +244,6 @@ namespace DevExpress.XtraCharts
         {
             items.Clear();
             items.AddRange(series);
-        }
-
-        public IEnumerator<Series> GetEnumerator()
-        {
-            return items.GetEnumerator();
-        }
-
-        IEnumerator IEnumerable.GetEnumerator()
-        {
-            return items.GetEnumerator();
         }
     }
 
@@ -394,15 +322,8 @@ namespace DevExpress.XtraCharts
     }
 
     /// <summary>The chart's annotation repository: every annotation made through it.</summary>
-    public partial class AnnotationRepository : IEnumerable<TextAnnotation>
+    public partial class AnnotationRepository : ItemList<TextAnnotation>
     {
-        private readonly List<TextAnnotation> items = new List<TextAnnotation>();
-
-        public int Count
-        {
-            get { return items.Count; }
-        }
-
         public TextAnnotation AddTextAnnotation()
         {
             return AddTextAnnotation(null);
@@ -414,46 +335,14 @@ namespace DevExpress.XtraCharts
             items.Add(annotation);
             return annotation;
         }
-
-        public IEnumerator<TextAnnotation> GetEnumerator()
-        {
-            return items.GetEnumerator();
-        }
-
-        IEnumerator IEnumerable.GetEnumerator()
-        {
-            return items.GetEnumerator();
-        }
     }
 
-    public partial class AnnotationCollection : IEnumerable<TextAnnotation>
+    public partial class AnnotationCollection : ItemList<TextAnnotation>
     {
-        private readonly List<TextAnnotation> items = new List<TextAnnotation>();
-
-        public int Count
-        {
-            get { return items.Count; }
-        }
-
-        public TextAnnotation this[int index]
-        {
-            get { return items[index]; }
-        }
-
         public int Add(TextAnnotation annotation)
         {
             items.Add(annotation);
             return items.Count - 1;
-        }
-
-        public IEnumerator<TextAnnotation> GetEnumerator()
-        {
-            return items.GetEnumerator();
-        }
-
-        IEnumerator IEnumerable.GetEnumerator()
-        {
-            return items.GetEnumerator();
         }
     }
 
@@ -635,20 +524,8 @@ namespace DevExpress.XtraCharts
         public string Name { get; set; }
     }
 
-    public partial class SwiftPlotDiagramSecondaryAxisYCollection : IEnumerable<SwiftPlotDiagramSecondaryAxisY>
+    public partial class SwiftPlotDiagramSecondaryAxisYCollection : ItemList<SwiftPlotDiagramSecondaryAxisY>
     {
-        private readonly List<SwiftPlotDiagramSecondaryAxisY> items = new List<SwiftPlotDiagramSecondaryAxisY>();
-
-        public int Count
-        {
-            get { return items.Count; }
-        }
-
-        public SwiftPlotDiagramSecondaryAxisY this[int index]
-        {
-            get { return items[index]; }
-        }
-
         public int Add(SwiftPlotDiagramSecondaryAxisY axis)
         {
             items.Add(axis);
@@ -658,16 +535,6 @@ namespace DevExpress.XtraCharts
         public void Clear()
         {
             items.Clear();
-        }
-
-        public IEnumerator<SwiftPlotDiagramSecondaryAxisY> GetEnumerator()
-        {
-            return items.GetEnumerator();
-        }
-
-        IEnumerator IEnumerable.GetEnumerator()
-        {
-            return items.GetEnumerator();
         }
     }
 

@@ -3,6 +3,7 @@
 // No renderer, no PDF export, no printing.
 using System.Collections;
 using System.Collections.Generic;
+using DevExpress.Utils;
 
 namespace DevExpress.XtraPrinting
 {
@@ -93,38 +94,16 @@ namespace DevExpress.XtraPrinting
         }
     }
 
-    public partial class PageList : IEnumerable<Page>
+    public partial class PageList : ItemList<Page>
     {
-        private readonly List<Page> pages = new List<Page>();
-
-        public int Count
-        {
-            get { return pages.Count; }
-        }
-
-        public Page this[int index]
-        {
-            get { return pages[index]; }
-        }
-
         public void Clear()
         {
-            pages.Clear();
+            items.Clear();
         }
 
         internal void Add(Page page)
         {
-            pages.Add(page);
-        }
-
-        public IEnumerator<Page> GetEnumerator()
-        {
-            return pages.GetEnumerator();
-        }
-
-        IEnumerator IEnumerable.GetEnumerator()
-        {
-            return pages.GetEnumerator();
+            items.Add(page);
         }
     }
 

@@ -21,7 +21,6 @@ namespace DevExpress.XtraReports.UI
         private readonly Watermark watermark = new Watermark();
         private readonly PrintingSystem printingSystem = new PrintingSystem();
         private int currentRowIndex;
-        private DocumentBuilder builder;
 
         public XtraReport()
         {
@@ -112,15 +111,7 @@ namespace DevExpress.XtraReports.UI
             {
                 return;
             }
-            builder = new DocumentBuilder(this, ResolveView());
-            try
-            {
-                builder.Build();
-            }
-            finally
-            {
-                builder = null;
-            }
+            new DocumentBuilder(this, ResolveView()).Build();
         }
 
         internal DataView ResolveView()
