@@ -225,6 +225,12 @@ namespace DevExpress.XtraReports.UI
 
         public bool Visible { get; set; }
 
+        /// <summary>Puts back the text a control showed when it was printed, without raising TextChanged again.</summary>
+        internal void RestoreText(string value)
+        {
+            text = value;
+        }
+
         public XRControl Parent { get; internal set; }
 
         public XRControlCollection Controls

@@ -254,7 +254,7 @@ namespace DevExpress.XtraReports.UI
                         continue;
                     }
                     XRControl control = item.Control;
-                    control.Text = item.Text;
+                    control.RestoreText(item.Text);
                     control.Visible = item.Visible;
                     if (item.Visible)
                     {
