@@ -22,7 +22,7 @@ namespace Cyritia.Reports.Beton
             {
                 // For any other day than this one the Fck cells are always hidden and no counting
                 // is done.
-                if (!_gun.Equals(ResourceStrings.GetMessage(36222)))
+                if (!reportDay.Equals(ResourceStrings.GetMessage(36222)))
                 {
                     cellFck1Baslik.Visible = false;
                     cellFck1.Visible = false;
@@ -114,7 +114,7 @@ namespace Cyritia.Reports.Beton
                     if (e != null)
                     {
                         // Only the first row's batch size decides the text for the whole report.
-                        if (e.PartiBoyutu < 30)
+                        if (e.NumuneAdet < 30)
                         {
                             xrTableCell81.Text = ResourceStrings.GetMessage(36308);
                         }
@@ -195,19 +195,19 @@ namespace Cyritia.Reports.Beton
                 var onay = sender as XRChart;
                 if (onay != null)
                 {
-                    // SingleOrDefault throws if two entries share this chart's control name.
+                    // SingleOrDefault throws if two entries share this page and chart name.
                     q = _grafikList.SingleOrDefault(m =>
-                        m.PrintControl == onay.Name);
+                        m.PageIndex == e.PageIndex && m.ChartName == onay.Name);
                     if (q != null)
                     {
                         if (_dosyaProgram == 6)
                         {
-                            d = ChartTextConverter.ToText(q.CategoryAxisXAciklama);
+                            d = q.Name;
                             // If the marker is missing, IndexOf returns -1 and Substring(0) keeps
                             // the whole text.
                             num = d.IndexOf(ResourceStrings.GetMessage(43497), StringComparison.Ordinal);
-                            q.CategoryAxisXAciklama =
-                                ChartTextConverter.ToText(d.Substring(num + 1)) + ResourceStrings.GetMessage(43500);
+                            q.Name =
+                                d.Substring(num + 1) + ResourceStrings.GetMessage(43500);
                         }
 
                         // Returning here means the empty design-mode series is added only when no
@@ -313,7 +313,7 @@ namespace Cyritia.Reports.Beton
         {
             try
             {
-                this.QrKoduDuzenle(qrCode);
+                CreateQrCode(qrCode);
             }
             catch (Exception ex)
             {
@@ -339,8 +339,8 @@ namespace Cyritia.Reports.Beton
                     vwGrafikTableAdapter.Fill(dsGrafik.vwGrafik, _raporNo);
                     // The day value is concatenated into the filter expression, which FckAyarla
                     // later saves and restores.
-                    dsGrafik.vwGrafik.DefaultView.RowFilter = ResourceStrings.GetMessage(36400) + _gun;
-                    this.AddGrafikLineIfNotExist();
+                    dsGrafik.vwGrafik.DefaultView.RowFilter = ResourceStrings.GetMessage(36400) + reportDay;
+                    FckAyarla();
                     if (string.Equals(ReportSettings.Company.Code, ResourceStrings.GetMessage(36437)))
                     {
                         chartData = new ChartDataHolder();
@@ -384,7 +384,7 @@ namespace Cyritia.Reports.Beton
                 // always match the current fill.
                 _rptSubOrtalama = new RptSubOrtalama();
                 subOrtalama.ReportSource = _rptSubOrtalama;
-                _rptSubOrtalama.Gun = _gun;
+                _rptSubOrtalama.Gun = reportDay;
                 _rptSubOrtalama.RaporNo = _raporNo;
             }
             catch (Exception ex)
@@ -442,7 +442,7 @@ namespace Cyritia.Reports.Beton
         {
             try
             {
-                this.BarkoduDuzenle(barCode);
+                CreateBarCode(barCode);
             }
             catch (Exception ex)
             {

@@ -4,7 +4,6 @@ using System.Data;
 using System.Linq;
 using DevExpress.XtraPrinting.BarCode;
 using DevExpress.XtraReports.UI;
-using FormsHelper;
 using Helpers;
 using Cyritia.DataSets;
 using Cyritia.DataSets.DsGrafikTableAdapters;
@@ -176,7 +175,7 @@ namespace Cyritia.Reports.Beton
             // empty chart page, and no charts are built.
             if (ReportSettings.ZKKayitli)
             {
-                PrintHelper.RptHeader(this, true);
+                SetDetailVisible(true);
                 _raporDipNotTableAdapter.FillBy(dsGrafik.vwRaporDipNot, ReportSettings.Laboratuvar.DipNotId.Value);
                 _grafikList.Add(new ChartPageData());
                 return;
@@ -194,7 +193,7 @@ namespace Cyritia.Reports.Beton
             // reports go on with the footnotes loaded below.
             if (dsGrafik.vwRaporDipNot.Count == 0 && !ReportSettings.AkrediteMi)
             {
-                PrintHelper.TestRaporBilgisi(this, string.Format("Bu deneyin {0} no.lu raporu bulunmamaktadır", raporNo, ReportSettings.LoggedInName));
+                Hata = string.Format("Bu deneyin {0} no.lu raporu bulunmamaktadır", raporNo, ReportSettings.LoggedInName);
 
                 return;
             }
@@ -207,18 +206,18 @@ namespace Cyritia.Reports.Beton
             int rows = vwGrafikTableAdapter.FillBy(dsGrafik.vwGrafik, raporNo);
             if (dsGrafik.vwGrafik.Count == 0)
             {
-                PrintHelper.TestRaporBilgisi(this, "Bu rapora ait grafik bulunmamaktadır!");
+                Hata = "Bu rapora ait grafik bulunmamaktadır!";
                 return;
             }
 
-            dsGrafik.vwGrafik.DefaultView.RowFilter = string.Format("{0} ASC", gun);
+            dsGrafik.vwGrafik.DefaultView.RowFilter = string.Format("Gun = {0}", gun);
 
             // ToTable copies the view into a separate table, so the filters set below never touch
             // dsGrafik.vwGrafik.
             var dtGraph = dsGrafik.vwGrafik.DefaultView.ToTable();
 
             // Clears earlier messages so that only the results of the checks below are shown.
-            PrintHelper.RaporBilgisiTemizle(this);
+            Hata = "";
 
             // Any row matching this filter marks the parameters as invalid, and one such row is
             // enough to cancel every chart.
@@ -226,14 +225,14 @@ namespace Cyritia.Reports.Beton
             var dtHatali = dtGraph.DefaultView.ToTable();
             if (dtHatali.Rows.Count > 0)
             {
-                PrintHelper.TestRaporBilgisi(this, string.Format("Bu rapora ait grafik olusturacak prametreler hatalı!", ReportSettings.LoggedInName, ResourceStrings.GetMessage(58722)));
+                Hata = string.Format("Bu rapora ait grafik olusturacak prametreler hatalı!", ReportSettings.LoggedInName, ResourceStrings.GetMessage(58722));
                 dtGraph.DefaultView.RowFilter = "";
                 return;
             }
             dtGraph.DefaultView.RowFilter = "";
 
             // The header is added only after the rows have passed the check.
-            PrintHelper.RptHeader(this, true);
+            SetDetailVisible(true);
 
             var grafik = new ChartPageData();
             int gLoopCount = 1;
@@ -245,19 +244,19 @@ namespace Cyritia.Reports.Beton
                 var row = dtGraph.Rows[jk];
                 // Assigning this readonly field is allowed here because this is the constructor.
                 // It ends up holding the last row's value.
-                _dosyaProgram = Convert.ToInt32(row[dsGrafik.vwGrafik.dosyaProgramColumn.ColumnName]);
-                string yas = row[dsGrafik.vwGrafik.yasKolonuColumn.ColumnName].ToString();
+                _dosyaProgram = Convert.ToInt32(row[dsGrafik.vwGrafik.DosyaProgramColumn.ColumnName]);
+                string yas = row[dsGrafik.vwGrafik.DosyaColumn.ColumnName].ToString();
                 // A series is loaded only when the age changes, so rows of the same age must be
                 // next to each other to share one load.
-                if (string.IsNullOrEmpty(grafik.Yas) || string.Compare(grafik.Yas, yas) != 0)
+                if (string.IsNullOrEmpty(grafik.Name) || string.Compare(grafik.Name, yas) != 0)
                 {
-                    grafik.Yas = yas;
+                    grafik.Name = yas;
 
                     deneyList = _chartHelper.LoadSeries(_dosyaProgram, yas, out report);
-                    PrintHelper.TestRaporBilgisi(this, report);
-                    // Clearing the list means a report that runs out of space, or an age with no
+                    Hata = report;
+                    // Clearing the list means a data file that fails to load, or one with no
                     // points, renders no charts instead of some of them.
-                    if (!PrintHelper.GrafikSigarMi(PrintHelper.ToplamRaporYuksekligi(this)) || deneyList.Count == 0)
+                    if (!string.IsNullOrWhiteSpace(Hata) || deneyList.Count == 0)
                     {
                         _grafikList.Clear();
 
@@ -265,9 +264,9 @@ namespace Cyritia.Reports.Beton
                     }
                 }
 
-                // The label name goes from xrLabel1 to xrLabel4 and follows the chart's slot on
-                // the page.
-                grafik.xrLbl = string.Format("xrLabel{0}", gLoopCount);
+                // The chart name goes from chart1 to chart4 and follows the chart's slot on the
+                // page.
+                grafik.ChartName = string.Format("chart{0}", gLoopCount);
                 int gIndex;
                 // Programs 6 and 12 number samples by row and stamp every point with that number.
                 // Program 26 uses the row number alone. The others use the stored sample number.
@@ -282,29 +281,29 @@ namespace Cyritia.Reports.Beton
                         gIndex = jk + 1;
                         break;
                     default:
-                        gIndex = Convert.ToInt32(row[dsGrafik.vwGrafik.numuneSiraNOColumn.ColumnName]);
+                        gIndex = Convert.ToInt32(row[dsGrafik.vwGrafik.DosyaSiraColumn.ColumnName]);
                         break;
                 }
 
-                grafik.NumuneIndexleri.Add(jk + 1, gIndex);
+                grafik.IndexMap.Add(jk + 1, gIndex);
                 // The selection is cumulative: with gIndex 3 it takes the points indexed 1 to 3.
                 // Re-stamping raises their Index to gIndex, so they are picked again for later
                 // rows with a larger index.
                 var grafikDeneyleri = deneyList.Where(d => d.Index <= gIndex).ToList();
                 foreach (var deney in grafikDeneyleri)
                 {
-                    deney.SiraNo = jk + 1;
+                    deney.Id = jk + 1;
                     deney.Index = gIndex;
                 }
-                grafik.DeneyHaftalar.AddRange(grafikDeneyleri);
-                grafik.ChartWidth = chartWidth;
+                grafik.Points.AddRange(grafikDeneyleri);
+                grafik.PageIndex = chartWidth;
 
                 // Every third row closes a chart, so each chart holds three samples.
                 if ((jk + 1) % 3 == 0)
                 {
                     _grafikList.Add(grafik);
                     // The next chart keeps the same age, so the series is not loaded again.
-                    grafik = new ChartPageData(grafik.Yas);
+                    grafik = new ChartPageData(grafik.Name);
 
                     gLoopCount++;
                     // Read as (gLoopCount == 3 && jk < 7) || gLoopCount > 4. At jk 5 the count

@@ -2,18 +2,14 @@ using System;
 using System.Data;
 using System.Drawing.Printing;
 using System.Globalization;
+using System.IO;
 using System.Linq;
-using Bll.Beton;
-using Bll.Kalite;
-using CommonUtil.Helpers;
-using CommonUtil.Helpers.Grafik;
-using DatabaseUtil;
 using DevExpress.XtraCharts;
 using DevExpress.XtraReports.UI;
 using Helpers;
 using Cyritia.DataSets;
 using Cyritia.DataSets.DsGrafikTableAdapters;
-using Cyritia.Reports.Adapters;
+using Resources;
 
 namespace Cyritia.Reports.Beton
 {
@@ -127,7 +123,7 @@ namespace Cyritia.Reports.Beton
                     {
                         // Only the first row's TSinir is checked. Below 30 adds the maturity
                         // footnote; otherwise the cell stays blank from the clear above.
-                        if (rGrafik.TSinir < 30)
+                        if (rGrafik.NumuneAdet < 30)
                         {
                             xrTableCell81.Text = "303-1-12 : Numune Kırılış Olgunluk Araçları";
                         }
@@ -236,7 +232,7 @@ namespace Cyritia.Reports.Beton
         {
             try
             {
-                _rptSubOrtalama.Reset();
+                _rptSubOrtalama.ResetIndexes();
             }
             catch (Exception ex)
             {
@@ -249,7 +245,7 @@ namespace Cyritia.Reports.Beton
         {
             try
             {
-                BetonHelper.BarkodGoster(this, qrCode);
+                CreateQrCode(qrCode);
             }
             catch (Exception ex)
             {
@@ -316,19 +312,18 @@ namespace Cyritia.Reports.Beton
                         }
                     }
 
-                    // Average strength divided by the class ratio, rounded to an integer, for
-                    // example 37.5 / 1.25 = 30. Math.Round defaults to banker's rounding, so 30.5
-                    // gives 30.
-                    c28 = ConvertHelper.ToInt(Math.Round(OrtalamaDayanim / ConvertHelper.ToDouble(ReportSettings.Parametre.DayanimSinifOran)));
-                    subCharts.ReportSource = _grafikList.Starter(_dosyaProgram, c28, _chartHelper);
+                    // One chart per GrafikGossAdet rows of this age, rounded up, as the chart pages
+                    // were built; for example 10 rows at 4 give 3 charts.
+                    c28 = ConvertHelper.ToInt32(Math.Ceiling(RowCount / ConvertHelper.ToDecimal(ReportSettings.GrafikGossAdet)));
+                    subCharts.ReportSource = new Karot.RptSubCharts(_grafikList, _dosyaProgram, c28, _chartHelper);
                 }
                 else
                 {
-                    var gun28 = vwGrafikTableAdapter.Fill(dsGrafik.vwGrafik, Bll.Cimento.Cimento.TSCimento28);
+                    var gun28 = vwGrafikTableAdapter.Fill(dsGrafik.vwGrafik, ResourceStrings.GetMessage(36915));
                     var ds28 = _raporDipNotTableAdapter.Fill(dsGrafik.vwRaporDipNot, ReportSettings.Parametre.BetonGrafikFckId.Value);
                     // In explanation mode the charts start with a fixed 1 rather than a computed
                     // c28.
-                    subCharts.ReportSource = _grafikList.Starter(_dosyaProgram, 1, _chartHelper);
+                    subCharts.ReportSource = new Karot.RptSubCharts(_grafikList, _dosyaProgram, 1, _chartHelper);
                 }
 
                 // Ortalama
@@ -336,8 +331,8 @@ namespace Cyritia.Reports.Beton
                 // A new averages sub-report is built on each data request and given the current
                 // age and report number.
                 subOrtalama.ReportSource = _rptSubOrtalama;
-                _rptSubOrtalama.GunDegeri = _gun;
-                _rptSubOrtalama.RaporNumarasi = _raporNo;
+                _rptSubOrtalama.Gun = _gun;
+                _rptSubOrtalama.RaporNo = _raporNo;
             }
             catch (Exception ex)
             {
@@ -352,8 +347,8 @@ namespace Cyritia.Reports.Beton
 
             try
             {
-                url = string.Format(@"{0}\Logo.png", System.Windows.Forms.Application.StartupPath);
-                if (url.IsNotEmpty())
+                url = Path.Combine(System.Windows.Forms.Application.StartupPath, "Logo.png");
+                if (File.Exists(url))
                 {
                     pbxLogo.ImageUrl = url;
                     return;
@@ -393,7 +388,7 @@ namespace Cyritia.Reports.Beton
         {
             try
             {
-                BetonHelper.BarkodGoster(this, barCode);
+                CreateBarCode(barCode);
             }
             catch (Exception ex)
             {

@@ -2,19 +2,12 @@ using System;
 using System.Collections.Generic;
 using System.Data;
 using System.Linq;
-using BllHelper.Eklentiler;
 using CommonUtilities;
 using DevExpress.XtraPrinting.BarCode;
 using DevExpress.XtraReports.UI;
-using FormsHelper.Extensions;
-using FormsHelper.Fonksiyonlar;
-using FormsHelper.Kutuphane;
-using FormsHelper.RaporVeAbstract.Rapor;
 using Helpers;
 using Cyritia.DataSets;
 using Cyritia.Tanimlamalar.Grafik;
-using LogHelper;
-using LogHelper.BaseClass;
 using Resources;
 
 namespace Cyritia.Reports.Beton
@@ -197,8 +190,8 @@ namespace Cyritia.Reports.Beton
                 // case the footnotes are refilled from FillGrafikNoZero.
                 if (dsGrafik.vwRaporDipNot.Rows.Count == 0 && !ReportSettings.EskiGrafikGossel)
                 {
-                    LabelGrubu.ShowException(this, "Veri çekerken bir hata oluştu." + "\r\n" +
-                        "Rapor No: " + raporNo + Environment.NewLine);
+                    Hata = "Veri çekerken bir hata oluştu." + "\r\n" +
+                        "Rapor No: " + raporNo + Environment.NewLine;
                     return;
                 }
 
@@ -211,13 +204,13 @@ namespace Cyritia.Reports.Beton
                 // stops with a message.
                 if (dsGrafik.vwGrafik.Count == 0)
                 {
-                    LabelGrubu.ShowException(this, CengText.Rpt_Beton_AlChartPrnt_GrafVeriYok);
+                    Hata = CengText.Rpt_Beton_AlChartPrnt_GrafVeriYok;
                     return;
                 }
 
                 dsGrafik.vwGrafik.DefaultView.RowFilter = CengText.GrafkBesleme + gun;
                 DataTable table = dsGrafik.vwGrafik.DefaultView.ToTable();
-                LabelGrubu.ClearException(this);
+                Hata = "";
 
                 // Rows that match this filter lack a control record. Any such row stops the
                 // report.
@@ -226,8 +219,8 @@ namespace Cyritia.Reports.Beton
 
                 if (table1.Rows.Count > 0)
                 {
-                    LabelGrubu.ShowException(this, "Lütfen prfKontrol tablosuna bu grafikle ilgili bir kayıt girin." +
-                        Environment.NewLine + "Grafik No:");
+                    Hata = "Lütfen prfKontrol tablosuna bu grafikle ilgili bir kayıt girin." +
+                        Environment.NewLine + "Grafik No:";
                     return;
                 }
 
@@ -246,21 +239,21 @@ namespace Cyritia.Reports.Beton
                     var dataRow = table.Rows[dataIndex];
                     // This readonly field is reassigned on every row and keeps the Program value
                     // of the last row processed.
-                    _dosyaProgram = (int)dataRow["Program"];
+                    _dosyaProgram = Convert.ToInt32(dataRow["Program"]);
                     string muaId = dataRow["MuayeneSiraNo"].ToString();
 
                     // The series is loaded only when MuayeneSiraNo changes from the previous row.
                     // Consecutive rows with the same number share one pgList. If rows with one
                     // number are not adjacent, the series is loaded again.
-                    if (string.IsNullOrEmpty(grafikData.MuayeSiraNo) || grafikData.MuayeSiraNo != muaId)
+                    if (string.IsNullOrEmpty(grafikData.Name) || grafikData.Name != muaId)
                     {
-                        grafikData.MuayeSiraNo = muaId;
+                        grafikData.Name = muaId;
                         pgList = _chartHelper.LoadSeries(_dosyaProgram, muaId, out string message);
-                        LabelGrubu.ShowException(this, message);
+                        Hata = message;
 
                         // Any load failure or an empty series ends the constructor with no chart
                         // pages, so no partial set is printed.
-                        if (!LblMuayGosErrMsg.Visible || pgList.Count == 0)
+                        if (!string.IsNullOrWhiteSpace(Hata) || pgList.Count == 0)
                         {
                             _grafikList.Clear();
                             return;
@@ -268,7 +261,7 @@ namespace Cyritia.Reports.Beton
                     }
 
                     // The page label is 1-based and only advances when a page closes.
-                    grafikData.GrafikKacinci = ResourceStrings.GetMessage(43480) + grafikKacinci;
+                    grafikData.ChartName = ResourceStrings.GetMessage(43480) + grafikKacinci;
 
                     // Beton and Agrfk number rows by position and run the specimen test on every
                     // point. Celik numbers by position only. Other programs take the number from
@@ -284,12 +277,12 @@ namespace Cyritia.Reports.Beton
                             state.index = dataIndex + 1;
                             break;
                         default:
-                            state.index = (int)dataRow["SiraNo"];
+                            state.index = Convert.ToInt32(dataRow["SiraNo"]);
                             break;
                     }
 
                     // Maps the 1-based row position to the number the chart shows for that row.
-                    grafikData.ChartDataList.Add(dataIndex + 1, state.index);
+                    grafikData.IndexMap.Add(dataIndex + 1, state.index);
 
                     var pointGruplist = pgList.Where(state.MatchesSpecimenTest).ToList();
 
@@ -297,13 +290,13 @@ namespace Cyritia.Reports.Beton
                     {
                         // Tags each matching point with its row position and chart number, so the
                         // chart can link points to table rows.
-                        pointGroup.ValueDataTableSatirNo = dataIndex + 1;
-                        pointGroup.ProgramGrafikNotu = state.index;
+                        pointGroup.Id = dataIndex + 1;
+                        pointGroup.Index = state.index;
                     }
 
-                    grafikData.PointDataList.AddRange(pointGruplist);
-                    // Resets OkunanVeri for each row, including rows added to an existing page.
-                    grafikData.OkunanVeri = 0;
+                    grafikData.Points.AddRange(pointGruplist);
+                    // Resets PageIndex for each row, including rows added to an existing page.
+                    grafikData.PageIndex = 0;
 
                     // Closes a chart page after every GrafikGossAdet rows. For example, with
                     // GrafikGossAdet 4 and 10 rows, pages close after rows 4 and 8, and the last
@@ -313,7 +306,7 @@ namespace Cyritia.Reports.Beton
                         _grafikList.Add(grafikData);
                         // The new page keeps the current MuayeneSiraNo, so the next row with the
                         // same number reuses pgList and does not reload the series.
-                        grafikData = new ChartPageData(grafikData.MuayeSiraNo);
+                        grafikData = new ChartPageData(grafikData.Name);
                         grafikKacinci++;
                     }
 
