@@ -27,7 +27,7 @@ namespace Cyritia.Reports.Celik
             {
                 try
                 {
-                    return SharedHolder084.Get(point) == ConvertHelper.ToValue((object)ThemeBook.Get(row));
+                    return SharedHolder084.Get(point) == ConvertHelper.ToValue((object)row.AnmaCap);
                 }
                 catch (Exception ex)
                 {
@@ -53,7 +53,7 @@ namespace Cyritia.Reports.Celik
             {
                 try
                 {
-                    return SlotHolder002.AreEqual(DefaultHolder080.Get(chart), exChartName);
+                    return SlotHolder002.AreEqual(chart.Name, exChartName);
                 }
                 catch (Exception ex)
                 {
@@ -78,7 +78,7 @@ namespace Cyritia.Reports.Celik
             {
                 try
                 {
-                    return SlotHolder002.AreEqual(FilterMarker.Get(page), DefaultHolder080.Get(chart));
+                    return SlotHolder002.AreEqual(page.ChartName, chart.Name);
                 }
                 catch (Exception ex)
                 {

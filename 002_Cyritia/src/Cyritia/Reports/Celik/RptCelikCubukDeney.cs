@@ -8,19 +8,146 @@ using System.Drawing.Printing;
 using System.Globalization;
 using System.IO;
 using System.Linq;
+using DevExpress.XtraCharts;
+using DevExpress.XtraPrinting.BarCode;
 using DevExpress.XtraReports.UI;
 using Helpers;
-using Cyritia.Arsiv;
-using Cyritia.Common;
-using Cyritia.Reports.Raporlar;
 using Cyritia.Reports.Subs;
 using Cyritia.DataSets.DsGrafikTableAdapters;
-using LogHelper;
 
 namespace Cyritia.Reports.Celik
 {
     public partial class RptCelikCubukDeney : BaseReport
     {
+        /// <summary>
+        /// Ana Rapor
+        /// </summary>
+        public RptCelikCubukDeney(string raporNo)
+        {
+            _raporNo = raporNo;
+            InitializeComponent();
+
+            var dipNotTA = new vwRaporDipNotTableAdapter();
+            if (!ReportSettings.IsDesignMode)
+            {
+                qrCode.Symbology = new QRCodeGenerator();
+                ((QRCodeGenerator)qrCode.Symbology).CompactionMode = QRCodeCompactionMode.Byte;
+                ((QRCodeGenerator)qrCode.Symbology).ErrorCorrectionLevel = QRCodeErrorCorrectionLevel.Q;
+                ((QRCodeGenerator)qrCode.Symbology).Version = QRCodeVersion.AutoVersion;
+
+                dipNotTA.Fill(dsGrafik.vwRaporDipNot, raporNo, 2);
+                // With no footnote, the report stops unless the QR footnote setting is on.
+                if (dsGrafik.vwRaporDipNot.Count == 0 && !ReportSettings.QrDipNotGoster)
+                {
+                    Hata = ResourceStrings.GetMessage(59631) + raporNo + Environment.NewLine;
+                    return;
+                }
+
+                DipNotVar = true;
+
+                vwGrafikCelikTableAdapter.Fill(dsGrafik.vwGrafikCelik, raporNo);
+                if (dsGrafik.vwGrafikCelik.Count == 0)
+                {
+                    Hata = ResourceStrings.GetMessage(59787);
+                    return;
+                }
+
+                // The filter selects invalid rows. Any match stops the report before charts are
+                // built.
+                dsGrafik.vwGrafikCelik.DefaultView.RowFilter = ResourceStrings.GetMessage(43265);
+                if (dsGrafik.vwGrafikCelik.DefaultView.ToTable().Rows.Count > 0)
+                {
+                    Hata = ResourceStrings.GetMessage(43308) + Environment.NewLine + ResourceStrings.GetMessage(59894);
+                    return;
+                }
+                dsGrafik.vwGrafikCelik.DefaultView.RowFilter = "";
+
+                // One chart page per three rows, named "chart" + n like the charts of GroupFooter2.
+                var grafikObj = new ChartPageData();
+                var sayac = 1;
+                var gruplu = new List<DataPoint>();
+
+                for (var satirIndex = 0; satirIndex < dsGrafik.vwGrafikCelik.Count; satirIndex++)
+                {
+                    var row = dsGrafik.vwGrafikCelik[satirIndex];
+                    var rowGrupID = row.DosyaProgram.ToInt();
+
+                    if (rowGrupID != 15)
+                    {
+                        gruplu = ChartBuilder.BuildPoints(rowGrupID, row.Dosya, satirIndex, row.Kopuz,
+                            row.AnmaCap, row.Akma, row.Cekme, row.UzamaMiktari, out var dump);
+
+                        // A message from the loader, or no points, stops the charts.
+                        Hata = dump;
+                        if (!string.IsNullOrEmpty(Hata) || gruplu.Count == 0)
+                        {
+                            _grafikList.Clear();
+                            return;
+                        }
+                        grafikObj.Name = row.Dosya;
+                        foreach (DataPoint nokta in gruplu)
+                        {
+                            nokta.Id = satirIndex + 1;
+                            nokta.Index = satirIndex + 1;
+                        }
+                        grafikObj.Points.AddRange(gruplu);
+                        grafikObj.ChartName = "chart" + sayac;
+                        grafikObj.IndexMap.Add(satirIndex + 1, satirIndex + 1);
+                    }
+                    else
+                    {
+                        var kes = row.Dosya;
+                        if (string.IsNullOrEmpty(grafikObj.Name) || string.Equals(grafikObj.Name, kes))
+                        {
+                            grafikObj.Name = kes;
+
+                            gruplu = ChartBuilder.BuildPoints(rowGrupID, row.Dosya, satirIndex, row.Kopuz,
+                                row.AnmaCap, row.Akma, row.Cekme, row.UzamaMiktari, out var dump);
+
+                            Hata = dump;
+                            if (!string.IsNullOrEmpty(Hata) || gruplu.Count == 0)
+                            {
+                                _grafikList.Clear();
+                                return;
+                            }
+                        }
+
+                        // Only the points of this row are kept.
+                        var rowFilter = new RowFilter();
+                        rowFilter.row = row;
+                        var filtreli = gruplu.Where(rowFilter.Matches).ToList();
+                        foreach (DataPoint nokta in filtreli)
+                        {
+                            nokta.Id = satirIndex + 1;
+                            nokta.Index = row.DosyaSira.ToInt();
+                        }
+                        grafikObj.ChartName = "chart" + sayac;
+                        grafikObj.Points.AddRange(filtreli);
+                        grafikObj.IndexMap.Add(satirIndex + 1, row.DosyaSira.ToInt());
+                    }
+
+                    grafikObj.Cap = row.AnmaCap;
+
+                    if ((satirIndex + 1) % 3 == 0)
+                    {
+                        _grafikList.Add(grafikObj);
+                        grafikObj = new ChartPageData(grafikObj.Name);
+                        sayac++;
+                    }
+
+                    if (satirIndex == dsGrafik.vwGrafikCelik.Count - 1 &&
+                        !_grafikList.Contains(grafikObj))
+                    {
+                        _grafikList.Add(grafikObj);
+                    }
+                }
+                return;
+            }
+            //Boş Dip Not
+            DipNotVar = true;
+            dipNotTA.Fill(dsGrafik.vwRaporDipNot, ReportSettings.Ayarlar.RaporListesiTanimlamaSekli.GetValueOrDefault());
+        }
+
         #region Chart
         private void AddChart(int chartCount, int sonSatirGrafiklerinIlkGrafigi, int rowCount)
         {
@@ -35,7 +162,7 @@ namespace Cyritia.Reports.Celik
                 {
                     // The diagram and size come from the previous chart. The name must follow the
                     // "chart" + index pattern that the lookup above and _grafikList rely on.
-                    xRChart = ReportHelper.CloneXtraReportChart();
+                    xRChart = new XRChart();
                     chart = chart1;
                     if (chartIndex > 2)
                     {
@@ -160,12 +287,10 @@ namespace Cyritia.Reports.Celik
                 label = sender as XRLabel;
                 if (label != null)
                 {
-                    var isSingleLine = label.Text;
-                    const string title = "GRAFİK";
-                    var sira = e.PageIndex;
-                    // The title word is replaced with the page index, written with invariant
-                    // digits.
-                    label.Text = isSingleLine.Replace(title, sira.ToString(CultureInfo.InvariantCulture));
+                    // The placeholder becomes the total page count, which is known only when the
+                    // page prints.
+                    label.Text = label.Text.Replace(ResourceStrings.GetMessage(36375),
+                        e.PageCount.ToString(CultureInfo.CurrentCulture));
                 }
             }
             catch (Exception exception)
@@ -200,7 +325,7 @@ namespace Cyritia.Reports.Celik
         {
             try
             {
-                ReportHelper.QRCodeWrite(this, qrCode);
+                CreateQrCode(qrCode);
             }
             catch (Exception ex)
             {
@@ -231,7 +356,7 @@ namespace Cyritia.Reports.Celik
                         // shows something there.
                         if (ReportSettings.IsDesignMode)
                         {
-                            ReportHelper.SetChartAppereance(chart.Series, "", DevExpress.XtraCharts.ViewType.SwiftPlot);
+                            chart.Series.Add("", ViewType.SwiftPlot);
                         }
                         #endregion
                     }
@@ -255,11 +380,11 @@ namespace Cyritia.Reports.Celik
             {
                 vwGrafikCelikTableAdapter.Fill(dsGrafik.vwGrafikCelik, _raporNo);
 
-                _subReport = RaporHelper.GetSubCelikNumuneBilgisi(_raporNo);
+                _subReport = new RptSubCelikNumuneBilgisi();
                 // The sample subreport is swapped in before it is refilled for the same report
                 // number.
-                ReportHelper.Replace(subDetayBilgi, _subReport);
-                ReportHelper.ReportReFill(_subReport, _raporNo);
+                subDetayBilgi.ReportSource = _subReport;
+                _subReport.ShowForReport(_raporNo);
 
                 #region Chartları Footerdan Çıkarttık
                 // Every footer control except chart1 is removed, so clones from an earlier run are
@@ -407,7 +532,7 @@ namespace Cyritia.Reports.Celik
             string path = null;
             try
             {
-                path = ResourceStrings.GetMessage(36922) + Utility.Laboratuar;
+                path = ResourceStrings.GetMessage(36922) + ReportSettings.LogoFileName;
                 // The picture is hidden when the lab's logo file does not exist, instead of
                 // pointing at a missing path.
                 if (File.Exists(path))
@@ -446,11 +571,26 @@ namespace Cyritia.Reports.Celik
             }
         }
 
+        public override void ResetIndexes()
+        {
+            try
+            {
+                // A second run starts again at the first row, with dotted separators.
+                _currentRowIndex = 0;
+                xrLine2.LineStyle = DashStyle.Dot;
+            }
+            catch (Exception ex)
+            {
+                ErrorReporter.LogError(ex, this);
+                throw;
+            }
+        }
+
         private void barCode_BeforePrint(object sender, PrintEventArgs e)
         {
             try
             {
-                ReportHelper.BarcodeWrite(this, barCode);
+                CreateBarCode(barCode);
             }
             catch (Exception exception)
             {

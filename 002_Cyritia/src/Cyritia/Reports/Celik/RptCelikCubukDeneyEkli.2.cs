@@ -45,9 +45,9 @@ namespace Cyritia.Reports.Celik
 			var label = sender as XRLabel;
 			if (label != null)
 			{
-				// Only the first row of the first table with a non-empty value is used; if none
+				// Only the first row of the steel table with a non-empty value is used; if none
 				// exists, the label keeps its designed text.
-				var data = dsGrafik.Tables[0].Rows.Cast<DataRow>().FirstOrDefault(t =>
+				var data = dsGrafik.vwGrafikCelik.Rows.Cast<DataRow>().FirstOrDefault(t =>
 					!string.IsNullOrEmpty(Convert.ToString(t[ResourceStrings.GetMessage(4722)])));
 
 				if (data != null)
@@ -62,7 +62,7 @@ namespace Cyritia.Reports.Celik
 		/// </summary>
 		private void pbxLogo_PrintOnPage(object sender, PrintOnPageEventArgs e)
 		{
-			var filePath = Path.Combine(ResourceStrings.GetMessage(36922), Helper.getLogoFilename());
+			var filePath = Path.Combine(ResourceStrings.GetMessage(36922), ReportSettings.LogoFileName);
 
 			if (File.Exists(filePath))
 			{
@@ -105,7 +105,7 @@ namespace Cyritia.Reports.Celik
 		/// </summary>
 		private void barCode_BeforePrint(object sender, PrintEventArgs e)
 		{
-			CubukDeneyBarCode(barCode);
+			CreateBarCode(barCode);
 		}
 	}
 }

@@ -9,14 +9,9 @@ using DevExpress.XtraCharts;
 using DevExpress.XtraPrinting.BarCode;
 using DevExpress.XtraReports.UI;
 using Helpers;
-using Cyritia.Common;
-using Cyritia.Common.Extensions;
-using Cyritia.Common.Fonksiyonlar;
-using Cyritia.Common.Sabitler;
-using Cyritia.Common.Uyari;
 using Cyritia.DataSets;
 using Cyritia.DataSets.DsGrafikTableAdapters;
-using Cyritia.ServisIslemleri;
+using Cyritia.Reports.Subs;
 
 namespace Cyritia.Reports.Celik
 {
@@ -54,19 +49,19 @@ namespace Cyritia.Reports.Celik
 
                 var rowCount = dipNotTA.Fill(dsGrafik.vwRaporDipNot, raporNo, 2);
                 // With no footnote, the report stops unless the QR footnote setting is on.
-                // DipNotHazir then stays unset.
+                // DipNotVar then stays unset.
                 if (dsGrafik.vwRaporDipNot.Count == 0 && !ReportSettings.QrDipNotGoster)
                 {
-                    Uyarici.UyariBilgi(this, ResourceStrings.GetMessage(59631) + raporNo + Environment.NewLine);
+                    Hata = ResourceStrings.GetMessage(59631) + raporNo + Environment.NewLine;
                     return;
                 }
 
-                DipNotHazir = true;
+                DipNotVar = true;
 
                 vwGrafikCelikTableAdapter.FillByGroupFooter(dsGrafik.vwGrafikCelik, raporNo);
                 if (dsGrafik.vwGrafikCelik.Count == 0)
                 {
-                    Uyarici.UyariBilgi(this, ResourceStrings.GetMessage(59787));
+                    Hata = ResourceStrings.GetMessage(59787);
                     return;
                 }
 
@@ -76,8 +71,7 @@ namespace Cyritia.Reports.Celik
                 var hataliSatirlar = dsGrafik.vwGrafikCelik.DefaultView.ToTable();
                 if (hataliSatirlar.Rows.Count > 0)
                 {
-                    Uyarici.UyariBilgi(this,
-                        ResourceStrings.GetMessage(43308) + Environment.NewLine + ResourceStrings.GetMessage(59894));
+                    Hata = ResourceStrings.GetMessage(43308) + Environment.NewLine + ResourceStrings.GetMessage(59894);
                     return;
                 }
                 // Clears the filter again so the chart loop sees every row.
@@ -98,48 +92,47 @@ namespace Cyritia.Reports.Celik
                 for (var satirIndex = 0; satirIndex < dsGrafik.vwGrafikCelik.Count; satirIndex++)
                 {
                     var row = dsGrafik.vwGrafikCelik[satirIndex];
-                    var rowGrupID = row.GrupKodu.ToInt();
+                    var rowGrupID = row.DosyaProgram.ToInt();
 
                     if (rowGrupID != 15)
                     {
-                        gruplu = ChartBuilder.BuildPoints(rowGrupID, row.KodeSira, satirIndex, row.Modeler,
-                            row.ParcaBoyutu.ToDouble(), row.KesmeHizi,
-                            row.KesmeSekli, row.TestMetodu, out var dump);
+                        gruplu = ChartBuilder.BuildPoints(rowGrupID, row.Dosya, satirIndex, row.Kopuz,
+                            row.AnmaCap, row.Akma,
+                            row.Cekme, row.UzamaMiktari, out var dump);
 
-                        Uyarici.UyariBilgi(this, dump);
-                        // The warning text is shown first, and the user's answer decides whether
-                        // to go on. Stopping, or getting no points, empties the list so GrafikVar
-                        // turns false.
-                        if (!DevamEdilsin.Kontrol(UyariSonucu) || gruplu.Count == 0)
+                        Hata = dump;
+                        // A message from the loader, or getting no points, empties the list so
+                        // GrafikVar turns false.
+                        if (!string.IsNullOrEmpty(Hata) || gruplu.Count == 0)
                         {
                             _grafikList.Clear();
                             return;
                         }
-                        grafikObj.CizimModeli = row.KodeSira;
+                        grafikObj.Name = row.Dosya;
                         foreach (DataPoint nokta in gruplu)
                         {
-                            nokta.GrupId = satirIndex + 1;
-                            nokta.Sira = satirIndex + 1;
+                            nokta.Id = satirIndex + 1;
+                            nokta.Index = satirIndex + 1;
                         }
-                        grafikObj.Liste.AddRange(gruplu);
-                        grafikObj.Baslik = ResourceStrings.GetMessage(43480) + sayac;
-                        grafikObj.Cizici.Ciz(satirIndex + 1, satirIndex + 1);
+                        grafikObj.Points.AddRange(gruplu);
+                        grafikObj.ChartName = ResourceStrings.GetMessage(43480) + sayac;
+                        grafikObj.IndexMap.Add(satirIndex + 1, satirIndex + 1);
                     }
                     else
                     {
                         // Group-15 rows build points only when no model is set yet or the model
                         // matches. Otherwise they reuse the points built for an earlier row.
-                        var kes = row.KodeSira;
-                        if (string.IsNullOrEmpty(grafikObj.CizimModeli) || string.Equals(grafikObj.CizimModeli, kes))
+                        var kes = row.Dosya;
+                        if (string.IsNullOrEmpty(grafikObj.Name) || string.Equals(grafikObj.Name, kes))
                         {
-                            grafikObj.CizimModeli = kes;
+                            grafikObj.Name = kes;
 
-                            gruplu = ChartBuilder.BuildPoints(rowGrupID, row.KodeSira, satirIndex, row.Modeler,
-                                row.ParcaBoyutu.ToDouble(),
-                                row.KesmeHizi, row.KesmeSekli, row.TestMetodu, out var dump);
+                            gruplu = ChartBuilder.BuildPoints(rowGrupID, row.Dosya, satirIndex, row.Kopuz,
+                                row.AnmaCap,
+                                row.Akma, row.Cekme, row.UzamaMiktari, out var dump);
 
-                            Uyarici.UyariBilgi(this, dump);
-                            if (!DevamEdilsin.Kontrol(UyariSonucu) || gruplu.Count == 0)
+                            Hata = dump;
+                            if (!string.IsNullOrEmpty(Hata) || gruplu.Count == 0)
                             {
                                 _grafikList.Clear();
                                 return;
@@ -148,18 +141,18 @@ namespace Cyritia.Reports.Celik
 
                         // Only points with this row's part size are kept. Their order comes from
                         // SiraNo, not from the row position as in the other branch.
-                        var filtreli = gruplu.Where(x => x.PartBoyutu == row.ParcaBoyutu).ToList();
+                        var filtreli = gruplu.Where(x => x.Id == row.AnmaCap).ToList();
                         foreach (DataPoint nokta in filtreli)
                         {
-                            nokta.GrupId = satirIndex + 1;
-                            nokta.Sira = row.SiraNo.ToInt();
+                            nokta.Id = satirIndex + 1;
+                            nokta.Index = row.DosyaSira.ToInt();
                         }
-                        grafikObj.Baslik = ResourceStrings.GetMessage(43480) + sayac;
-                        grafikObj.Liste.AddRange(filtreli);
-                        grafikObj.Cizici.Ciz(satirIndex + 1, row.SiraNo.ToInt());
+                        grafikObj.ChartName = ResourceStrings.GetMessage(43480) + sayac;
+                        grafikObj.Points.AddRange(filtreli);
+                        grafikObj.IndexMap.Add(satirIndex + 1, row.DosyaSira.ToInt());
                     }
 
-                    grafikObj.Aciklama = row.Aciklama;
+                    grafikObj.Cap = row.AnmaCap;
 
                     // Closes a chart page every ChartBasinaDusenSatirSayisi rows. With 4 per chart
                     // and 10 rows, pages close after rows 4 and 8, and rows 9 and 10 go to the
@@ -169,7 +162,7 @@ namespace Cyritia.Reports.Celik
                         _grafikList.Add(grafikObj);
                         // The new page keeps the drawing model so that group-15 rows on the next
                         // page are still compared against it.
-                        grafikObj = new ChartPageData(grafikObj.CizimModeli);
+                        grafikObj = new ChartPageData(grafikObj.Name);
                         sayac++;
                     }
 
@@ -185,7 +178,7 @@ namespace Cyritia.Reports.Celik
                 return;
             }
             //Boş Dip Not
-            DipNotHazir = true;
+            DipNotVar = true;
 
             // The empty-footnote path loads the footnote by the list definition setting instead of
             // by report number.
@@ -215,6 +208,22 @@ namespace Cyritia.Reports.Celik
         }
 
         #endregion Properties
+
+        public override void ResetIndexes()
+        {
+            try
+            {
+                // A second run starts again at the first row, with dotted separators.
+                _currentRowIndex = 0;
+                xrLine2.LineStyle = DashStyle.Dot;
+            }
+            catch (Exception ex)
+            {
+                ErrorReporter.LogError(ex, this);
+                throw;
+            }
+        }
+
 
         #region Event'ler
 
@@ -305,7 +314,7 @@ namespace Cyritia.Reports.Celik
         {
             try
             {
-                FormsHelper.Efekt.Efekter(this, qrCode);
+                CreateQrCode(qrCode);
             }
             catch (Exception ex)
             {
@@ -324,24 +333,24 @@ namespace Cyritia.Reports.Celik
                     // Rows are loaded again each time the data source is demanded. The grouping in
                     // _grafikList was already fixed in the constructor.
                     vwGrafikCelikTableAdapter.FillByGroupFooter(dsGrafik.vwGrafikCelik, _raporNo);
-                    _subReport = DetaySubHelper.DetayCelikBilgileri(_raporNo);
+                    _subReport = new RptSubCelikNumuneBilgisi();
                     subDetayBilgi.ReportSource = _subReport;
                     _subReport.ShowForReport(_raporNo);
-                    //yarısından yuvarla
-                    ss = Math.Round(RowCount / ReportSettings.Ayarlar.ChartBasinaDusenSatirSayisi.ToDouble())
+                    //yukarı yuvarla
+                    ss = Math.Ceiling(RowCount / ReportSettings.Ayarlar.ChartBasinaDusenSatirSayisi.ToDouble())
                          .ToInt();
-                    // ss is the chart count. Math.Round rounds halves to even, so 10 rows at 4 per
-                    // chart gives 2.5 → 2, and 14 rows gives 3.5 → 4.
-                    subCharts.ReportSource = SekilHelper.XrChartDondur(_grafikList, ss, _chartHelper);
+                    // ss is the chart count, one per chart page: 10 rows at 4 per chart give
+                    // 2.5 → 3, like the pages of _grafikList.
+                    subCharts.ReportSource = new RptSubCharts(_grafikList, ss, _chartHelper);
                     return;
                 }
 
                 //Boş Dip Not
                 vwGrafikCelikTableAdapter.FillByGroupFooter(dsGrafik.vwGrafikCelik, ResourceStrings.GetMessage(36915));
-                _subReport = DetaySubHelper.DetayCelikBilgileri(_raporNo);
+                _subReport = new RptSubCelikNumuneBilgisi();
                 subDetayBilgi.ReportSource = _subReport;
                 _subReport.ShowForReport(_raporNo);
-                subCharts.ReportSource = SekilHelper.XrChartDondur(_grafikList, 1, _chartHelper);
+                subCharts.ReportSource = new RptSubCharts(_grafikList, 1, _chartHelper);
             }
             catch (Exception ex)
             {
