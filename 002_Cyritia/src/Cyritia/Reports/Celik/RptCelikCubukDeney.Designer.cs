@@ -52,6 +52,7 @@ namespace Cyritia.Reports.Celik
             PageHeader = new DevExpress.XtraReports.UI.PageHeaderBand();
             pbxLogo = new DevExpress.XtraReports.UI.XRPictureBox();
             qrCode = new DevExpress.XtraReports.UI.XRBarCode();
+            DevExpress.XtraPrinting.BarCode.QRCodeGenerator qRCodeGenerator1 = new DevExpress.XtraPrinting.BarCode.QRCodeGenerator();
             xrLabel2 = new DevExpress.XtraReports.UI.XRLabel();
             GroupHeader1 = new DevExpress.XtraReports.UI.GroupHeaderBand();
             barCode = new DevExpress.XtraReports.UI.XRBarCode();
@@ -94,7 +95,10 @@ namespace Cyritia.Reports.Celik
             // qrCode
             // 
             qrCode.Name = nameof(qrCode);
-            qrCode.Symbology = new DevExpress.XtraPrinting.BarCode.QRCodeGenerator();
+            qRCodeGenerator1.CompactionMode = DevExpress.XtraPrinting.BarCode.QRCodeCompactionMode.Byte;
+            qRCodeGenerator1.ErrorCorrectionLevel = DevExpress.XtraPrinting.BarCode.QRCodeErrorCorrectionLevel.Q;
+            qRCodeGenerator1.Version = DevExpress.XtraPrinting.BarCode.QRCodeVersion.AutoVersion;
+            qrCode.Symbology = qRCodeGenerator1;
             qrCode.BeforePrint += new System.Drawing.Printing.PrintEventHandler(qrCode_BeforePrint);
             // 
             // xrLabel2
@@ -151,8 +155,6 @@ namespace Cyritia.Reports.Celik
             // 
             // xrTableCell2
             // 
-            xrTableCell2.DataBindings.AddRange(new DevExpress.XtraReports.UI.XRBinding[] {
-             new DevExpress.XtraReports.UI.XRBinding("Text", null, "vwGrafikCelik.RaporNo")});
             xrTableCell2.Name = nameof(xrTableCell2);
             // 
             // subDetayBilgi

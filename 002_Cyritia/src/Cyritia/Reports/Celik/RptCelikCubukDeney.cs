@@ -9,7 +9,6 @@ using System.Globalization;
 using System.IO;
 using System.Linq;
 using DevExpress.XtraCharts;
-using DevExpress.XtraPrinting.BarCode;
 using DevExpress.XtraReports.UI;
 using Helpers;
 using Cyritia.Reports.Subs;
@@ -30,11 +29,6 @@ namespace Cyritia.Reports.Celik
             var dipNotTA = new vwRaporDipNotTableAdapter();
             if (!ReportSettings.IsDesignMode)
             {
-                qrCode.Symbology = new QRCodeGenerator();
-                ((QRCodeGenerator)qrCode.Symbology).CompactionMode = QRCodeCompactionMode.Byte;
-                ((QRCodeGenerator)qrCode.Symbology).ErrorCorrectionLevel = QRCodeErrorCorrectionLevel.Q;
-                ((QRCodeGenerator)qrCode.Symbology).Version = QRCodeVersion.AutoVersion;
-
                 dipNotTA.Fill(dsGrafik.vwRaporDipNot, raporNo, 2);
                 // With no footnote, the report stops unless the QR footnote setting is on.
                 if (dsGrafik.vwRaporDipNot.Count == 0 && !ReportSettings.QrDipNotGoster)
@@ -72,8 +66,11 @@ namespace Cyritia.Reports.Celik
                     var row = dsGrafik.vwGrafikCelik[satirIndex];
                     var rowGrupID = row.DosyaProgram.ToInt();
 
-                    if (rowGrupID != 15)
+                    // Group-15 rows share one file: it is read only while no model is set or the model
+                    // matches; otherwise the points read for an earlier row are used again.
+                    if (rowGrupID != 15 || string.IsNullOrEmpty(grafikObj.Name) || string.Equals(grafikObj.Name, row.Dosya))
                     {
+                        grafikObj.Name = row.Dosya;
                         gruplu = ChartBuilder.BuildPoints(rowGrupID, row.Dosya, satirIndex, row.Kopuz,
                             row.AnmaCap, row.Akma, row.Cekme, row.UzamaMiktari, out var dump);
 
@@ -84,47 +81,26 @@ namespace Cyritia.Reports.Celik
                             _grafikList.Clear();
                             return;
                         }
-                        grafikObj.Name = row.Dosya;
-                        foreach (DataPoint nokta in gruplu)
-                        {
-                            nokta.Id = satirIndex + 1;
-                            nokta.Index = satirIndex + 1;
-                        }
-                        grafikObj.Points.AddRange(gruplu);
-                        grafikObj.ChartName = "chart" + sayac;
-                        grafikObj.IndexMap.Add(satirIndex + 1, satirIndex + 1);
                     }
-                    else
+
+                    var sira = satirIndex + 1;
+                    var noktalar = gruplu;
+                    if (rowGrupID == 15)
                     {
-                        var kes = row.Dosya;
-                        if (string.IsNullOrEmpty(grafikObj.Name) || string.Equals(grafikObj.Name, kes))
-                        {
-                            grafikObj.Name = kes;
-
-                            gruplu = ChartBuilder.BuildPoints(rowGrupID, row.Dosya, satirIndex, row.Kopuz,
-                                row.AnmaCap, row.Akma, row.Cekme, row.UzamaMiktari, out var dump);
-
-                            Hata = dump;
-                            if (!string.IsNullOrEmpty(Hata) || gruplu.Count == 0)
-                            {
-                                _grafikList.Clear();
-                                return;
-                            }
-                        }
-
-                        // Only the points of this row are kept.
+                        // Only this row's points of the shared file are kept, numbered by its file order.
                         var rowFilter = new RowFilter();
                         rowFilter.row = row;
-                        var filtreli = gruplu.Where(rowFilter.Matches).ToList();
-                        foreach (DataPoint nokta in filtreli)
-                        {
-                            nokta.Id = satirIndex + 1;
-                            nokta.Index = row.DosyaSira.ToInt();
-                        }
-                        grafikObj.ChartName = "chart" + sayac;
-                        grafikObj.Points.AddRange(filtreli);
-                        grafikObj.IndexMap.Add(satirIndex + 1, row.DosyaSira.ToInt());
+                        noktalar = gruplu.Where(rowFilter.Matches).ToList();
+                        sira = row.DosyaSira.ToInt();
                     }
+                    foreach (DataPoint nokta in noktalar)
+                    {
+                        nokta.Id = satirIndex + 1;
+                        nokta.Index = sira;
+                    }
+                    grafikObj.Points.AddRange(noktalar);
+                    grafikObj.ChartName = "chart" + sayac;
+                    grafikObj.IndexMap.Add(satirIndex + 1, sira);
 
                     grafikObj.Cap = row.AnmaCap;
 

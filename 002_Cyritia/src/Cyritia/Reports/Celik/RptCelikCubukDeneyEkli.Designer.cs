@@ -149,8 +149,6 @@ namespace Cyritia.Reports.Celik
             // 
             // xrTableCell2
             // 
-            xrTableCell2.DataBindings.AddRange(new DevExpress.XtraReports.UI.XRBinding[] {
-             new DevExpress.XtraReports.UI.XRBinding("Text", null, "vwGrafikCelik.RaporNo")});
             xrTableCell2.Name = nameof(xrTableCell2);
             // 
             // subDetayBilgi
