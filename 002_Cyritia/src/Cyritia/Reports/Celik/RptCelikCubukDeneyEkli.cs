@@ -224,7 +224,6 @@ namespace Cyritia.Reports.Celik
             }
         }
 
-
         #region Event'ler
 
 
