@@ -78,6 +78,10 @@ Public NotInheritable Class ExportHelper
         Public ModifiedOn, AccessedOn As DateTime
         Public PageCount As Integer
         Public Notes As String
+
+        Public RecordType, IdentityNumber As String
+        Public StartDate, EndDate As DateTime
+        Public PeriodLength As Double
     End Structure
 
     Public Shared Function ReadRow(ByVal key As String) As ExportRow
@@ -346,6 +350,32 @@ Public NotInheritable Class ExportHelper
         ' check that the file exists.
         Return CStr(GetSetting(StringTable.GetString(2734), StringTable.GetString(2751), StringTable.GetString(8928), "") & StringTable.GetString(23362) & CStr(archiveDate.Year) & StringTable.GetString(23362) & IIf(archiveDate.Month.ToString.Length = EmbeddedData.ReadInt32(7380), StringTable.GetString(4843) & CStr(archiveDate.Month), archiveDate.Month) & StringTable.GetString(23362) & IIf(archiveDate.Day.ToString.Length = EmbeddedData.ReadInt32(7384), StringTable.GetString(4843) & CStr(archiveDate.Day), archiveDate.Day) & StringTable.GetString(23362) & fileName & StringTable.GetString(23365))
     End Function
+
+    ''' <summary>
+    ''' The licence dates: the licence text is decoded, and the day, month and year slices of the
+    ''' date are joined with the date separator, as MainForm reads the cached date.
+    ''' </summary>
+    Public Shared Function ReadStartDate(ByVal licenceText As String) As DateTime
+        Return ReadLicenceDate(licenceText, EmbeddedData.ReadInt32(7388))
+    End Function
+
+    Public Shared Function ReadStopDate(ByVal licenceText As String) As DateTime
+        Return ReadLicenceDate(licenceText, EmbeddedData.ReadInt32(7392))
+    End Function
+
+    Private Shared Function ReadLicenceDate(ByVal licenceText As String, ByVal start As Integer) As DateTime
+        Dim text As String = KeyResolver.ConvertValue(licenceText, EmbeddedData.ReadSingle(7396)).ToString()
+        Return CDate(Mid(text, start, EmbeddedData.ReadInt32(7400)) & StringTable.GetString(2698) & Mid(text, start + EmbeddedData.ReadInt32(7404), EmbeddedData.ReadInt32(7408)) & StringTable.GetString(2698) & Mid(text, start + EmbeddedData.ReadInt32(7412), EmbeddedData.ReadInt32(7416)).Trim())
+    End Function
+
+    ''' <summary>
+    ''' Shows the page the browser holds, with its captcha, in the picture box.
+    ''' </summary>
+    Public Shared Sub s5WebCaptchaSettings(ByVal browser As WebBrowser, ByVal picture As PictureBox)
+        Dim page As New Bitmap(browser.Width, browser.Height)
+        browser.DrawToBitmap(page, New Rectangle(0, 0, browser.Width, browser.Height))
+        picture.Image = page
+    End Sub
 
     Public Shared Function IsFatalError(ByVal kind As ColumnKind) As Boolean
         Dim text As String

@@ -7,7 +7,7 @@ Partial Public NotInheritable Class KeyResolver
             Dim e As Single = c
 
             If e = EmbeddedData.ReadSingle(7624) Then
-                d = ValueBox.Box(ParseRecord(b))
+                d = ValueBox.Box(ParseRecord2(b))
 
             ElseIf e = EmbeddedData.ReadSingle(7628) Then
                 d = ValueBox.Box(ParseRecord2(b))

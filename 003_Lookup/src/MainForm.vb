@@ -25,11 +25,11 @@ Public NotInheritable Class MainForm
     End Sub
 
     Private Sub PrintButton_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles PrintButton.ItemClick
-        Dim settingsForm As SettingsModel = Nothing
+        Dim settingsForm As ReportPrintForm = Nothing
         If If(ExportHelper.IsFatalError(CType(EmbeddedData.ReadInt32(608), ExportHelper.ColumnKind)), 1, 0) = EmbeddedData.ReadInt32(612) Then
             MsgBox(StringTable.GetString(2523), CType(EmbeddedData.ReadInt32(616), MsgBoxStyle))
         Else
-            settingsForm = New SettingsModel()
+            settingsForm = New ReportPrintForm()
             settingsForm.MdiParent = Me
             settingsForm.Show()
         End If

@@ -8,7 +8,7 @@ Partial Class MainForm2
     Friend WithEvents FileMenuSeparator As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents StatusLabel As DevExpress.XtraEditors.LabelControl
     Friend WithEvents StartDateEdit2 As DevExpress.XtraEditors.DateEdit
-    Friend WithEvents EndDateEdit As DevExpress.XtraEditors.DateEdit
+    Friend EndDateEdit As DevExpress.XtraEditors.DateEdit
     Friend WithEvents FilterPanel As DevExpress.XtraEditors.PanelControl
     Friend WithEvents EditMenuItem2 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolbarManager As DevExpress.XtraBars.BarManager

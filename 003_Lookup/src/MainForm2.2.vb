@@ -13,7 +13,7 @@ Partial Public NotInheritable Class MainForm2
     Friend WithEvents FilterGroup As DevExpress.XtraEditors.GroupControl
     Friend WithEvents ApplyButton As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents StatusLabel2 As DevExpress.XtraEditors.LabelControl
-    Friend WithEvents StartDateEdit As DevExpress.XtraEditors.DateEdit
+    Friend StartDateEdit As DevExpress.XtraEditors.DateEdit
     Friend WithEvents EndDateEdit2 As DevExpress.XtraEditors.DateEdit
     ''' <summary>
     ''' Renaming any of these fields breaks every Handles clause that names it.

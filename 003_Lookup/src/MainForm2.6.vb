@@ -2,17 +2,17 @@ Imports DevExpress.XtraEditors
 Partial Public NotInheritable Class MainForm2
     Inherits DevExpress.XtraEditors.XtraForm
 
-    Private Sub OnRunReportClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnRunReportClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles _openReportMenuItem.Click
         Try
             ' The report path is the Config value joined with a fixed entry; any failure while
             ' building or showing the report is caught here, so the click ends without a message.
-            Dim request As New ReportRequest(Scheduler.Run(PathJoiner.Run(Config, StringTable.GetString(7501))))
+            Dim request As New PdfViewerForm(Scheduler.Run(PathJoiner.Run(Config, StringTable.GetString(7501))))
             DialogRunner.Run(request)
         Catch ex As Exception
         End Try
     End Sub
 
-    Private Sub OnSaveSettingsClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnSaveSettingsClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles _deleteMenuItem.Click
         Dim count As Integer
         ' When this comparison holds, only a notice is shown and nothing in the archive folder or
         ' database is touched.
@@ -38,20 +38,20 @@ Partial Public NotInheritable Class MainForm2
         End If
     End Sub
 
-    Private Sub OnFormLoad(ByVal sender As Object, ByVal e As System.EventArgs)
-        If FeatureFlags.Invoke() Then ConfigWriter.Run(ToggleViewButton, EmbeddedData.ReadInt32(6472) <> 0)
+    Private Sub OnFormLoad(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If FeatureFlags.Invoke() Then ConfigWriter.Run(_showBrowserButton, EmbeddedData.ReadInt32(6472) <> 0)
     End Sub
 
-    Private Sub OnToggleViewClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnToggleViewClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles _showBrowserButton.Click
         If FeatureFlags.Invoke() Then
             ' The button's current text picks the direction; each branch sets the other label, so
             ' the next click does the opposite.
-            If Clock.Invoke(Sink.Run(ToggleViewButton), StringTable.GetString(16824), EmbeddedData.ReadInt32(6476) <> 0) = EmbeddedData.ReadInt32(6480) Then
-                FormActivator.Run(ViewPanel)
-                Pen.Run(ToggleViewButton, StringTable.GetString(9971))
+            If Clock.Invoke(Sink.Run(_showBrowserButton), StringTable.GetString(16824), EmbeddedData.ReadInt32(6476) <> 0) = EmbeddedData.ReadInt32(6480) Then
+                FormActivator.Run(_secondGroup)
+                Pen.Run(_showBrowserButton, StringTable.GetString(9971))
             Else
-                FormCloser.Run(ViewPanel)
-                Pen.Run(ToggleViewButton, StringTable.GetString(16824))
+                FormCloser.Run(_secondGroup)
+                Pen.Run(_showBrowserButton, StringTable.GetString(16824))
             End If
         End If
     End Sub

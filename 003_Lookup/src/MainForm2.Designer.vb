@@ -12,11 +12,11 @@ Partial Class MainForm2
     Friend WithEvents CloseButton As DevExpress.XtraEditors.SimpleButton
     Friend WithEvents FilterGroup2 As DevExpress.XtraEditors.GroupControl
     Friend WithEvents PreviewBrowser As System.Windows.Forms.WebBrowser
-    Friend WithEvents TitleLabel As DevExpress.XtraEditors.LabelControl
+    Friend TitleLabel As DevExpress.XtraEditors.LabelControl
     Friend WithEvents StatusLabel3 As DevExpress.XtraEditors.LabelControl
     Friend WithEvents CountLabel As DevExpress.XtraEditors.LabelControl
     Friend WithEvents CodeColumn As DevExpress.XtraGrid.Columns.GridColumn
     Friend WithEvents AmountColumn2 As DevExpress.XtraGrid.Columns.GridColumn
-    Friend WithEvents RefreshTimer As System.Windows.Forms.Timer
+    Friend RefreshTimer As System.Windows.Forms.Timer
     Friend WithEvents TotalColumn As DevExpress.XtraGrid.Columns.GridColumn
 End Class

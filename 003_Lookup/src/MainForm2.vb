@@ -11,6 +11,165 @@ Inherits DevExpress.XtraEditors.XtraForm
     'Required by the Windows Form Designer
     Private _components As System.ComponentModel.IContainer
 
+    'Required by the Windows Form Designer
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me._components = New System.ComponentModel.Container()
+        Me._reportGroup = New DevExpress.XtraEditors.GroupControl()
+        Me._startDateEdit = New DevExpress.XtraEditors.DateEdit()
+        Me._endDateEdit = New DevExpress.XtraEditors.DateEdit()
+        Me._reportListOptionsCombo = New DevExpress.XtraEditors.ComboBoxEdit()
+        Me._saveButton = New DevExpress.XtraEditors.SimpleButton()
+        Me._selectAllButton = New DevExpress.XtraEditors.SimpleButton()
+        Me._fetchBrNoButton = New DevExpress.XtraEditors.SimpleButton()
+        Me._sendScanButton = New DevExpress.XtraEditors.SimpleButton()
+        Me._showBrowserButton = New DevExpress.XtraEditors.SimpleButton()
+        Me._sendDatePanel = New DevExpress.XtraEditors.PanelControl()
+        Me._sendDateLabel = New DevExpress.XtraEditors.LabelControl()
+        Me._sendStartDateEdit = New DevExpress.XtraEditors.DateEdit()
+        Me._sendEndDateEdit = New DevExpress.XtraEditors.DateEdit()
+        Me._gridControl = New DevExpress.XtraGrid.GridControl()
+        Me._reportGridView = New DevExpress.XtraGrid.Views.Grid.GridView()
+        Me._gridColumn1 = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me._gridColumn2 = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me._gridColumn3 = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me._gridColumn4 = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me._gridColumn5 = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me._gridColumn6 = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me._gridColumn7 = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me._gridColumn8 = New DevExpress.XtraGrid.Columns.GridColumn()
+        Me._contextMenu = New System.Windows.Forms.ContextMenuStrip(Me._components)
+        Me._openReportMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me._separator1 = New System.Windows.Forms.ToolStripSeparator()
+        Me._fetchBrNoMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me._sendScanMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me._separator4 = New System.Windows.Forms.ToolStripSeparator()
+        Me._deleteMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me._secondGroup = New DevExpress.XtraEditors.GroupControl()
+        Me._webBrowser = New System.Windows.Forms.WebBrowser()
+        Me._visitedAddressLabel = New DevExpress.XtraEditors.LabelControl()
+        Me._screenCodeLabel = New DevExpress.XtraEditors.LabelControl()
+        Me._reportNoLabel = New DevExpress.XtraEditors.LabelControl()
+        CType(Me._gridControl, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me._reportGridView, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me._reportListOptionsCombo.Properties, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me._reportGroup.SuspendLayout()
+        Me._sendDatePanel.SuspendLayout()
+        Me._secondGroup.SuspendLayout()
+        Me._contextMenu.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        '_reportGroup
+        '
+        Me._reportGroup.Controls.Add(Me._startDateEdit)
+        Me._reportGroup.Controls.Add(Me._endDateEdit)
+        Me._reportGroup.Controls.Add(Me._reportListOptionsCombo)
+        Me._reportGroup.Controls.Add(Me._sendDatePanel)
+        Me._reportGroup.Controls.Add(Me._saveButton)
+        Me._reportGroup.Controls.Add(Me._selectAllButton)
+        Me._reportGroup.Controls.Add(Me._fetchBrNoButton)
+        Me._reportGroup.Controls.Add(Me._sendScanButton)
+        Me._reportGroup.Controls.Add(Me._showBrowserButton)
+        Me._reportGroup.Dock = System.Windows.Forms.DockStyle.Top
+        Me._reportGroup.Size = New System.Drawing.Size(1000, 90)
+        Me._startDateEdit.Location = New System.Drawing.Point(10, 20)
+        Me._startDateEdit.Size = New System.Drawing.Size(110, 20)
+        Me._endDateEdit.Location = New System.Drawing.Point(130, 20)
+        Me._endDateEdit.Size = New System.Drawing.Size(110, 20)
+        Me._reportListOptionsCombo.Location = New System.Drawing.Point(250, 20)
+        Me._reportListOptionsCombo.Properties.Items.AddRange(New Object() {"", "", "", "", "", ""})
+        Me._reportListOptionsCombo.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
+        Me._reportListOptionsCombo.Size = New System.Drawing.Size(200, 20)
+        Me._saveButton.Location = New System.Drawing.Point(10, 55)
+        Me._saveButton.Size = New System.Drawing.Size(90, 28)
+        Me._selectAllButton.Location = New System.Drawing.Point(110, 55)
+        Me._selectAllButton.Size = New System.Drawing.Size(90, 28)
+        Me._fetchBrNoButton.Location = New System.Drawing.Point(210, 55)
+        Me._fetchBrNoButton.Size = New System.Drawing.Size(90, 28)
+        Me._sendScanButton.Location = New System.Drawing.Point(310, 55)
+        Me._sendScanButton.Size = New System.Drawing.Size(90, 28)
+        Me._showBrowserButton.Location = New System.Drawing.Point(410, 55)
+        Me._showBrowserButton.Size = New System.Drawing.Size(90, 28)
+        Me._showBrowserButton.Text = StringTable.GetString(16824)
+        Me._showBrowserButton.Visible = False
+        '
+        '_sendDatePanel
+        '
+        Me._sendDatePanel.Controls.Add(Me._sendDateLabel)
+        Me._sendDatePanel.Controls.Add(Me._sendStartDateEdit)
+        Me._sendDatePanel.Controls.Add(Me._sendEndDateEdit)
+        Me._sendDatePanel.Location = New System.Drawing.Point(460, 15)
+        Me._sendDatePanel.Size = New System.Drawing.Size(360, 30)
+        Me._sendDateLabel.Location = New System.Drawing.Point(5, 8)
+        Me._sendDateLabel.Size = New System.Drawing.Size(100, 15)
+        Me._sendStartDateEdit.Location = New System.Drawing.Point(110, 5)
+        Me._sendStartDateEdit.Size = New System.Drawing.Size(110, 20)
+        Me._sendEndDateEdit.Location = New System.Drawing.Point(230, 5)
+        Me._sendEndDateEdit.Size = New System.Drawing.Size(110, 20)
+        '
+        '_gridControl
+        '
+        Me._gridControl.ContextMenuStrip = Me._contextMenu
+        Me._gridControl.Dock = System.Windows.Forms.DockStyle.Fill
+        Me._gridControl.MainView = Me._reportGridView
+        Me._gridControl.ViewCollection.AddRange(New DevExpress.XtraGrid.Views.Base.BaseView() {Me._reportGridView})
+        '
+        '_reportGridView
+        '
+        Me._reportGridView.Columns.AddRange(New DevExpress.XtraGrid.Columns.GridColumn() {Me._gridColumn1, Me._gridColumn2, Me._gridColumn3, Me._gridColumn4, Me._gridColumn5, Me._gridColumn6, Me._gridColumn7, Me._gridColumn8})
+        Me._reportGridView.GridControl = Me._gridControl
+        Me._reportGridView.OptionsSelection.MultiSelect = True
+        Me._gridColumn1.FieldName = StringTable.GetString(7286)
+        Me._gridColumn1.VisibleIndex = 0
+        Me._gridColumn2.FieldName = StringTable.GetString(7339)
+        Me._gridColumn2.VisibleIndex = 1
+        Me._gridColumn3.FieldName = StringTable.GetString(7501)
+        Me._gridColumn3.VisibleIndex = 2
+        Me._gridColumn4.FieldName = StringTable.GetString(8060)
+        Me._gridColumn4.VisibleIndex = 3
+        Me._gridColumn5.FieldName = StringTable.GetString(8261)
+        Me._gridColumn5.VisibleIndex = 4
+        Me._gridColumn6.FieldName = StringTable.GetString(8350)
+        Me._gridColumn6.VisibleIndex = 5
+        Me._gridColumn7.FieldName = StringTable.GetString(8475)
+        Me._gridColumn7.VisibleIndex = 6
+        Me._gridColumn8.FieldName = StringTable.GetString(8786)
+        Me._gridColumn8.VisibleIndex = 7
+        '
+        '_contextMenu
+        '
+        Me._contextMenu.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me._openReportMenuItem, Me._separator1, Me._fetchBrNoMenuItem, Me._sendScanMenuItem, Me._separator4, Me._deleteMenuItem})
+        '
+        '_secondGroup
+        '
+        Me._secondGroup.Controls.Add(Me._webBrowser)
+        Me._secondGroup.Controls.Add(Me._reportNoLabel)
+        Me._secondGroup.Controls.Add(Me._screenCodeLabel)
+        Me._secondGroup.Controls.Add(Me._visitedAddressLabel)
+        Me._secondGroup.Dock = System.Windows.Forms.DockStyle.Right
+        Me._secondGroup.Size = New System.Drawing.Size(420, 510)
+        Me._secondGroup.Visible = False
+        Me._webBrowser.Dock = System.Windows.Forms.DockStyle.Fill
+        Me._visitedAddressLabel.Dock = System.Windows.Forms.DockStyle.Top
+        Me._screenCodeLabel.Dock = System.Windows.Forms.DockStyle.Top
+        Me._reportNoLabel.Dock = System.Windows.Forms.DockStyle.Top
+        '
+        'MainForm2
+        '
+        Me.ClientSize = New System.Drawing.Size(1000, 600)
+        Me.Controls.Add(Me._gridControl)
+        Me.Controls.Add(Me._secondGroup)
+        Me.Controls.Add(Me._reportGroup)
+        CType(Me._gridControl, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me._reportGridView, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me._reportListOptionsCombo.Properties, System.ComponentModel.ISupportInitialize).EndInit()
+        Me._reportGroup.ResumeLayout(False)
+        Me._sendDatePanel.ResumeLayout(False)
+        Me._secondGroup.ResumeLayout(False)
+        Me._contextMenu.ResumeLayout(False)
+        Me.ResumeLayout(False)
+    End Sub
+
     Friend WithEvents _gridControl As DevExpress.XtraGrid.GridControl
     Friend WithEvents _reportGridView As DevExpress.XtraGrid.Views.Grid.GridView
     Friend WithEvents _reportGroup As DevExpress.XtraEditors.GroupControl

@@ -23,24 +23,24 @@ Public NotInheritable Class ReportPrintForm
     End Sub
 
     Private Sub OkButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles OkButton.Click
-        SetIniFile(StringTable.SR(4766), StringTable.SR(4783), StringTable.SR(4790), CStr(SecondaryReportSelector.SelectedIndex))
-        SetIniFile(StringTable.SR(4766), StringTable.SR(4783), StringTable.SR(4821), CStr(IIf(GridLinesCheck.Checked, StringTable.SR(4840), StringTable.SR(4843))))
-        SetIniFile(StringTable.SR(4766), StringTable.SR(4783), StringTable.SR(4846), CStr(ReportSelector.SelectedIndex + EmbeddedData.ReadInt32(1800)))
-        SetIniFile(StringTable.SR(4766), StringTable.SR(4783), StringTable.SR(4877), CStr(CopyCountInput.Value))
-        SetIniFile(StringTable.SR(4766), StringTable.SR(4783), StringTable.SR(4898), CStr(IIf(ShowChartCaptionCheck.Checked, StringTable.SR(4840), StringTable.SR(4843))))
-        SetIniFile(StringTable.SR(4766), StringTable.SR(4783), StringTable.SR(4937), PrintAllCheck.Checked.ToString())
+        SaveSetting(StringTable.SR(4766), StringTable.SR(4783), StringTable.SR(4790), CStr(SecondaryReportSelector.SelectedIndex))
+        SaveSetting(StringTable.SR(4766), StringTable.SR(4783), StringTable.SR(4821), CStr(IIf(GridLinesCheck.Checked, StringTable.SR(4840), StringTable.SR(4843))))
+        SaveSetting(StringTable.SR(4766), StringTable.SR(4783), StringTable.SR(4846), CStr(ReportSelector.SelectedIndex + EmbeddedData.ReadInt32(1800)))
+        SaveSetting(StringTable.SR(4766), StringTable.SR(4783), StringTable.SR(4877), CStr(CopyCountInput.Value))
+        SaveSetting(StringTable.SR(4766), StringTable.SR(4783), StringTable.SR(4898), CStr(IIf(ShowChartCaptionCheck.Checked, StringTable.SR(4840), StringTable.SR(4843))))
+        SaveSetting(StringTable.SR(4766), StringTable.SR(4783), StringTable.SR(4937), PrintAllCheck.Checked.ToString())
         Me.DialogResult = CType(EmbeddedData.ReadInt32(1804), System.Windows.Forms.DialogResult)
         Me.Close()
     End Sub
 
     Private Sub ReportPrintForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        SecondaryReportSelector.SelectedIndex = CInt(GetIniFile(StringTable.SR(4766), StringTable.SR(4783), StringTable.SR(4790), StringTable.SR(4843)))
-        GridLinesCheck.Checked = CBool(GetIniFile(StringTable.SR(4766), StringTable.SR(4783), StringTable.SR(4821), StringTable.SR(4840)))
-        ReportSelector.SelectedIndex = CInt(CDbl(GetIniFile(StringTable.SR(4766), StringTable.SR(4783), StringTable.SR(4846), StringTable.SR(4960))) - EmbeddedData.ReadDouble(1808))
+        SecondaryReportSelector.SelectedIndex = CInt(GetSetting(StringTable.SR(4766), StringTable.SR(4783), StringTable.SR(4790), StringTable.SR(4843)))
+        GridLinesCheck.Checked = CBool(GetSetting(StringTable.SR(4766), StringTable.SR(4783), StringTable.SR(4821), StringTable.SR(4840)))
+        ReportSelector.SelectedIndex = CInt(CDbl(GetSetting(StringTable.SR(4766), StringTable.SR(4783), StringTable.SR(4846), StringTable.SR(4960))) - EmbeddedData.ReadDouble(1808))
         CopyCountInput.Value = _yaprak
-        ShowChartCaptionCheck.Checked = CBool(GetIniFile(StringTable.SR(4766), StringTable.SR(4783), StringTable.SR(4898), StringTable.SR(4840)))
+        ShowChartCaptionCheck.Checked = CBool(GetSetting(StringTable.SR(4766), StringTable.SR(4783), StringTable.SR(4898), StringTable.SR(4840)))
         Try
-            GetIniFile(StringTable.SR(4766), StringTable.SR(4783), StringTable.SR(4937))
+            GetSetting(StringTable.SR(4766), StringTable.SR(4783), StringTable.SR(4937))
         Catch ex As Exception
         End Try
     End Sub

@@ -1,0 +1,52 @@
+Partial Public NotInheritable Class MainForm2
+    Inherits DevExpress.XtraEditors.XtraForm
+
+    ''' <summary>
+    ''' The row that has the focus in the list.
+    ''' </summary>
+    Private ReadOnly Property Config As DataRow
+        Get
+            Return _reportGridView.GetFocusedDataRow()
+        End Get
+    End Property
+
+    ''' <summary>
+    ''' Fills the list for the mode. The list's query is not in the code, so the list holds the
+    ''' grid's columns and no rows.
+    ''' </summary>
+    Private Sub LoadData(ByVal mode As LoadMode)
+        Dim table As New DataTable()
+        For Each column As DevExpress.XtraGrid.Columns.GridColumn In _reportGridView.Columns
+            table.Columns.Add(column.FieldName, GetType(Object))
+        Next
+        _gridControl.DataSource = table
+    End Sub
+
+    Private Sub OnListClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles _saveButton.Click
+        LoadData(_mode)
+    End Sub
+
+    ''' <summary>
+    ''' Marks every row of the list as selected.
+    ''' </summary>
+    Private Sub OnSelectAllClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles _selectAllButton.Click
+        For i As Integer = 0 To Batch.Invoke(_reportGridView) - 1
+            CellWriter.Invoke(_reportGridView, i, StringTable.GetString(7286), True)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Reads the document of the key and opens the web page in the browser; the form then waits in
+    ''' the given state for the page.
+    ''' </summary>
+    Private Sub NavigatePage(ByVal key As String, ByVal state As ExportHelper.MessageKind)
+        _currentRecord = ExportHelper.ReadRow(key)
+        _currentItem = state
+        _webBrowser.Navigate(ExportHelper.HeaderText)
+    End Sub
+
+    Private Sub NavigateFile(ByVal key As String, ByVal state As ExportHelper.MessageKind)
+        NavigatePage(key, state)
+    End Sub
+
+End Class
