@@ -73,13 +73,13 @@ Inherits DevExpress.XtraEditors.XtraForm
         Me._reportGroup.Dock = System.Windows.Forms.DockStyle.Top
         Me._reportGroup.Size = New System.Drawing.Size(1000, 90)
         Me._startDateEdit.Location = New System.Drawing.Point(10, 20)
-        Me._startDateEdit.Size = New System.Drawing.Size(110, 20)
-        Me._endDateEdit.Location = New System.Drawing.Point(130, 20)
-        Me._endDateEdit.Size = New System.Drawing.Size(110, 20)
-        Me._reportListOptionsCombo.Location = New System.Drawing.Point(250, 20)
+        Me._startDateEdit.Size = New System.Drawing.Size(130, 20)
+        Me._endDateEdit.Location = New System.Drawing.Point(150, 20)
+        Me._endDateEdit.Size = New System.Drawing.Size(130, 20)
+        Me._reportListOptionsCombo.Location = New System.Drawing.Point(290, 20)
         Me._reportListOptionsCombo.Properties.Items.AddRange(New Object() {"", "", "", "", "", ""})
         Me._reportListOptionsCombo.Properties.TextEditStyle = DevExpress.XtraEditors.Controls.TextEditStyles.DisableTextEditor
-        Me._reportListOptionsCombo.Size = New System.Drawing.Size(200, 20)
+        Me._reportListOptionsCombo.Size = New System.Drawing.Size(160, 20)
         Me._saveButton.Location = New System.Drawing.Point(10, 55)
         Me._saveButton.Size = New System.Drawing.Size(90, 28)
         Me._selectAllButton.Location = New System.Drawing.Point(110, 55)
@@ -99,13 +99,13 @@ Inherits DevExpress.XtraEditors.XtraForm
         Me._sendDatePanel.Controls.Add(Me._sendStartDateEdit)
         Me._sendDatePanel.Controls.Add(Me._sendEndDateEdit)
         Me._sendDatePanel.Location = New System.Drawing.Point(460, 15)
-        Me._sendDatePanel.Size = New System.Drawing.Size(360, 30)
+        Me._sendDatePanel.Size = New System.Drawing.Size(400, 30)
         Me._sendDateLabel.Location = New System.Drawing.Point(5, 8)
         Me._sendDateLabel.Size = New System.Drawing.Size(100, 15)
         Me._sendStartDateEdit.Location = New System.Drawing.Point(110, 5)
-        Me._sendStartDateEdit.Size = New System.Drawing.Size(110, 20)
-        Me._sendEndDateEdit.Location = New System.Drawing.Point(230, 5)
-        Me._sendEndDateEdit.Size = New System.Drawing.Size(110, 20)
+        Me._sendStartDateEdit.Size = New System.Drawing.Size(130, 20)
+        Me._sendEndDateEdit.Location = New System.Drawing.Point(250, 5)
+        Me._sendEndDateEdit.Size = New System.Drawing.Size(130, 20)
         '
         '_gridControl
         '

@@ -47,6 +47,16 @@ Public Class LookupTests
     End Sub
 
     <Fact>
+    Public Sub Save_button_opens_the_scanner_with_the_settings_file_server()
+        Program.TemplateText = "/srv/lab.db"
+        Using form As New MainForm()
+            Dim shown As List(Of ScannerForm) = CloseWhenShown(Of ScannerForm)()
+            form.SaveButton.PerformClick()
+            Assert.Equal("/srv/lab.db", shown.Single().Server)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub Select_all_marks_every_document_of_the_list()
         Using form As MainForm2 = NewList("A1", "A2")
             form.Show()
