@@ -36,17 +36,16 @@ Partial Public NotInheritable Class MainForm2
     End Sub
 
     ''' <summary>
-    ''' Reads the document of the key and opens the web page in the browser; the form then waits in
-    ''' the given state for the page.
+    ''' Reads the document of the key and opens the web site in the browser; the caller has already
+    ''' put the form in the state that waits for the page.
     ''' </summary>
-    Private Sub NavigatePage(ByVal key As String, ByVal state As ExportHelper.MessageKind)
+    Private Sub NavigatePage(ByVal key As String, ByVal kind As ExportHelper.MessageKind)
         _currentRecord = ExportHelper.ReadRow(key)
-        _currentItem = state
         _webBrowser.Navigate(ExportHelper.HeaderText)
     End Sub
 
-    Private Sub NavigateFile(ByVal key As String, ByVal state As ExportHelper.MessageKind)
-        NavigatePage(key, state)
+    Private Sub NavigateFile(ByVal key As String, ByVal kind As ExportHelper.MessageKind)
+        NavigatePage(key, kind)
     End Sub
 
 End Class
