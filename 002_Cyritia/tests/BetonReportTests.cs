@@ -7,9 +7,6 @@ using DevExpress.XtraReports.UI;
 using Helpers;
 using Xunit;
 
-// The reports read static settings and the adapters one static connection string: test classes run one at a time.
-[assembly: CollectionBehavior(DisableTestParallelization = true)]
-
 namespace Cyritia.Tests
 {
     /// <summary>

@@ -8,19 +8,122 @@ using System.Drawing.Printing;
 using System.Globalization;
 using System.IO;
 using System.Linq;
+using DevExpress.XtraCharts;
 using DevExpress.XtraReports.UI;
 using Helpers;
-using Cyritia.Arsiv;
-using Cyritia.Common;
-using Cyritia.Reports.Raporlar;
 using Cyritia.Reports.Subs;
 using Cyritia.DataSets.DsGrafikTableAdapters;
-using LogHelper;
 
 namespace Cyritia.Reports.Celik
 {
     public partial class RptCelikCubukDeney : BaseReport
     {
+        /// <summary>
+        /// Ana Rapor
+        /// </summary>
+        public RptCelikCubukDeney(string raporNo)
+        {
+            _raporNo = raporNo;
+            InitializeComponent();
+
+            var dipNotTA = new vwRaporDipNotTableAdapter();
+            if (!ReportSettings.IsDesignMode)
+            {
+                dipNotTA.Fill(dsGrafik.vwRaporDipNot, raporNo, 2);
+                // With no footnote, the report stops unless the QR footnote setting is on.
+                if (dsGrafik.vwRaporDipNot.Count == 0 && !ReportSettings.QrDipNotGoster)
+                {
+                    Hata = ResourceStrings.GetMessage(59631) + raporNo + Environment.NewLine;
+                    return;
+                }
+
+                DipNotVar = true;
+
+                vwGrafikCelikTableAdapter.Fill(dsGrafik.vwGrafikCelik, raporNo);
+                if (dsGrafik.vwGrafikCelik.Count == 0)
+                {
+                    Hata = ResourceStrings.GetMessage(59787);
+                    return;
+                }
+
+                // The filter selects invalid rows. Any match stops the report before charts are
+                // built.
+                dsGrafik.vwGrafikCelik.DefaultView.RowFilter = ResourceStrings.GetMessage(43265);
+                if (dsGrafik.vwGrafikCelik.DefaultView.ToTable().Rows.Count > 0)
+                {
+                    Hata = ResourceStrings.GetMessage(43308) + Environment.NewLine + ResourceStrings.GetMessage(59894);
+                    return;
+                }
+                dsGrafik.vwGrafikCelik.DefaultView.RowFilter = "";
+
+                // One chart page per three rows, named "chart" + n like the charts of GroupFooter2.
+                var grafikObj = new ChartPageData();
+                var sayac = 1;
+                var gruplu = new List<DataPoint>();
+
+                for (var satirIndex = 0; satirIndex < dsGrafik.vwGrafikCelik.Count; satirIndex++)
+                {
+                    var row = dsGrafik.vwGrafikCelik[satirIndex];
+                    var rowGrupID = row.DosyaProgram.ToInt();
+
+                    // Group-15 rows share one file: it is read only while no model is set or the model
+                    // matches; otherwise the points read for an earlier row are used again.
+                    if (rowGrupID != 15 || string.IsNullOrEmpty(grafikObj.Name) || string.Equals(grafikObj.Name, row.Dosya))
+                    {
+                        grafikObj.Name = row.Dosya;
+                        gruplu = ChartBuilder.BuildPoints(rowGrupID, row.Dosya, satirIndex, row.Kopuz,
+                            row.AnmaCap, row.Akma, row.Cekme, row.UzamaMiktari, out var dump);
+
+                        // A message from the loader, or no points, stops the charts.
+                        Hata = dump;
+                        if (!string.IsNullOrEmpty(Hata) || gruplu.Count == 0)
+                        {
+                            _grafikList.Clear();
+                            return;
+                        }
+                    }
+
+                    var sira = satirIndex + 1;
+                    var noktalar = gruplu;
+                    if (rowGrupID == 15)
+                    {
+                        // Only this row's points of the shared file are kept, numbered by its file order.
+                        var rowFilter = new RowFilter();
+                        rowFilter.row = row;
+                        noktalar = gruplu.Where(rowFilter.Matches).ToList();
+                        sira = row.DosyaSira.ToInt();
+                    }
+                    foreach (DataPoint nokta in noktalar)
+                    {
+                        nokta.Id = satirIndex + 1;
+                        nokta.Index = sira;
+                    }
+                    grafikObj.Points.AddRange(noktalar);
+                    grafikObj.ChartName = "chart" + sayac;
+                    grafikObj.IndexMap.Add(satirIndex + 1, sira);
+
+                    grafikObj.Cap = row.AnmaCap;
+
+                    if ((satirIndex + 1) % 3 == 0)
+                    {
+                        _grafikList.Add(grafikObj);
+                        grafikObj = new ChartPageData(grafikObj.Name);
+                        sayac++;
+                    }
+
+                    if (satirIndex == dsGrafik.vwGrafikCelik.Count - 1 &&
+                        !_grafikList.Contains(grafikObj))
+                    {
+                        _grafikList.Add(grafikObj);
+                    }
+                }
+                return;
+            }
+            //Boş Dip Not
+            DipNotVar = true;
+            dipNotTA.Fill(dsGrafik.vwRaporDipNot, ReportSettings.Ayarlar.RaporListesiTanimlamaSekli.GetValueOrDefault());
+        }
+
         #region Chart
         private void AddChart(int chartCount, int sonSatirGrafiklerinIlkGrafigi, int rowCount)
         {
@@ -35,7 +138,7 @@ namespace Cyritia.Reports.Celik
                 {
                     // The diagram and size come from the previous chart. The name must follow the
                     // "chart" + index pattern that the lookup above and _grafikList rely on.
-                    xRChart = ReportHelper.CloneXtraReportChart();
+                    xRChart = new XRChart();
                     chart = chart1;
                     if (chartIndex > 2)
                     {
@@ -160,12 +263,10 @@ namespace Cyritia.Reports.Celik
                 label = sender as XRLabel;
                 if (label != null)
                 {
-                    var isSingleLine = label.Text;
-                    const string title = "GRAFİK";
-                    var sira = e.PageIndex;
-                    // The title word is replaced with the page index, written with invariant
-                    // digits.
-                    label.Text = isSingleLine.Replace(title, sira.ToString(CultureInfo.InvariantCulture));
+                    // The placeholder becomes the total page count, which is known only when the
+                    // page prints.
+                    label.Text = label.Text.Replace(ResourceStrings.GetMessage(36375),
+                        e.PageCount.ToString(CultureInfo.CurrentCulture));
                 }
             }
             catch (Exception exception)
@@ -200,7 +301,7 @@ namespace Cyritia.Reports.Celik
         {
             try
             {
-                ReportHelper.QRCodeWrite(this, qrCode);
+                CreateQrCode(qrCode);
             }
             catch (Exception ex)
             {
@@ -231,7 +332,7 @@ namespace Cyritia.Reports.Celik
                         // shows something there.
                         if (ReportSettings.IsDesignMode)
                         {
-                            ReportHelper.SetChartAppereance(chart.Series, "", DevExpress.XtraCharts.ViewType.SwiftPlot);
+                            chart.Series.Add("", ViewType.SwiftPlot);
                         }
                         #endregion
                     }
@@ -255,11 +356,11 @@ namespace Cyritia.Reports.Celik
             {
                 vwGrafikCelikTableAdapter.Fill(dsGrafik.vwGrafikCelik, _raporNo);
 
-                _subReport = RaporHelper.GetSubCelikNumuneBilgisi(_raporNo);
+                _subReport = new RptSubCelikNumuneBilgisi();
                 // The sample subreport is swapped in before it is refilled for the same report
                 // number.
-                ReportHelper.Replace(subDetayBilgi, _subReport);
-                ReportHelper.ReportReFill(_subReport, _raporNo);
+                subDetayBilgi.ReportSource = _subReport;
+                _subReport.ShowForReport(_raporNo);
 
                 #region Chartları Footerdan Çıkarttık
                 // Every footer control except chart1 is removed, so clones from an earlier run are
@@ -407,7 +508,7 @@ namespace Cyritia.Reports.Celik
             string path = null;
             try
             {
-                path = ResourceStrings.GetMessage(36922) + Utility.Laboratuar;
+                path = ResourceStrings.GetMessage(36922) + ReportSettings.LogoFileName;
                 // The picture is hidden when the lab's logo file does not exist, instead of
                 // pointing at a missing path.
                 if (File.Exists(path))
@@ -446,11 +547,26 @@ namespace Cyritia.Reports.Celik
             }
         }
 
+        public override void ResetIndexes()
+        {
+            try
+            {
+                // A second run starts again at the first row, with dotted separators.
+                _currentRowIndex = 0;
+                xrLine2.LineStyle = DashStyle.Dot;
+            }
+            catch (Exception ex)
+            {
+                ErrorReporter.LogError(ex, this);
+                throw;
+            }
+        }
+
         private void barCode_BeforePrint(object sender, PrintEventArgs e)
         {
             try
             {
-                ReportHelper.BarcodeWrite(this, barCode);
+                CreateBarCode(barCode);
             }
             catch (Exception exception)
             {
