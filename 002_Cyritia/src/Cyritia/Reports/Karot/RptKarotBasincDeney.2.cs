@@ -10,13 +10,14 @@ namespace Cyritia.Reports.Karot
 
     public partial class RptKarotBasincDeney : BaseReport
     {
+        private static Func<vwGrafikKarotRow, double> AverageSelector;
 
         private static double SelectValue(vwGrafikKarotRow t)
         {
             try
             {
                 {
-                    return t.Cap;
+                    return t.BasincMukavemeti;
                 }
             }
             catch (Exception i)
@@ -34,12 +35,12 @@ namespace Cyritia.Reports.Karot
                 try
                 {
                     bool f;
-                    if (t.SondajNo == index)
+                    if (t.Id == index)
                     {
                         {
-                            // Only the row with Sira 0 matches, so each SondajNo yields at most
-                            // one point.
-                            f = t.Sira == 0;
+                            // Only points with RowIndex 0 match (the readers leave it 0), so the
+                            // points of the series Id are taken.
+                            f = t.RowIndex == 0;
                         }
                     }
                     else
@@ -85,8 +86,8 @@ namespace Cyritia.Reports.Karot
                 try
                 {
                     // Every row in the matching group gets the same group average, which
-                    // overwrites its own Uzunluk.
-                    t.Uzunluk = Average.Value.ToDouble();
+                    // overwrites its own Ortalama.
+                    t.Ortalama = Average.Value.ToDecimal();
                 }
                 catch (Exception i)
                 {
@@ -98,9 +99,9 @@ namespace Cyritia.Reports.Karot
               {
                   try
                   {
-                      // Rows are matched to the group by text, so Kaz must format exactly as the
+                      // Rows are matched to the group by text, so Dosya must format exactly as the
                       // group key does.
-                      return t.Kaz.ToString() == Average.Kaz;
+                      return t.Dosya.ToString() == Average.Key;
                   }
                   catch (Exception i)
                   {
@@ -120,10 +121,10 @@ namespace Cyritia.Reports.Karot
                     {
                         // A data row belongs to this chart only when both the page being printed
                         // and the chart name match.
-                        if (t.Pno == this.PrintArgs.PageIndex)
+                        if (t.PageIndex == this.PrintArgs.PageIndex)
                         {
                             {
-                                return t.ZemName == this.chart.Name;
+                                return t.ChartName == this.chart.Name;
                             }
                         }
                         else

@@ -11,18 +11,18 @@ namespace Cyritia.Reports.Karot
             RptTestCekiciDeney deney = null;
             try
             {
-                deney = DataSourceHelper.KarotBasincTestBilgileriniYukle(_raporNo);
+                deney = new RptTestCekiciDeney(_raporNo);
                 subTestCekici.ReportSource = deney;
                 if (subTestCekici.ReportSource.RowCount == 0)
                 {
                     subTestCekici.Visible = false;
                     return;
                 }
-                ThemeMarker.Apply(subTestCekici.ReportSource);
+                subTestCekici.ReportSource.CreateDocument();
             }
             catch (Exception ex)
             {
-                LogRequiredBilgiler(ex, this, sender, e, deney);
+                ErrorReporter.LogError(ex, this, sender, e, deney);
 
                 throw;
             }
@@ -32,11 +32,11 @@ namespace Cyritia.Reports.Karot
         {
             try
             {
-                ReportHelper.OlusanUrlIcinBarkodYukle(this, barCode);
+                CreateBarCode(barCode);
             }
             catch (Exception ex)
             {
-                LogRequiredBilgiler(ex, this, sender, e);
+                ErrorReporter.LogError(ex, this, sender, e);
                 throw;
             }
         }
@@ -54,7 +54,7 @@ namespace Cyritia.Reports.Karot
             }
             catch (Exception ex)
             {
-                LogRequiredBilgiler(ex, this, disposing);
+                ErrorReporter.LogError(ex, this, disposing);
                 throw;
             }
         }

@@ -18,7 +18,7 @@ namespace Cyritia.Reports.Karot
 
         /// <summary>
         /// Two modes. The old chart mode loads footnotes and results and checks them, and can stop
-        /// early with only Mesaj set. The new mode fills footnotes by type and adds one empty chart
+        /// early with only Hata set. The new mode fills footnotes by type and adds one empty chart
         /// page.
         /// </summary>
         public RptKarotBasincDeneyEkli(string raporNo)
@@ -35,19 +35,19 @@ namespace Cyritia.Reports.Karot
                 ((QRCodeGenerator)qrCode.Symbology).Version = QRCodeVersion.AutoVersion;
                 dipNotAdapter.Fill(dsGrafik.vwRaporDipNot, raporNo, 3);
                 // With no footnotes, only authorised users may continue. This return happens
-                // before Gecerli is set, and it also skips the hammer sub-report below.
+                // before DipNotVar is set, and it also skips the hammer sub-report below.
                 if (dsGrafik.vwRaporDipNot.Rows.Count == 0 && !ReportSettings.YetkiliKullanici)
                 {
-                    Mesaj = string.Format(ResourceStrings.GetMessage(64428), raporNo, Environment.NewLine);
+                    Hata = string.Format(ResourceStrings.GetMessage(64428), raporNo, Environment.NewLine);
                     return;
                 }
-                // Gecerli is already true here, so an empty result set returns valid but with
-                // Mesaj filled.
-                Gecerli = true;
+                // DipNotVar is already true here, so an empty result set returns valid but with
+                // Hata filled.
+                DipNotVar = true;
                 var length = vwGrafikKarotTableAdapter.Fill(dsGrafik.vwGrafikKarot, raporNo);
                 if (dsGrafik.vwGrafikKarot.Rows.Count == 0)
                 {
-                    Mesaj = ResourceStrings.GetMessage(61709);
+                    Hata = ResourceStrings.GetMessage(61709);
                     return;
                 }
                 // This filter keeps only invalid rows, and ToTable copies them out. Any single row
@@ -56,7 +56,7 @@ namespace Cyritia.Reports.Karot
                 var hataliKayitlar = dsGrafik.vwGrafikKarot.DefaultView.ToTable();
                 if (hataliKayitlar.Rows.Count > 0)
                 {
-                    Mesaj = string.Format(ResourceStrings.GetMessage(43308), Environment.NewLine, ResourceStrings.GetMessage(64668));
+                    Hata = string.Format(ResourceStrings.GetMessage(43308), Environment.NewLine, ResourceStrings.GetMessage(64668));
                     return;
                 }
                 // Clears the filter so later reads of the default view are not limited to invalid
@@ -79,42 +79,42 @@ namespace Cyritia.Reports.Karot
                     // The series is reloaded only when Deney differs from the previous row, so
                     // rows of one test must be adjacent. A new page keeps Deney, so a page break
                     // alone does not reload.
-                    if (string.IsNullOrEmpty(grafik.Deney) || grafik.Deney != deney)
+                    if (string.IsNullOrEmpty(grafik.Name) || grafik.Name != deney)
                     {
-                        grafik.Deney = deney;
+                        grafik.Name = deney;
                         detayList = _chartHelper.LoadSeriesByCode(numuneSayisi, deney, out chartDescription);
-                        Mesaj = chartDescription;
+                        Hata = chartDescription;
                         // Any description text or an empty series aborts the report. The list is
                         // cleared so GrafikVar reports false.
-                        if (!string.IsNullOrWhiteSpace(Mesaj) || detayList.Count == 0)
+                        if (!string.IsNullOrWhiteSpace(Hata) || detayList.Count == 0)
                         {
                             _grafikList.Clear();
                             return;
                         }
                     }
-                    // Set on every row. All rows of a page produce the same title, so the last
-                    // write is harmless.
-                    grafik.Baslik = string.Format(ResourceStrings.GetMessage(43480), sonraki);
+                    // Set on every row. All rows of a page produce the same chart name (the prefix
+                    // RptSubCharts names its charts with, plus the page number).
+                    grafik.ChartName = ResourceStrings.GetMessage(43480) + sonraki;
                     matcher.index = ConvertHelper.ToInt32(row[ResourceStrings.GetMessage(3892)]);
 
                     var detayListList = detayList.Where(matcher.Matches).ToList();
                     foreach (DataPoint helper5 in detayListList)
                     {
-                        // No is the 1-based row position. KarotNo is the row's own index value.
-                        helper5.No = index + 1;
-                        helper5.KarotNo = matcher.index;
+                        // Id is the 1-based row position. Index is the row's own index value.
+                        helper5.Id = index + 1;
+                        helper5.Index = matcher.index;
                     }
 
-                    grafik.HeaderByRow.Add(index + 1, matcher.index);
-                    grafik.DataBars.Add(detayListList);
-                    grafik.OrjPos = orjPos;
+                    grafik.IndexMap.Add(index + 1, matcher.index);
+                    grafik.Points.AddRange(detayListList);
+                    grafik.PageIndex = orjPos;
 
                     // Closes a page every GrafikSayisi rows, e.g. with 4 after rows 4, 8 and 12.
                     // GrafikSayisi must not be zero, or the modulo throws DivideByZeroException.
                     if ((index + 1) % ReportSettings.KarotAyarlari.GrafikSayisi == 0)
                     {
                         _grafikList.Add(grafik);
-                        grafik = new ChartPageData(grafik.Deney);
+                        grafik = new ChartPageData(grafik.Name);
                         sonraki++;
                     }
 
@@ -134,12 +134,12 @@ namespace Cyritia.Reports.Karot
 
                 var karotRows = dsGrafik.vwGrafikKarot.Rows.Cast<DsGrafik.vwGrafikKarotRow>().ToList();
                 // Trimming stops trailing spaces from splitting one test into two groups. A
-                // typed-row read of a null Deney throws; it is logged with the row and rethrown.
+                // typed-row read of a null Dosya throws; it is logged with the row and rethrown.
                 var deneyGroup = karotRows.GroupBy(row =>
                 {
                     try
                     {
-                        return row.Deney.Trim();
+                        return row.Dosya.Trim();
                     }
                     catch (Exception ex)
                     {
@@ -174,7 +174,7 @@ namespace Cyritia.Reports.Karot
                 int? dipNotTipi = ReportSettings.KarotAyarlari.DipNotTipi;
                 // DipNotTipi must be set; .Value on a null int? throws InvalidOperationException.
                 var length = dipNotAdapter.FillByTip(dsGrafik.vwRaporDipNot, dipNotTipi.Value);
-                Gecerli = true;
+                DipNotVar = true;
                 // Placeholder page so GrafikVar is true in this mode.
                 _grafikList.Add(new ChartPageData());
             }
@@ -182,11 +182,11 @@ namespace Cyritia.Reports.Karot
             var sbDips = new RptTestCekiciDeney(raporNo);
             subTestCekici.ReportSource = sbDips;
             // Reached only when neither early return fired. Rows with no usable data make the
-            // report invalid for unauthorised users, even after Gecerli was set true above.
-            if (subTestCekici.ReportSource.RowCount > 0 && !sbDips.HasData && !ReportSettings.YetkiliKullanici)
+            // report invalid for unauthorised users, even after DipNotVar was set true above.
+            if (subTestCekici.ReportSource.RowCount > 0 && !sbDips.DipNotVar && !ReportSettings.YetkiliKullanici)
             {
-                Mesaj = string.Format(ResourceStrings.GetMessage(64753), raporNo, Environment.NewLine);
-                Gecerli = false;
+                Hata = string.Format(ResourceStrings.GetMessage(64753), raporNo, Environment.NewLine);
+                DipNotVar = false;
             }
             else if (subTestCekici.ReportSource.RowCount == 0)
             {
@@ -233,12 +233,12 @@ namespace Cyritia.Reports.Karot
             XRTableCell cell = null;
             try
             {
-                tkVal = ConvertHelper.ToStringValue(RaporText(ResourceStrings.GetMessage(3831)));
+                tkVal = ConvertHelper.ToStringValue(GetCurrentColumnValue(ResourceStrings.GetMessage(3831)));
                 cell = sender as XRTableCell;
                 if (cell != null)
                 {
-                    // The template from RaporText takes {0} and a line break as {1}.
-                    cell.Text = string.Format(tkVal, ResourceStrings.GetMessage(36370), Environment.NewLine);
+                    // The separator in the stored value becomes a line break.
+                    cell.Text = tkVal.Replace(ResourceStrings.GetMessage(36370), Environment.NewLine);
                 }
             }
             catch (Exception ex)
@@ -259,9 +259,9 @@ namespace Cyritia.Reports.Karot
                 {
                     var str = cell.Text;
                     var find = ResourceStrings.GetMessage(36375);
-                    var index = e.PageIndex;
-                    // The label's own text is the format template. PageIndex is 0-based.
-                    cell.Text = string.Format(str, find, index.ToString(CultureInfo.InvariantCulture));
+                    var count = e.PageCount;
+                    // The placeholder in the label's text takes the page count.
+                    cell.Text = str.Replace(find, count.ToString(CultureInfo.InvariantCulture));
                 }
             }
             catch (Exception ex)
@@ -277,11 +277,11 @@ namespace Cyritia.Reports.Karot
             XRTableCell xrcell = null;
             try
             {
-                tkVal = ConvertHelper.ToStringValue(RaporText(ResourceStrings.GetMessage(4255)));
+                tkVal = ConvertHelper.ToStringValue(GetCurrentColumnValue(ResourceStrings.GetMessage(4255)));
                 xrcell = sender as XRTableCell;
                 if (xrcell != null)
                 {
-                    xrcell.Text = string.Format(tkVal, ResourceStrings.GetMessage(36370), Environment.NewLine);
+                    xrcell.Text = tkVal.Replace(ResourceStrings.GetMessage(36370), Environment.NewLine);
                 }
             }
             catch (Exception ex)
@@ -307,7 +307,7 @@ namespace Cyritia.Reports.Karot
         {
             try
             {
-                QrCodeHelper.GenerateQrCode(this, qrCode);
+                CreateQrCode(qrCode);
             }
             catch (Exception ex)
             {

@@ -2,7 +2,6 @@ using System;
 using System.Drawing.Printing;
 using System.Globalization;
 using System.Linq;
-using System.Windows.Forms;
 using DevExpress.XtraReports.UI;
 using DevExpress.XtraPrinting.BarCode;
 using Helpers;
@@ -130,25 +129,25 @@ namespace Cyritia.Reports.Karot
 
             vwRaporDipNotTableAdapter notTa = new vwRaporDipNotTableAdapter();
             int res = notTa.Fill(dsGrafik.vwRaporDipNot, raporNo, 3);
-            // With no footnote rows on a station that is not compatible, the user is told and
+            // With no footnote rows on a station that is not compatible, Hata tells why and
             // construction stops. The map edits, data load, averages and subreport setup are then
             // skipped.
             if (dsGrafik.vwRaporDipNot.Rows.Count == 0)
             {
                 if (!ReportSettings.IstasyonUyumlu)
                 {
-                    DialogResult dr = MessageBox.Show(string.Format("{0} numaralı rapor alınmayacak istasyonda kaydedilmiş. İşleme Devam edilsin mi?", raporNo, Degiskenler.SistemTarihi), "");
+                    Hata = string.Format("{0} numaralı rapor alınmayacak istasyonda kaydedilmiş. İşleme Devam edilsin mi?", raporNo, Degiskenler.SistemTarihi);
                     return;
                 }
             }
 
-            CyritiaReport.EditControlsForMap(this, true);
+            Detail.Visible = true;
 
             int result = vwGrafikKarotTableAdapter.Fill(dsGrafik.vwGrafikKarot, raporNo);
             // Construction also stops when the report has no data rows, so nothing is averaged.
             if (dsGrafik.vwGrafikKarot.Rows.Count == 0)
             {
-                DialogResult dr = MessageBox.Show("Rapor grafiği bulunamadı!", "");
+                Hata = "Rapor grafiği bulunamadı!";
                 return;
             }
 
@@ -158,12 +157,12 @@ namespace Cyritia.Reports.Karot
             // The rows are copied into a list once, so every group's Where below scans the same
             // snapshot while values are being applied.
             var vwKarotRows = dsGrafik.vwGrafikKarot.Cast<DsGrafik.vwGrafikKarotRow>().ToList();
-            // Rows are grouped by RaporNo as text, and Kobulay is averaged per group. For example,
+            // Rows are grouped by RaporNo as text, and BasincMukavemeti is averaged per group. For example,
             // three rows with 20, 24 and 28 give 24. GroupBy yields only non-empty groups, so
             // Average always has values.
             var vwDeneyGroup = vwKarotRows
                 .GroupBy(row => row.RaporNo.ToString())
-                .Select(g => new KeyedAverage<string, double>(g.Key, g.Average(t => t.Kobulay)));
+                .Select(g => new KeyedAverage<string, double>(g.Key, g.Average(t => t.BasincMukavemeti)));
             foreach (var x in vwDeneyGroup)
             {
                 var state = new GroupState();
@@ -176,11 +175,11 @@ namespace Cyritia.Reports.Karot
 
             RptTestCekiciDeney rTestCekici = new RptTestCekiciDeney(_raporNo);
             subTestCekici.ReportSource = rTestCekici;
-            // A subreport without data on a station that is not compatible ends setup after an
-            // OK-only dialog.
-            if (!rTestCekici.HasData && !ReportSettings.IstasyonUyumlu)
+            // A subreport without a footnote on a station that is not compatible ends setup with
+            // Hata set.
+            if (!rTestCekici.DipNotVar && !ReportSettings.IstasyonUyumlu)
             {
-                DialogResult dr = MessageBox.Show(string.Format("{0} numaralı rapor alınmayacak istasyonda kaydedilmiş. İşleme Devam edilsin mi?", _raporNo, Degiskenler.SistemTarihi), "Açık rapor numaraları yazıcı listesinden kaldırılacak.", MessageBoxButtons.OK, MessageBoxIcon.Hand);
+                Hata = string.Format("{0} numaralı rapor alınmayacak istasyonda kaydedilmiş. İşleme Devam edilsin mi?", _raporNo, Degiskenler.SistemTarihi);
                 return;
             }
             // Pages left from an earlier build are cleared so the subreport is generated again.
@@ -231,13 +230,13 @@ namespace Cyritia.Reports.Karot
 
         private void qrCode_BeforePrint(object sender, PrintEventArgs e)
         {
-            CyritiaReport.QrCodeUret(this, qrCode);
+            CreateQrCode(qrCode);
         }
 
         private void pbxLogo_PrintOnPage(object sender, PrintOnPageEventArgs e)
         {
-            var imageFilename = HelpfulFunctions.AppHelper.GetSetting("LogoPath", Degiskenler.CurrentDirectory);
-            // When the LogoPath setting fails VarMi, the picture box is hidden rather than printed
+            var imageFilename = ReportSettings.LogoFileName;
+            // When the logo setting fails VarMi, the picture box is hidden rather than printed
             // empty.
             if (imageFilename.VarMi())
             {
@@ -265,7 +264,7 @@ namespace Cyritia.Reports.Karot
 
         private void barCode_BeforePrint(object sender, PrintEventArgs e)
         {
-            CyritiaReport.BarcodeUret(this, barCode);
+            CreateBarCode(barCode);
         }
 
         override protected void Dispose(bool disposing)

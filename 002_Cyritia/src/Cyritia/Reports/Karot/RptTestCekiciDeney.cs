@@ -9,6 +9,7 @@ using DevExpress.XtraPrinting.BarCode;
 using DevExpress.XtraReports.UI;
 using Helpers;
 using Cyritia.DataSets;
+using DsGrafikTableAdapters = Cyritia.DataSets.DsGrafikTableAdapters;
 
 namespace Cyritia.Reports.Karot
 {
@@ -134,10 +135,11 @@ namespace Cyritia.Reports.Karot
     if (dsGrafik.vwGrafikTestCekici.Rows.Count > 0)
     {
      _raporDipNotTableAdapter.Fill(dsGrafik.vwRaporDipNot, raporNo, 4);
+     DipNotVar = dsGrafik.vwRaporDipNot.Rows.Count > 0;
      // Operators may print without a footnote; every other user gets the message and no document.
      if (dsGrafik.vwRaporDipNot.Rows.Count == 0 && !ReportSettings.IsLoginOperator)
      {
-      ShowMessage(string.Format(ResourceStrings.GetMessage(64176), raporNo, Environment.NewLine));
+      Hata = string.Format(ResourceStrings.GetMessage(64176), raporNo, Environment.NewLine);
       // Returning here also skips CreateDocument, so no pages are built for this report number.
       return;
      }
@@ -276,7 +278,7 @@ namespace Cyritia.Reports.Karot
 
     if (pc == 1)
     {
-     if (_currentRowIndex == RecordCountOnPage - 1)
+     if (_currentRowIndex == RowCount - 1)
      {
       xrLine2.LineStyle = DashStyle.Solid;
      }
@@ -295,7 +297,7 @@ namespace Cyritia.Reports.Karot
       xrLine2.LineStyle = DashStyle.Solid;
      }
     }
-    else if (e.PageCount > 1 && _currentRowIndex == RecordCountOnPage - 1)
+    else if (e.PageCount > 1 && _currentRowIndex == RowCount - 1)
     {
      xrLine2.LineStyle = DashStyle.Solid;
     }
@@ -387,7 +389,7 @@ namespace Cyritia.Reports.Karot
   {
    try
    {
-    ApplyQrCode(qrCode);
+    CreateQrCode(qrCode);
    }
    catch (Exception ex)
    {
@@ -402,7 +404,7 @@ namespace Cyritia.Reports.Karot
    {
     if (ReportSettings.IsCustomerCalleno)
     {
-     // The binding must be cleared first, or test_owner would overwrite the fixed text at print
+     // The binding must be cleared first, or YapiSahibi would overwrite the fixed text at print
      // time.
      xrTableCell11.DataBindings.Clear();
      xrTableCell11.Text = ResourceStrings.GetMessage(36329);
@@ -444,7 +446,7 @@ namespace Cyritia.Reports.Karot
   {
    try
    {
-    ApplyBarCode(barCode);
+    CreateBarCode(barCode);
    }
    catch (Exception ex)
    {
@@ -473,7 +475,6 @@ namespace Cyritia.Reports.Karot
 
   private void InitializeComponent()
   {
-   DevExpress.XtraReports.UI.XRSummary xrSummary1 = new DevExpress.XtraReports.UI.XRSummary();
    DevExpress.XtraPrinting.BarCode.Code128Generator code128Generator1 = new DevExpress.XtraPrinting.BarCode.Code128Generator();
    DevExpress.XtraPrinting.BarCode.QRCodeGenerator qrCodeGenerator1 = new DevExpress.XtraPrinting.BarCode.QRCodeGenerator();
    Detail = new DevExpress.XtraReports.UI.DetailBand();
@@ -629,14 +630,10 @@ namespace Cyritia.Reports.Karot
    xrTableCell31.BorderDashStyle = DevExpress.XtraPrinting.BorderDashStyle.Dot;
    xrTableCell31.Borders = DevExpress.XtraPrinting.BorderSide.Left;
    xrTableCell31.DataBindings.AddRange(new DevExpress.XtraReports.UI.XRBinding[] {
-    new DevExpress.XtraReports.UI.XRBinding("Text", null, "TestCekiciDeney.row")});
+    new DevExpress.XtraReports.UI.XRBinding("Text", null, "vwGrafikTestCekici.deneyno")});
    xrTableCell31.Name = nameof(xrTableCell31);
    xrTableCell31.StylePriority.UseBorderDashStyle = false;
    xrTableCell31.StylePriority.UseBorders = false;
-   xrSummary1.FormatString = "{0:MM/dd/yyyy}";
-   xrSummary1.Func = DevExpress.XtraReports.UI.SummaryFunc.RunningSum;
-   xrSummary1.Running = DevExpress.XtraReports.UI.SummaryRunning.Group;
-   xrTableCell31.Summary = xrSummary1;
    xrTableCell31.Text = "xrTableCell31";
    xrTableCell31.Weight = 0.07722007722007722;
    // 
@@ -644,7 +641,7 @@ namespace Cyritia.Reports.Karot
    // 
    xrTableCell32.Borders = DevExpress.XtraPrinting.BorderSide.Left | DevExpress.XtraPrinting.BorderSide.Right;
    xrTableCell32.DataBindings.AddRange(new DevExpress.XtraReports.UI.XRBinding[] {
-    new DevExpress.XtraReports.UI.XRBinding("Text", null, "TestCekiciDeney.id")});
+    new DevExpress.XtraReports.UI.XRBinding("Text", null, "vwGrafikTestCekici.BlokKat")});
    xrTableCell32.Name = nameof(xrTableCell32);
    xrTableCell32.StylePriority.UseBorders = false;
    xrTableCell32.StylePriority.UseTextAlignment = false;
@@ -656,7 +653,7 @@ namespace Cyritia.Reports.Karot
    // 
    xrTableCell7.Borders = DevExpress.XtraPrinting.BorderSide.Right;
    xrTableCell7.DataBindings.AddRange(new DevExpress.XtraReports.UI.XRBinding[] {
-    new DevExpress.XtraReports.UI.XRBinding("Text", null, "TestCekiciDeney.aciklama")});
+    new DevExpress.XtraReports.UI.XRBinding("Text", null, "vwGrafikTestCekici.Aks")});
    xrTableCell7.Name = nameof(xrTableCell7);
    xrTableCell7.StylePriority.UseBorders = false;
    xrTableCell7.StylePriority.UseTextAlignment = false;
@@ -668,7 +665,7 @@ namespace Cyritia.Reports.Karot
    // 
    xrTableCell68.Borders = DevExpress.XtraPrinting.BorderSide.Right;
    xrTableCell68.DataBindings.AddRange(new DevExpress.XtraReports.UI.XRBinding[] {
-    new DevExpress.XtraReports.UI.XRBinding("Text", null, "TestCekiciDeney.output")});
+    new DevExpress.XtraReports.UI.XRBinding("Text", null, "vwGrafikTestCekici.VurusAcisi")});
    xrTableCell68.Name = nameof(xrTableCell68);
    xrTableCell68.StylePriority.UseBorders = false;
    xrTableCell68.Text = "xrTableCell68";
@@ -678,7 +675,7 @@ namespace Cyritia.Reports.Karot
    // 
    xrTableCell69.Borders = DevExpress.XtraPrinting.BorderSide.Right;
    xrTableCell69.DataBindings.AddRange(new DevExpress.XtraReports.UI.XRBinding[] {
-    new DevExpress.XtraReports.UI.XRBinding("Text", null, "TestCekiciDeney.status", "{0:MM/dd/yyyy}")});
+    new DevExpress.XtraReports.UI.XRBinding("Text", null, "vwGrafikTestCekici.ROrtalama")});
    xrTableCell69.Name = nameof(xrTableCell69);
    xrTableCell69.StylePriority.UseBorders = false;
    xrTableCell69.Text = "xrTableCell69";
@@ -688,7 +685,7 @@ namespace Cyritia.Reports.Karot
    // 
    xrTableCell28.Borders = DevExpress.XtraPrinting.BorderSide.Right;
    xrTableCell28.DataBindings.AddRange(new DevExpress.XtraReports.UI.XRBinding[] {
-    new DevExpress.XtraReports.UI.XRBinding("Text", null, "TestCekiciDeney.aciklama1")});
+    new DevExpress.XtraReports.UI.XRBinding("Text", null, "vwGrafikTestCekici.OrtalamaBasincDayanimi")});
    xrTableCell28.Name = nameof(xrTableCell28);
    xrTableCell28.StylePriority.UseBorders = false;
    xrTableCell28.Text = "xrTableCell28";
@@ -915,7 +912,7 @@ namespace Cyritia.Reports.Karot
    // xrTableCell11
    // 
    xrTableCell11.DataBindings.AddRange(new DevExpress.XtraReports.UI.XRBinding[] {
-    new DevExpress.XtraReports.UI.XRBinding("Text", null, "TestCekiciDeney.test_owner")});
+    new DevExpress.XtraReports.UI.XRBinding("Text", null, "vwGrafikTestCekici.YapiSahibi")});
    xrTableCell11.Font = new System.Drawing.Font("Verdana", 9F, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, ((byte)(162)));
    xrTableCell11.Name = nameof(xrTableCell11);
    xrTableCell11.StylePriority.UseFont = false;
@@ -925,7 +922,7 @@ namespace Cyritia.Reports.Karot
    // xrTableCell10
    // 
    xrTableCell10.DataBindings.AddRange(new DevExpress.XtraReports.UI.XRBinding[] {
-    new DevExpress.XtraReports.UI.XRBinding("Text", null, "TestCekiciDeney.plate_number")});
+    new DevExpress.XtraReports.UI.XRBinding("Text", null, "vwGrafikTestCekici.DeneyIsteyenFirma")});
    xrTableCell10.Name = nameof(xrTableCell10);
    xrTableCell10.Text = "xrTableCell10";
    xrTableCell10.Weight = 2.8205859210425466;
@@ -949,7 +946,7 @@ namespace Cyritia.Reports.Karot
    // xrTableCell14
    // 
    xrTableCell14.DataBindings.AddRange(new DevExpress.XtraReports.UI.XRBinding[] {
-    new DevExpress.XtraReports.UI.XRBinding("Text", null, "TestCekiciDeney.chassis_no")});
+    new DevExpress.XtraReports.UI.XRBinding("Text", null, "vwGrafikTestCekici.AdaPaftaParsel")});
    xrTableCell14.Name = nameof(xrTableCell14);
    xrTableCell14.Text = "xrTableCell14";
    xrTableCell14.Weight = 2.8205858542942877;
@@ -973,7 +970,7 @@ namespace Cyritia.Reports.Karot
    // xrTableCell12
    // 
    xrTableCell12.DataBindings.AddRange(new DevExpress.XtraReports.UI.XRBinding[] {
-    new DevExpress.XtraReports.UI.XRBinding("Text", null, "TestCekiciDeney.customer_name")});
+    new DevExpress.XtraReports.UI.XRBinding("Text", null, "vwGrafikTestCekici.SantiyeAdresi")});
    xrTableCell12.Name = nameof(xrTableCell12);
    xrTableCell12.Text = "xrTableCell12";
    xrTableCell12.Weight = 2.8205858542942877;
@@ -997,7 +994,7 @@ namespace Cyritia.Reports.Karot
    // xrTableCell16
    // 
    xrTableCell16.DataBindings.AddRange(new DevExpress.XtraReports.UI.XRBinding[] {
-    new DevExpress.XtraReports.UI.XRBinding("Text", null, "TestCekiciDeney.hp_result")});
+    new DevExpress.XtraReports.UI.XRBinding("Text", null, "vwGrafikTestCekici.YibfNo")});
    xrTableCell16.Name = nameof(xrTableCell16);
    xrTableCell16.Text = "xrTableCell16";
    xrTableCell16.Weight = 2.4481934981346134;
@@ -1021,7 +1018,7 @@ namespace Cyritia.Reports.Karot
    // xrTableCell2
    // 
    xrTableCell2.DataBindings.AddRange(new DevExpress.XtraReports.UI.XRBinding[] {
-    new DevExpress.XtraReports.UI.XRBinding("Text", null, "TestCekiciDeney.order_no")});
+    new DevExpress.XtraReports.UI.XRBinding("Text", null, "vwGrafikTestCekici.MuteahhitFirma")});
    xrTableCell2.Name = nameof(xrTableCell2);
    xrTableCell2.Text = "xrTableCell2";
    xrTableCell2.Weight = 2.4481934902668003;
@@ -1047,7 +1044,7 @@ namespace Cyritia.Reports.Karot
    // xrTableCell4
    // 
    xrTableCell4.DataBindings.AddRange(new DevExpress.XtraReports.UI.XRBinding[] {
-    new DevExpress.XtraReports.UI.XRBinding("Text", null, "TestCekiciDeney.bearing_weigh")});
+    new DevExpress.XtraReports.UI.XRBinding("Text", null, "vwGrafikTestCekici.AlinmaTarihi")});
    xrTableCell4.Name = nameof(xrTableCell4);
    xrTableCell4.Text = "xrTableCell4";
    xrTableCell4.Weight = 1.0484866863491453;
@@ -1063,7 +1060,7 @@ namespace Cyritia.Reports.Karot
    // xrTableCell6
    // 
    xrTableCell6.DataBindings.AddRange(new DevExpress.XtraReports.UI.XRBinding[] {
-    new DevExpress.XtraReports.UI.XRBinding("Text", null, "TestCekiciDeney.initial_gross_weigh")});
+    new DevExpress.XtraReports.UI.XRBinding("Text", null, "vwGrafikTestCekici.DeneyTarihi")});
    xrTableCell6.Name = nameof(xrTableCell6);
    xrTableCell6.Text = "xrTableCell6";
    xrTableCell6.Weight = 0.7826223041058508;
@@ -1106,7 +1103,7 @@ namespace Cyritia.Reports.Karot
    // xrTableCell21
    // 
    xrTableCell21.DataBindings.AddRange(new DevExpress.XtraReports.UI.XRBinding[] {
-    new DevExpress.XtraReports.UI.XRBinding("Text", null, "TestCekiciDeney.Result.result_name", ResourceStrings.GetMessage(37564))});
+    new DevExpress.XtraReports.UI.XRBinding("Text", null, "vwGrafikTestCekici.MinimumBasincDayanimi", ResourceStrings.GetMessage(37564))});
    xrTableCell21.Name = nameof(xrTableCell21);
    xrTableCell21.Text = "xrTableCell21";
    xrTableCell21.Weight = 1.2055439746779717;
@@ -1122,7 +1119,7 @@ namespace Cyritia.Reports.Karot
    // xrTableCell20
    // 
    xrTableCell20.DataBindings.AddRange(new DevExpress.XtraReports.UI.XRBinding[] {
-    new DevExpress.XtraReports.UI.XRBinding("Text", null, "TestCekiciDeney.done_by")});
+    new DevExpress.XtraReports.UI.XRBinding("Text", null, "vwGrafikTestCekici.BetonYasi")});
    xrTableCell20.Name = nameof(xrTableCell20);
    xrTableCell20.Text = "xrTableCell20";
    xrTableCell20.Weight = 0.899855143078813;
@@ -1167,7 +1164,7 @@ namespace Cyritia.Reports.Karot
    GroupHeader2.Controls.AddRange(new DevExpress.XtraReports.UI.XRControl[] {
     xrTable1});
    GroupHeader2.GroupFields.AddRange(new DevExpress.XtraReports.UI.GroupField[] {
-    new DevExpress.XtraReports.UI.GroupField("LotNo", DevExpress.XtraReports.UI.XRColumnSortOrder.Ascending)});
+    new DevExpress.XtraReports.UI.GroupField("RaporNo", DevExpress.XtraReports.UI.XRColumnSortOrder.Ascending)});
    GroupHeader2.HeightF = 135F;
    GroupHeader2.Level = 1;
    GroupHeader2.Name = nameof(GroupHeader2);
@@ -1220,7 +1217,7 @@ namespace Cyritia.Reports.Karot
    // xrTableCell50
    // 
    xrTableCell50.DataBindings.AddRange(new DevExpress.XtraReports.UI.XRBinding[] {
-    new DevExpress.XtraReports.UI.XRBinding("Text", null, "TestCekiciDeney.stock_no")});
+    new DevExpress.XtraReports.UI.XRBinding("Text", null, "vwGrafikTestCekici.DeneyiYapan")});
    xrTableCell50.Multiline = true;
    xrTableCell50.Name = nameof(xrTableCell50);
    xrTableCell50.Text = "xrTableCell50";
@@ -1230,7 +1227,7 @@ namespace Cyritia.Reports.Karot
    // xrTableCell52
    // 
    xrTableCell52.DataBindings.AddRange(new DevExpress.XtraReports.UI.XRBinding[] {
-    new DevExpress.XtraReports.UI.XRBinding("Text", null, "TestCekiciDeney.lot_stock_no")});
+    new DevExpress.XtraReports.UI.XRBinding("Text", null, "vwGrafikTestCekici.Onaylayan")});
    xrTableCell52.Multiline = true;
    xrTableCell52.Name = nameof(xrTableCell52);
    xrTableCell52.Text = "xrTableCell52";
@@ -1254,7 +1251,7 @@ namespace Cyritia.Reports.Karot
    barCode.AutoModule = true;
    barCode.Borders = DevExpress.XtraPrinting.BorderSide.None;
    barCode.DataBindings.AddRange(new DevExpress.XtraReports.UI.XRBinding[] {
-    new DevExpress.XtraReports.UI.XRBinding("Text", null, "TestCekiciDeney.raporno", "STK-{0}")});
+    new DevExpress.XtraReports.UI.XRBinding("Text", null, "vwGrafikTestCekici.RaporNo", "STK-{0}")});
    barCode.LocationFloat = new DevExpress.Utils.PointFloat(599.0001F, 0F);
    barCode.Name = nameof(barCode);
    barCode.Padding = new DevExpress.XtraPrinting.PaddingInfo(10, 10, 3, 3, 100F);
@@ -1329,7 +1326,7 @@ namespace Cyritia.Reports.Karot
    // xrTableCell35
    // 
    xrTableCell35.DataBindings.AddRange(new DevExpress.XtraReports.UI.XRBinding[] {
-    new DevExpress.XtraReports.UI.XRBinding("Text", null, "TestCekiciDeney.id")});
+    new DevExpress.XtraReports.UI.XRBinding("Text", null, "vwGrafikTestCekici.LabNo")});
    xrTableCell35.Name = nameof(xrTableCell35);
    xrTableCell35.Text = "xrTableCell35";
    xrTableCell35.Weight = 0.6755851505663432;
@@ -1345,7 +1342,7 @@ namespace Cyritia.Reports.Karot
    // xrTableCell37
    // 
    xrTableCell37.DataBindings.AddRange(new DevExpress.XtraReports.UI.XRBinding[] {
-    new DevExpress.XtraReports.UI.XRBinding("Text", null, "TestCekiciDeney.raporno")});
+    new DevExpress.XtraReports.UI.XRBinding("Text", null, "vwGrafikTestCekici.RaporNo")});
    xrTableCell37.Name = nameof(xrTableCell37);
    xrTableCell37.Text = "xrTableCell37";
    xrTableCell37.Weight = 0.8061983282276467;
@@ -1371,7 +1368,7 @@ namespace Cyritia.Reports.Karot
    // xrTableCell39
    // 
    xrTableCell39.DataBindings.AddRange(new DevExpress.XtraReports.UI.XRBinding[] {
-    new DevExpress.XtraReports.UI.XRBinding("Text", null, "TestCekiciDeney.lot_no")});
+    new DevExpress.XtraReports.UI.XRBinding("Text", null, "vwGrafikTestCekici.BakRNo")});
    xrTableCell39.Name = nameof(xrTableCell39);
    xrTableCell39.Text = "xrTableCell6";
    xrTableCell39.Weight = 0.6755851505663432;
@@ -1387,7 +1384,7 @@ namespace Cyritia.Reports.Karot
    // xrTableCell42
    // 
    xrTableCell42.DataBindings.AddRange(new DevExpress.XtraReports.UI.XRBinding[] {
-    new DevExpress.XtraReports.UI.XRBinding("Text", null, "TestCekiciDeney.stock_no", ResourceStrings.GetMessage(37564))});
+    new DevExpress.XtraReports.UI.XRBinding("Text", null, "vwGrafikTestCekici.RaporTarihi", ResourceStrings.GetMessage(37564))});
    xrTableCell42.Name = nameof(xrTableCell42);
    xrTableCell42.Text = "xrTableCell8";
    xrTableCell42.Weight = 0.8061983282276467;
@@ -1408,7 +1405,7 @@ namespace Cyritia.Reports.Karot
    xrLabel2.CanGrow = false;
    xrLabel2.CanShrink = true;
    xrLabel2.DataBindings.AddRange(new DevExpress.XtraReports.UI.XRBinding[] {
-    new DevExpress.XtraReports.UI.XRBinding("Text", null, "TestCekiciDeney.stock_no")});
+    new DevExpress.XtraReports.UI.XRBinding("Text", null, "vwGrafikTestCekici.Baslik1")});
    xrLabel2.Font = new System.Drawing.Font("Verdana", 7F, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, ((byte)(162)));
    xrLabel2.LocationFloat = new DevExpress.Utils.PointFloat(0F, 140F);
    xrLabel2.Multiline = true;
@@ -1454,7 +1451,7 @@ namespace Cyritia.Reports.Karot
     GroupHeader2,
     GroupHeader3,
     GroupFooter1});
-   DataMember = "TestCekiciDeney";
+   DataMember = "vwGrafikTestCekici";
    DataSource = dsGrafik;
    Font = new System.Drawing.Font("Verdana", 9F, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, ((byte)(162)));
    FormattingRuleSheet.AddRange(new DevExpress.XtraReports.UI.FormattingRule[] {
