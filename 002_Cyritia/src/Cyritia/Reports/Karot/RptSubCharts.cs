@@ -57,9 +57,9 @@ namespace Cyritia.Reports.Karot
                     oChart = Detail.Controls.OfType<XRChart>().Single(t => t.Name == exChartName);
                 }
 
-                // Location is copied unchanged, so each added chart starts at its source chart's
-                // position.
-                oKapakChart.Location = oChart.Location;
+                // Each added chart takes its source chart's size and goes below it.
+                oKapakChart.SizeF = oChart.SizeF;
+                oKapakChart.Location = new System.Drawing.Point(oChart.Left, oChart.Bottom);
                 oKapakChart.Name = ResourceStrings.GetMessage(43480) + i;
                 oKapakChart.PaintAppearance.BackColor = oChart.PaintAppearance.BackColor;
                 oKapakChart.PaletteBaseColorNumber = 0;
