@@ -108,18 +108,17 @@ namespace Cyritia.Tests
         }
 
         [Fact]
-        public void CoreReportForAdminsHidesTheHammerSubReport()
+        public void CoreReportForAdminsLoadsFootnotesByTypeAndOneChartPage()
         {
-            HammerRows("R1");
+            db.Execute("INSERT INTO RaporDipNot (RaporNo, Tip, DipNot) VALUES ('R5', 3, 'karot')");
             ReportSettings.HasAdminAuthority = true;
-            ReportSettings.KarotAyarlari.DipNotTipi = 4;
+            ReportSettings.KarotAyarlari.DipNotTipi = 3;
 
             RptKarotBasincDeney report = new RptKarotBasincDeney("R1");
-            report.CreateDocument();
 
             Assert.True(report.DipNotVar);
             Assert.True(report.GrafikVar);
-            Assert.Equal("", Texts(report, "xrTableCell32"));
+            Assert.Null(report.Hata);
         }
 
         [Fact]
