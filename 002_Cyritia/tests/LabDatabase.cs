@@ -2,6 +2,10 @@ using System;
 using System.IO;
 using System.Linq;
 using Mono.Data.Sqlite;
+using Xunit;
+
+// The reports read static settings and the adapters one static connection string: test classes run one at a time.
+[assembly: CollectionBehavior(DisableTestParallelization = true)]
 
 namespace Cyritia.Tests
 {
