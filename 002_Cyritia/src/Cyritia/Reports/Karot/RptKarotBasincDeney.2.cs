@@ -27,7 +27,7 @@ namespace Cyritia.Reports.Karot
                 throw;
             }
         }
-        private sealed class RowIndexFilter
+        internal sealed class RowIndexFilter
         {
             public int index;
             public bool MatchesIndex(DataPoint t)
@@ -58,7 +58,7 @@ namespace Cyritia.Reports.Karot
                 }
             }
         }
-        private static KeyedAverage<string, double> AverageByGroup(IGrouping<string, vwGrafikKarotRow> g)
+        internal static KeyedAverage<string, double> AverageByGroup(IGrouping<string, vwGrafikKarotRow> g)
         {
             try
             {
@@ -78,7 +78,7 @@ namespace Cyritia.Reports.Karot
                 throw;
             }
         }
-        private sealed class GroupValueBinder
+        internal sealed class GroupValueBinder
         {
             public KeyedAverage<string, double> Average;
             public void ApplyAverage(vwGrafikKarotRow t)

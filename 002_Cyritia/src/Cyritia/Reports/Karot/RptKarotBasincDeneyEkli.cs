@@ -72,7 +72,7 @@ namespace Cyritia.Reports.Karot
                 var detayList = new List<DataPoint>();
                 for (var index = 0; index < dsGrafik.vwGrafikKarot.Rows.Count; index++)
                 {
-                    var matcher = new IndexMatcher();
+                    var matcher = new RptKarotBasincDeney.RowIndexFilter();
                     var row = dsGrafik.vwGrafikKarot.Rows[index];
                     var deney = row[ResourceStrings.GetMessage(4274)].ToString();
                     numuneSayisi = ConvertHelper.ToInt32(row[ResourceStrings.GetMessage(3911)]);
@@ -97,7 +97,7 @@ namespace Cyritia.Reports.Karot
                     grafik.ChartName = ResourceStrings.GetMessage(43480) + sonraki;
                     matcher.index = ConvertHelper.ToInt32(row[ResourceStrings.GetMessage(3892)]);
 
-                    var detayListList = detayList.Where(matcher.Matches).ToList();
+                    var detayListList = detayList.Where(matcher.MatchesIndex).ToList();
                     foreach (DataPoint helper5 in detayListList)
                     {
                         // Id is the 1-based row position. Index is the row's own index value.
@@ -148,16 +148,16 @@ namespace Cyritia.Reports.Karot
                     }
                 });
                 // A selector already assigned is kept; only a missing one defaults to
-                // BuildKeyedAverage.
+                // RptKarotBasincDeney.AverageByGroup.
                 if (GroupSelector == null)
                 {
-                    GroupSelector = BuildKeyedAverage;
+                    GroupSelector = RptKarotBasincDeney.AverageByGroup;
                 }
                 foreach (var item in deneyGroup.Select(GroupSelector))
                 {
-                    var applier = new AverageApplier();
+                    var applier = new RptKarotBasincDeney.GroupValueBinder();
                     applier.Average = item;
-                    karotRows.Where(applier.MatchesKey).ToList().ForEach(applier.ApplyAverage);
+                    karotRows.Where(applier.MatchesGroup).ToList().ForEach(applier.ApplyAverage);
                 }
 
                 // Decimal division avoids integer truncation before Ceiling. For example, 10 rows
