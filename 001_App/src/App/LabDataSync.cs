@@ -118,10 +118,10 @@ namespace App
             {
                 UpdateNotifierForm frm = MainForm;
                 ClassDeger = new TrayItem();
-                ClassDeger.Saat = _toplamIslem++;
-                ClassDeger.mesaj = mesaj;
-                ClassDeger.Oncelik = oncelik;
-                ClassDeger.ePostaGonder = ePostaGonder;
+                ClassDeger.Id = _toplamIslem++;
+                ClassDeger.Islem = mesaj;
+                ClassDeger.ImageIndex = oncelik;
+                ClassDeger.ShowToolTipBalon = ePostaGonder;
                 frm.AddItemToList(ClassDeger);
             }
             catch (Exception ex)
@@ -165,15 +165,15 @@ namespace App
                 LogMedium("Sunucuya bağlanılıyor...", false);
                 var oturum = ClientSession.OturumBilgisiGetir();
                 kullanici = new Kullanici();
-                kullanici.kAdi = oturum.kAdi;
+                kullanici.KullaniciAdi = oturum.KullaniciAdi;
                 kullanici.Sifre = oturum.Sifre;
                 _kullanici = kullanici;
                 // The credentials are saved before the service call, so they are stored even when
                 // sign-in fails.
-                GenelIslemler.AyarKaydet("kAdi", oturum.kAdi);
+                GenelIslemler.AyarKaydet("kAdi", oturum.KullaniciAdi);
                 GenelIslemler.AyarKaydet("Sifre", oturum.Sifre);
 
-                _sonuc = _client.cbIslemeBasliyorum(_kullanici);
+                _sonuc = _client.KullaniciSorguTarihiGetir(_kullanici);
                 SonucKontrol(_sonuc);
                 // SonucKontrol returns silently on null, so a null _sonuc reaches this line and
                 // throws. The general catch below then logs it as an error.
@@ -429,10 +429,10 @@ namespace App
                 if (numune != null)
                 {
                     cbNumunelerEksiklerinOlusmasiniSagla(numune, out nNo);
-                    dr_.Numuneno = nNo;
+                    dr_.NumuneNo = nNo;
                 }
 
-                sonuc = _client.cbIslemeBasliyorum(_kullanici, dr_);
+                sonuc = _client.RaporKaydet(_kullanici, dr_);
                 SonucKontrol(sonuc);
                 if (sonuc.Success)
                 {
@@ -502,7 +502,7 @@ namespace App
                 cbButunlukIslemeYolla();
                 cbNumunelerEksiklerinOlusmasiniSagla(dr, out nNo);
 
-                sonuc = _client.cbIslemeBasliyorum(_kullanici, nNo);
+                sonuc = _client.NumuneNoKaydet(_kullanici, nNo);
                 SonucKontrol(sonuc);
                 if (sonuc.Success == true)
                 {
@@ -717,7 +717,7 @@ namespace App
                 servisMusteri = new LabClient.LabService.Musteri();
                 PropertyCopier.CopyProperties(_mus, servisMusteri);
 
-                sonuc = _client.cbIslemeBasliyorum(_kullanici, servisMusteri);
+                sonuc = _client.MusteriKaydet(_kullanici, servisMusteri);
                 SonucKontrol(sonuc);
                 if (sonuc.Success == true)
                 {
@@ -861,7 +861,7 @@ namespace App
                 servisYapi = new Structure();
                 PropertyCopier.CopyProperties(yapi, servisYapi);
 
-                sonuc = _client.cbIslemeBasliyorum(_kullanici, servisYapi);
+                sonuc = _client.YapiKaydet(_kullanici, servisYapi);
                 SonucKontrol(sonuc);
                 if (sonuc.Success == true)
                 {
@@ -1000,7 +1000,7 @@ namespace App
                 servisKullanici = new LabsUsersAda();
                 PropertyCopier.CopyProperties(yapiyonetici, servisKullanici);
 
-                sonuc = _client.cbIslemeBasliyorum(_kullanici, servisKullanici);
+                sonuc = _client.LabsUsersAdaKaydet(_kullanici, servisKullanici);
                 SonucKontrol(sonuc);
                 if (sonuc.Success == true)
                 {
@@ -1150,7 +1150,7 @@ namespace App
                 genelSil.tableName = _sil.tableName;
                 genelSil.RaporNo = _sil.RaporNoAlanAdiDegeri;
 
-                sonuc = client.cbIslemeBasliyorum(kullanici, genelSil);
+                sonuc = client.Delete(kullanici, genelSil);
                 SonucKontrol(sonuc);
                 if (sonuc.Success == true)
                 {

@@ -54,11 +54,11 @@ namespace App
         {
             try
             {
-                progressPanel.Value = value;
+                progressPanel.Progress = value;
                 // A value of 0 also clears the status text.
                 if (value == 0)
                 {
-                    progressPanel.StatusText = "";
+                    progressPanel.FileName = "";
                 }
             }
             catch (Exception ex)
@@ -72,7 +72,7 @@ namespace App
         {
             try
             {
-                progressPanel.StatusText = value;
+                progressPanel.FileName = value;
             }
             catch (Exception ex)
             {
@@ -96,13 +96,13 @@ namespace App
 
                 // A critical alert always gets the error icon, so the switch below is only reached
                 // for the other levels.
-                if (feed.AlertLevel == Priority.Critical && feed.WarningToUser)
+                if (feed.ImageIndex == Priority.Critical && feed.ShowToolTipBalon)
                 {
-                    notifyIcon1.ShowBalloonTip(1000, StringDecryptor.Get(1), feed.AlertText, ToolTipIcon.Error);
+                    notifyIcon1.ShowBalloonTip(1000, StringDecryptor.Get(1), feed.Islem, ToolTipIcon.Error);
                 }
-                else if (feed.WarningToUser)
+                else if (feed.ShowToolTipBalon)
                 {
-                    switch (feed.AlertLevel)
+                    switch (feed.ImageIndex)
                     {
                         case Priority.None:
                         case Priority.Low:
@@ -123,11 +123,11 @@ namespace App
                             // is then not added to the list.
                             throw new SwitchStatementCaseNullValueException(
                                 StringDecryptor.Get(64),
-                                feed.AlertLevel,
+                                feed.ImageIndex,
                                 StringDecryptor.Get(95));
                     }
 
-                    notifyIcon1.ShowBalloonTip(1000, StringDecryptor.Get(1), feed.AlertText, ballonTipIcon);
+                    notifyIcon1.ShowBalloonTip(1000, StringDecryptor.Get(1), feed.Islem, ballonTipIcon);
                     Application.DoEvents();
                 }
                 // Kayıda girilsin
@@ -142,14 +142,14 @@ namespace App
                 {
                     ao = item;
                     li = new ListViewItem();
-                    li.Text = ao.Title;
-                    li.ToolTipText = ao.AlertText;
-                    li.Tag = ao.AlertText;
+                    li.Text = ao.Islem;
+                    li.ToolTipText = ao.Islem;
+                    li.Tag = ao.Islem;
 
                     ListViewItem.ListViewSubItemCollection a = li.SubItems;
 
                     s = new ListViewItem.ListViewSubItem();
-                    s.Text = ao.AlertDate.ToString(StringDecryptor.Get(170));
+                    s.Text = ao.CreatedAt.ToString(StringDecryptor.Get(170));
                     ListViewItem.ListViewSubItem d = a.Add(s);
                     latestAlertsListViewItemList.Add(li);
                 }
@@ -478,7 +478,7 @@ namespace App
         {
             try
             {
-                return item.Weight;
+                return item.IconIndex;
             }
             catch (Exception ex)
             {

@@ -1,0 +1,12 @@
+namespace App
+{
+    using System;
+
+    public static class LogHelper
+    {
+        public static void Error1(Exception ex, long? labId, params string[] degerler)
+        {
+            ExceptionLogger.Kaydet(ex, labId, degerler);
+        }
+    }
+}

@@ -1,0 +1,12 @@
+namespace App
+{
+    using System;
+
+    internal class StatusEventArgs : EventArgs
+    {
+    }
+
+    internal class RequestFailedEventArgs : EventArgs
+    {
+    }
+}
