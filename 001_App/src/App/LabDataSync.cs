@@ -1194,6 +1194,8 @@ namespace App
             try
             {
                 _IslemBulundu = false;
+                // A sign-in that throws leaves _sonuc unset, so an earlier run's result must not stand.
+                _sonuc = null;
                 // A WCF client cannot be reopened once closed. Every run that signs in ends with
                 // _client.Close(), so the next run builds a new client here.
                 if (_client == null || _client.State == CommunicationState.Closed)

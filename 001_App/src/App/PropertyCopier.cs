@@ -8,7 +8,8 @@ namespace App
     {
         /// <summary>
         /// Copies public instance property values onto target properties with the same name,
-        /// ignoring case and "ignorednamepart"; a null source or target does nothing.
+        /// ignoring case and "ignorednamepart"; a null source or target does nothing. Lists and
+        /// targets of a type no value converts to (such as a nested contract) are left to the caller.
         /// </summary>
         public static void CopyProperties(object source, object target)
         {
@@ -18,7 +19,7 @@ namespace App
             }
             PropertyInfo[] sourceProperties = source.GetType().GetProperties(BindingFlags.Instance | BindingFlags.Public);
             PropertyInfo[] targetProperties = target.GetType().GetProperties(BindingFlags.Instance | BindingFlags.Public | BindingFlags.SetProperty);
-            foreach (PropertyInfo sourceProperty in sourceProperties.Where(p => p.PropertyType.Name != "ExcludedTypeName"))
+            foreach (PropertyInfo sourceProperty in sourceProperties.Where(p => p.PropertyType.Name != "List`1"))
             {
                 PropertyInfo current = sourceProperty;
                 // SingleOrDefault throws InvalidOperationException if two target properties match
@@ -37,7 +38,7 @@ namespace App
                         {
                             targetProperty.SetValue(target, value, null);
                         }
-                        else
+                        else if (typeof(IConvertible).IsAssignableFrom(targetType))
                         {
                             // Convert.ChangeType throws when the value cannot be converted, such
                             // as "abc" to int.

@@ -15,6 +15,8 @@ namespace App
         {
             if (disposing && (components != null))
             {
+                // A visible icon's finalizer would talk to the closed display connection.
+                notifyIcon1.Visible = false;
                 components.Dispose();
             }
             base.Dispose(disposing);

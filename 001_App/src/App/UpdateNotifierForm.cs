@@ -52,6 +52,15 @@ namespace App
 
         public void SetProgress(int value)
         {
+            // Called from the sync's worker thread: the control is changed on its own thread.
+            if (InvokeRequired)
+            {
+                if (!IsDisposed)
+                {
+                    BeginInvoke(new Action<int>(SetProgress), value);
+                }
+                return;
+            }
             try
             {
                 progressPanel.Progress = value;
@@ -70,6 +79,15 @@ namespace App
 
         public void SetStatusText(string value)
         {
+            // Called from the sync's worker thread: the control is changed on its own thread.
+            if (InvokeRequired)
+            {
+                if (!IsDisposed)
+                {
+                    BeginInvoke(new Action<string>(SetStatusText), value);
+                }
+                return;
+            }
             try
             {
                 progressPanel.FileName = value;
@@ -84,6 +102,15 @@ namespace App
         // Stuff to do when a new alert has arrived
         public void AddItemToList(TrayItem feed)
         {
+            // Called from the sync's worker thread: the control is changed on its own thread.
+            if (InvokeRequired)
+            {
+                if (!IsDisposed)
+                {
+                    BeginInvoke(new Action<TrayItem>(AddItemToList), feed);
+                }
+                return;
+            }
             System.Windows.Forms.ToolTipIcon ballonTipIcon = default;
             List<ListViewItem> latestAlertsListViewItemList = null;
             TrayItem ao = null;
