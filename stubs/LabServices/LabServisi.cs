@@ -155,13 +155,13 @@ namespace LabServices
             {
                 return null;
             }
-            return File.ReadAllLines(dosya, Encoding.UTF8).Select(s => s.Split('\t')).LastOrDefault(s => s.Length > 4 && s[1] == ad && s[2] == islem);
+            return File.ReadAllLines(dosya, new UTF8Encoding(false)).Select(s => s.Split('\t')).LastOrDefault(s => s.Length > 4 && s[1] == ad && s[2] == islem);
         }
 
         private void Yaz(string ad, string islem, string anahtar, string veri)
         {
             string satir = String.Join("\t", DateTime.Now.ToString("yyyy-MM-dd HH:mm:ss.fff", CultureInfo.InvariantCulture), ad, islem, anahtar, veri.Replace('\t', ' ').Replace('\r', ' ').Replace('\n', ' '));
-            File.AppendAllText(dosya, satir + Environment.NewLine, Encoding.UTF8);
+            File.AppendAllText(dosya, satir + Environment.NewLine, new UTF8Encoding(false));
         }
 
         private static string Xml(object kayit)

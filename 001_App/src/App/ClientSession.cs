@@ -21,10 +21,16 @@ namespace App
         }
 
         /// <summary>
-        /// Forgets the credentials held in memory; the stored ones stay.
+        /// Ends the session: credentials the server sent are stored for the next start, then
+        /// forgotten in memory.
         /// </summary>
         public static void LogOut()
         {
+            if (GenelIslemler.kAdi != null)
+            {
+                GenelIslemler.AyarKaydet("kAdi", GenelIslemler.kAdi);
+                GenelIslemler.AyarKaydet("Sifre", GenelIslemler.Sifre);
+            }
             GenelIslemler.kAdi = null;
             GenelIslemler.Sifre = null;
         }
