@@ -1,5 +1,6 @@
-// Stand-in for the remote LabServices service: the seven operations of ILabServices. A call with an unknown user or a
-// wrong password is refused; a record without its key is refused with a message; every record taken is appended to the
+// Stand-in for the remote LabServices service: the seven operations of ILabServices. A sign-in with an unknown user or a
+// wrong password is refused, and so is a record sent without a sign-in or with other credentials than it; a record
+// without its key is refused with a message; every record taken is appended to the
 // record file, one line each: time, user, operation, key, the record as XML. The sign-in answers the user's previous
 // sign-in time from that file (null the first time).
 namespace LabServices
@@ -24,6 +25,7 @@ namespace LabServices
         private readonly string duyuru;
         private readonly Dictionary<string, string> sifreler = new Dictionary<string, string>();
         private readonly Dictionary<string, string> yeniSifreler = new Dictionary<string, string>();
+        private readonly Dictionary<string, string> oturumlar = new Dictionary<string, string>();
 
         public LabServisi(string dosya, string kullanicilar, string guncelleme, string duyuru)
         {
@@ -48,8 +50,9 @@ namespace LabServices
             SonucOfNullableOfdateTime5F2dSckg sonuc = new SonucOfNullableOfdateTime5F2dSckg();
             lock (kilit)
             {
-                if (Dogrula(kullanici, sonuc))
+                if (Dogrula(kullanici, sonuc, true))
                 {
+                    oturumlar[kullanici.KullaniciAdi] = kullanici.Sifre;
                     string[] onceki = SonSatir(kullanici.KullaniciAdi, Oturum);
                     sonuc.Data = onceki == null ? (DateTime?)null : DateTime.ParseExact(onceki[0], "yyyy-MM-dd HH:mm:ss.fff", CultureInfo.InvariantCulture);
                     Yaz(kullanici.KullaniciAdi, Oturum, "", "");
@@ -96,7 +99,7 @@ namespace LabServices
             Sonuc sonuc = new Sonuc();
             lock (kilit)
             {
-                if (!Dogrula(kullanici, sonuc))
+                if (!Dogrula(kullanici, sonuc, false))
                 {
                     return sonuc;
                 }
@@ -113,19 +116,22 @@ namespace LabServices
         }
 
         /// <summary>
-        /// Checks the user and password and fills in what the reply orders: a new password once, the
-        /// message once per user, the update on every reply.
+        /// Checks the user and password (a record: those of the user's sign-in) and fills in what
+        /// the reply orders: a new password at sign-in, the message once per user, the update on
+        /// every reply. A new password counts from the next sign-in.
         /// </summary>
-        private bool Dogrula(Kullanici kullanici, Sonuc sonuc)
+        private bool Dogrula(Kullanici kullanici, Sonuc sonuc, bool oturumAc)
         {
             string ad = kullanici == null ? null : kullanici.KullaniciAdi;
-            if (ad == null || !sifreler.ContainsKey(ad) || GecerliSifre(ad) != kullanici.Sifre)
+            string oturumSifresi;
+            if (ad == null || !sifreler.ContainsKey(ad)
+                || (oturumAc ? GecerliSifre(ad) != kullanici.Sifre : !oturumlar.TryGetValue(ad, out oturumSifresi) || oturumSifresi != kullanici.Sifre))
             {
                 sonuc.Message = "Kullanıcı adı veya şifre hatalı.";
                 return false;
             }
             string yeni;
-            if (yeniSifreler.TryGetValue(ad, out yeni) && kullanici.Sifre != yeni)
+            if (oturumAc && yeniSifreler.TryGetValue(ad, out yeni) && kullanici.Sifre != yeni)
             {
                 Yaz(ad, "SifreDegisti", yeni, "");
                 sonuc.kAdi = ad;

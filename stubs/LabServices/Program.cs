@@ -11,20 +11,26 @@ namespace LabServices
 
     public static class Program
     {
+        /// <summary>
+        /// Arguments, each in place of its setting: port, record file, users, update, message.
+        /// </summary>
         private static void Main(string[] args)
         {
-            int port = int.Parse(args.Length > 0 ? args[0] : ConfigurationManager.AppSettings["port"]);
-            string dosya = args.Length > 1 ? args[1] : ConfigurationManager.AppSettings["kayitDosyasi"];
-            ServiceHost host = Baslat(port, dosya, ConfigurationManager.AppSettings["kullanicilar"],
-                ConfigurationManager.AppSettings["guncelleme"], ConfigurationManager.AppSettings["duyuru"]);
-            Console.WriteLine("LabServices: {0}, kayıtlar: {1}", host.BaseAddresses[0], dosya);
+            string[] ayarlar = { "port", "kayitDosyasi", "kullanicilar", "guncelleme", "duyuru" };
+            string[] degerler = new string[ayarlar.Length];
+            for (int i = 0; i < ayarlar.Length; i++)
+            {
+                degerler[i] = args.Length > i ? args[i] : ConfigurationManager.AppSettings[ayarlar[i]];
+            }
+            ServiceHost host = Baslat(int.Parse(degerler[0]), degerler[1], degerler[2], degerler[3], degerler[4]);
+            Console.WriteLine("LabServices: {0}, kayıtlar: {1}", host.BaseAddresses[0], degerler[1]);
             Thread.Sleep(Timeout.Infinite);
         }
 
         /// <summary>
         /// Opens the service at http://127.0.0.1:port/LabServices.
         /// </summary>
-        public static ServiceHost Baslat(int port, string dosya, string kullanicilar, string guncelleme, string duyuru)
+        private static ServiceHost Baslat(int port, string dosya, string kullanicilar, string guncelleme, string duyuru)
         {
             LabServisi servis = new LabServisi(dosya, kullanicilar, guncelleme, duyuru);
             ServiceHost host = new ServiceHost(servis, new Uri(String.Format("http://127.0.0.1:{0}/LabServices", port)));

@@ -1,0 +1,223 @@
+using System;
+using System.Collections.Generic;
+using System.Drawing;
+using System.Linq;
+using System.Windows.Forms;
+using App;
+using App.Tests;
+using Xunit;
+
+[assembly: CollectionBehavior(DisableTestParallelization = true)]
+
+namespace App.Tests
+{
+    public class LabDataSyncTests
+    {
+        private const string Kayitlar = @"
+            INSERT INTO Musteri (MusteriNo, Mstr_Unvan, Adres) VALUES ('M1', 'Yıldız İnşaat', 'Ankara');
+            INSERT INTO NumuneNo (NumuneKayitTipi, AnaNumuneNo, MusteriNo, Yer) VALUES ('N1', 'N1', 'M1', 'Kolon');
+            INSERT INTO Beton (NumuneKayitTipi, BetonSinifi) VALUES ('N1', 'C30');
+            INSERT INTO BetonNumune (NumuneKayitTipi, Yas, Dayanim) VALUES ('N1', 7, 21.5), ('N1', 28, 33.2);
+            INSERT INTO Raporlar (RaporNo, NumuneNo, AnaRaporNo, MusteriNo, Idx) VALUES ('R1', 'N1', 'R1', 'M1', '7d3c1b6e-0f2a-4c55-9b1e-2f6a0c9d8e11');
+            INSERT INTO Yapi (Yapi_Isim, MusteriNo, Sehir, Yibf) VALUES ('Yapı 1', 'M1', 'Ankara', 12345);
+            INSERT INTO YapiUsers (UserName, YapiAdi, Ada) VALUES ('ahmet', 'Yapı 1', '101');
+            INSERT INTO SilinenKayitlar (Aciklama, tableName, RaporNoAlanAdi, RaporNoAlanAdiDegeri) VALUES ('R0 silindi', 'Raporlar', 'RaporNo', 'R0')";
+
+        [Fact]
+        public void Start_places_the_window_and_runs_a_first_sync()
+        {
+            using (Ortam o = new Ortam())
+            {
+                o.Sql(Kayitlar);
+                o.Form.Show();
+                Rectangle alan = Screen.PrimaryScreen.WorkingArea;
+                Assert.Equal(new[] { alan.Right, alan.Bottom }, new[] { o.Form.Right, o.Form.Bottom });
+                Assert.True(Ortam.Bekle(() => o.Liste().Contains("Aktarım tamamlandı.") && o.Menu("&Tümünü Gor. Geldi İşaretle").Enabled));
+                Assert.Contains("LabsUsersAdaKaydet", o.Islemler());
+                Assert.Equal(2L, o.Deger("SELECT Tip FROM GuncellemeIstatistik"));
+            }
+        }
+
+        [Fact]
+        public void RunSync_sends_the_six_steps_sets_the_flags_and_writes_audit_rows()
+        {
+            using (Ortam o = new Ortam())
+            {
+                o.Sql(Kayitlar);
+                LabDataSync.RunSync();
+
+                Assert.Equal(new[] { "KullaniciSorguTarihiGetir", "Sil", "RaporKaydet", "NumuneNoKaydet", "MusteriKaydet", "YapiKaydet", "LabsUsersAdaKaydet" }, o.Islemler());
+                string rapor = o.Alinanlar().Single(s => s[2] == "RaporKaydet")[4];
+                Assert.Contains("<BetonNumuneler><BetonNumune><Dayanim>21.5</Dayanim><Yas>7</Yas></BetonNumune>", rapor);
+                Assert.Contains("<Unvan>Yıldız İnşaat</Unvan>", o.Alinanlar().Single(s => s[2] == "MusteriKaydet")[4]);
+                Assert.Equal("1|1|1|1|1|0", o.Deger(@"SELECT (SELECT ckanabilir FROM Raporlar) || '|' || (SELECT ckanabilir FROM NumuneNo) || '|' ||
+                    (SELECT ckanabilir FROM Musteri) || '|' || (SELECT ckanabilir FROM Yapi) || '|' || (SELECT ckanabilir FROM YapiUsers) || '|' ||
+                    (SELECT ckanabilir FROM SilinenKayitlar)"));
+                Assert.Equal(6L, o.Deger("SELECT COUNT(*) FROM YapilanIslemler WHERE ePostaGonder = 1"));
+                Assert.Equal(-1L, o.Deger("SELECT IslemPeriyod FROM Bilgisayar"));
+                Assert.Equal("Aktarım tamamlandı.", o.Liste().Last());
+            }
+        }
+
+        [Fact]
+        public void Manual_menu_item_starts_another_sync()
+        {
+            using (Ortam o = new Ortam())
+            {
+                o.Form.Show();
+                ToolStripItem elle = o.Menu("&Tümünü Gor. Geldi İşaretle");
+                Assert.True(Ortam.Bekle(() => o.Liste().Contains("Aktarılacak kayıt bulunamadı.") && elle.Enabled));
+                elle.PerformClick();
+                Assert.True(Ortam.Bekle(() => o.Liste().Count(s => s == "Aktarılacak kayıt bulunamadı.") == 2));
+                Assert.Equal(2, o.Islemler().Count);
+            }
+        }
+
+        [Fact]
+        public void Alerts_are_listed_by_priority_at_most_100_with_progress_and_status()
+        {
+            using (Ortam o = new Ortam(false))
+            {
+                Priority[] oncelikler = { Priority.Low, Priority.Critical, Priority.None, Priority.High, Priority.Critical, Priority.Medium };
+                for (int i = 0; i < oncelikler.Length; i++)
+                {
+                    o.Form.AddItemToList(new TrayItem { Id = i, Islem = oncelikler[i] + " " + i, ImageIndex = oncelikler[i] });
+                }
+                Assert.Equal(new[] { "Critical 1", "Critical 4", "High 3", "Medium 5", "Low 0", "None 2" }, o.Liste());
+                for (int i = 0; i < 110; i++)
+                {
+                    o.Form.AddItemToList(new TrayItem { Islem = "x", ImageIndex = Priority.Low });
+                }
+                Assert.Equal(100, o.Liste().Count);
+                Assert.DoesNotContain("None 2", o.Liste());
+
+                o.Form.SetProgress(40);
+                o.Form.SetStatusText("R5");
+                Assert.Equal(40, Bul<ProgressBar>(o.Form).Value);
+                Assert.Equal("Bekleyiniz. Dosya güncelleniyor: R5", Bul<Label>(o.Form).Text);
+            }
+        }
+
+        [Fact]
+        public void Show_hide_toggles_and_fades_and_quit_closes()
+        {
+            using (Ortam o = new Ortam())
+            {
+                o.Form.Show();
+                Assert.True(Ortam.Bekle(() => o.Liste().Contains("Aktarılacak kayıt bulunamadı.") && o.Menu("&Tümünü Gor. Geldi İşaretle").Enabled));
+                ToolStripItem gosterGizle = o.Form.ContextMenuStrip.Items[0];
+                gosterGizle.PerformClick();
+                Assert.True(Ortam.Bekle(() => !o.Form.Visible));
+                Assert.Equal("333", gosterGizle.Text);
+                Assert.Equal(1d, o.Form.Opacity);
+                gosterGizle.PerformClick();
+                Assert.True(o.Form.Visible);
+                Assert.Equal("Gay&ret", gosterGizle.Text);
+                o.Menu("Tüm&ünü Temizle [x]").PerformClick();
+                Assert.True(o.Form.IsDisposed);
+            }
+        }
+
+        [Fact]
+        public void Reply_with_new_credentials_and_an_update_keeps_them_and_logs_out()
+        {
+            using (Ortam o = new Ortam(kullanicilar: "lab:lab123>yeni456", guncelleme: "2.0"))
+            {
+                o.Sql("INSERT INTO Musteri (MusteriNo) VALUES ('M1')");
+                LabDataSync.RunSync();
+                Assert.Equal("yeni456", o.Deger("SELECT Deger FROM Ayarlar WHERE Anahtar = 'Sifre'"));
+                Assert.Null(GenelIslemler.kAdi);
+                Assert.Equal("1", o.Deger("SELECT ckanabilir FROM Musteri"));
+                LabDataSync.RunSync();
+                Assert.Equal(2, o.Islemler().Count(s => s == "KullaniciSorguTarihiGetir"));
+            }
+        }
+
+        [Fact]
+        public void Lock_held_by_another_machine_stops_the_run_until_it_runs_out()
+        {
+            using (Ortam o = new Ortam())
+            {
+                o.Sql("INSERT INTO Bilgisayar VALUES ('BASKA', 15, datetime('now', 'localtime'))");
+                LabDataSync.RunSync();
+                Assert.Empty(o.Islemler());
+                Assert.Contains("Aktarım başka bir bilgisayarda sürüyor: BASKA", o.Liste());
+
+                o.Sql("UPDATE Bilgisayar SET GuncellemeTarihi = datetime('now', 'localtime', '-20 seconds')");
+                LabDataSync.RunSync();
+                Assert.Equal(new[] { "KullaniciSorguTarihiGetir" }, o.Islemler());
+            }
+        }
+
+        [Fact]
+        public void Refused_record_is_flagged_0_and_the_run_says_so()
+        {
+            using (Ortam o = new Ortam())
+            {
+                o.Sql("INSERT INTO Raporlar (RaporNo, AnaRaporNo) VALUES ('R1', 'R1'), ('R2', NULL)");
+                LabDataSync.RunSync();
+                Assert.Equal("1", o.Deger("SELECT ckanabilir FROM Raporlar WHERE RaporNo = 'R1'"));
+                Assert.Equal("0", o.Deger("SELECT ckanabilir FROM Raporlar WHERE RaporNo = 'R2'"));
+                Assert.Equal(0L, o.Deger("SELECT ePostaGonder FROM YapilanIslemler WHERE RaporNo = 'R2'"));
+                Assert.Contains("Aktarılamayan rapor: R2", o.Liste());
+                Assert.Contains("Aktarım tamamlandı, bazı kayıtlar aktarılamadı.", o.Liste());
+            }
+        }
+
+        [Fact]
+        public void Server_down_leaves_flags_as_they_were_even_after_a_good_run()
+        {
+            using (Ortam o = new Ortam())
+            {
+                o.Sql("INSERT INTO Raporlar (RaporNo, AnaRaporNo) VALUES ('R1', 'R1')");
+                LabDataSync.RunSync();
+                o.SunucuyuDurdur();
+                o.Sql("INSERT INTO Raporlar (RaporNo, AnaRaporNo) VALUES ('R2', 'R2'); INSERT INTO Musteri (MusteriNo) VALUES ('M1')");
+                LabDataSync.RunSync();
+                Assert.Equal(DBNull.Value, o.Deger("SELECT ckanabilir FROM Raporlar WHERE RaporNo = 'R2'"));
+                Assert.Equal("0", o.Deger("SELECT ckanabilir FROM Musteri"));
+                Assert.Equal(1L, o.Deger("SELECT COUNT(*) FROM YapilanIslemler"));
+                Assert.Contains("Lab Erp Sunucusuna Veri Gönderilemiyor...", o.Liste());
+            }
+        }
+
+        private static T Bul<T>(Control kap) where T : Control
+        {
+            return kap.Controls.OfType<T>().FirstOrDefault() ?? kap.Controls.Cast<Control>().Select(Bul<T>).FirstOrDefault(c => c != null);
+        }
+    }
+
+    public class PropertyCopierTests
+    {
+        public class Kaynak
+        {
+            public string Sayi { get; set; }
+            public int Yas { get; set; }
+            public string Alt { get; set; }
+            public List<int> Liste { get; set; }
+            public string Bos { get; set; }
+        }
+
+        public class Hedef
+        {
+            public int Sayi { get; set; }
+            public int? Yas { get; set; }
+            public Hedef Alt { get; set; }
+            public List<string> Liste { get; set; }
+            public int Bos { get; set; } = 5;
+        }
+
+        [Fact]
+        public void Converts_by_name_skips_lists_and_nested_types_and_throws_on_bad_values()
+        {
+            Hedef hedef = new Hedef();
+            PropertyCopier.CopyProperties(new Kaynak { Sayi = "12", Yas = 7, Alt = "x", Liste = new List<int> { 1 } }, hedef);
+            Assert.Equal(12, hedef.Sayi);
+            Assert.Equal(7, hedef.Yas);
+            Assert.Null(hedef.Alt);
+            Assert.Null(hedef.Liste);
+            Assert.Equal(0, hedef.Bos);
+            Assert.Throws<FormatException>(() => PropertyCopier.CopyProperties(new Kaynak { Sayi = "abc" }, new Hedef()));
+        }
+    }
+}
