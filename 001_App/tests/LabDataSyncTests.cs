@@ -44,7 +44,7 @@ namespace App.Tests
             using (Ortam o = new Ortam())
             {
                 o.Sql(Kayitlar);
-                LabDataSync.RunSync();
+                o.Aktar();
 
                 Assert.Equal(new[] { "KullaniciSorguTarihiGetir", "Sil", "RaporKaydet", "NumuneNoKaydet", "MusteriKaydet", "YapiKaydet", "LabsUsersAdaKaydet" }, o.Islemler());
                 string rapor = o.Alinanlar().Single(s => s[2] == "RaporKaydet")[4];
@@ -124,11 +124,11 @@ namespace App.Tests
             using (Ortam o = new Ortam(kullanicilar: "lab:lab123>yeni456", guncelleme: "2.0"))
             {
                 o.Sql("INSERT INTO Musteri (MusteriNo) VALUES ('M1')");
-                LabDataSync.RunSync();
+                o.Aktar();
                 Assert.Equal("yeni456", o.Deger("SELECT Deger FROM Ayarlar WHERE Anahtar = 'Sifre'"));
                 Assert.Null(GenelIslemler.kAdi);
                 Assert.Equal("1", o.Deger("SELECT ckanabilir FROM Musteri"));
-                LabDataSync.RunSync();
+                o.Aktar();
                 Assert.Equal(2, o.Islemler().Count(s => s == "KullaniciSorguTarihiGetir"));
             }
         }
@@ -139,12 +139,12 @@ namespace App.Tests
             using (Ortam o = new Ortam())
             {
                 o.Sql("INSERT INTO Bilgisayar VALUES ('BASKA', 15, datetime('now', 'localtime'))");
-                LabDataSync.RunSync();
+                o.Aktar();
                 Assert.Empty(o.Islemler());
                 Assert.Contains("Aktarım başka bir bilgisayarda sürüyor: BASKA", o.Liste());
 
                 o.Sql("UPDATE Bilgisayar SET GuncellemeTarihi = datetime('now', 'localtime', '-20 seconds')");
-                LabDataSync.RunSync();
+                o.Aktar();
                 Assert.Equal(new[] { "KullaniciSorguTarihiGetir" }, o.Islemler());
             }
         }
@@ -155,7 +155,7 @@ namespace App.Tests
             using (Ortam o = new Ortam())
             {
                 o.Sql("INSERT INTO Raporlar (RaporNo, AnaRaporNo) VALUES ('R1', 'R1'), ('R2', NULL)");
-                LabDataSync.RunSync();
+                o.Aktar();
                 Assert.Equal("1", o.Deger("SELECT ckanabilir FROM Raporlar WHERE RaporNo = 'R1'"));
                 Assert.Equal("0", o.Deger("SELECT ckanabilir FROM Raporlar WHERE RaporNo = 'R2'"));
                 Assert.Equal(0L, o.Deger("SELECT ePostaGonder FROM YapilanIslemler WHERE RaporNo = 'R2'"));
@@ -170,10 +170,10 @@ namespace App.Tests
             using (Ortam o = new Ortam())
             {
                 o.Sql("INSERT INTO Raporlar (RaporNo, AnaRaporNo) VALUES ('R1', 'R1')");
-                LabDataSync.RunSync();
+                o.Aktar();
                 o.SunucuyuDurdur();
                 o.Sql("INSERT INTO Raporlar (RaporNo, AnaRaporNo) VALUES ('R2', 'R2'); INSERT INTO Musteri (MusteriNo) VALUES ('M1')");
-                LabDataSync.RunSync();
+                o.Aktar();
                 Assert.Equal(DBNull.Value, o.Deger("SELECT ckanabilir FROM Raporlar WHERE RaporNo = 'R2'"));
                 Assert.Equal("0", o.Deger("SELECT ckanabilir FROM Musteri"));
                 Assert.Equal(1L, o.Deger("SELECT COUNT(*) FROM YapilanIslemler"));

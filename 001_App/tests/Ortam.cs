@@ -31,11 +31,24 @@ namespace App.Tests
                 if (komut.Trim().Length > 0) Veritabani.Calistir(komut);
             }
             KayitDosyasi = Path.Combine(klasor, "LabServices.kayit");
-            if (sunucu) SunucuyuBaslat(kullanicilar, guncelleme);
             GenelIslemler.kAdi = null;
             GenelIslemler.Sifre = null;
             Form = new UpdateNotifierForm();
+            // With its handle made, the form takes the sync's lines on this thread, as in the program.
+            IntPtr handle = Form.Handle;
             LabDataSync.MainForm = Form;
+            if (sunucu) SunucuyuBaslat(kullanicilar, guncelleme);
+        }
+
+        /// <summary>
+        /// One LabDataSync.RunSync on a worker thread, as the form's BackgroundWorker runs it.
+        /// </summary>
+        internal void Aktar()
+        {
+            Thread islem = new Thread(LabDataSync.RunSync);
+            islem.Start();
+            Bekle(() => !islem.IsAlive);
+            for (int i = 0; i < 10; i++) Application.DoEvents();
         }
 
         internal void Sql(string sql)
