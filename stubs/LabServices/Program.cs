@@ -34,7 +34,8 @@ namespace LabServices
         {
             LabServisi servis = new LabServisi(dosya, kullanicilar, guncelleme, duyuru);
             ServiceHost host = new ServiceHost(servis, new Uri(String.Format("http://127.0.0.1:{0}/LabServices", port)));
-            host.AddServiceEndpoint(typeof(ILabServices), new BasicHttpBinding(), "");
+            // Exact: the listener takes 127.0.0.1 only, not every address of the machine.
+            host.AddServiceEndpoint(typeof(ILabServices), new BasicHttpBinding { HostNameComparisonMode = HostNameComparisonMode.Exact }, "");
             host.Open();
             return host;
         }
