@@ -46,7 +46,7 @@ CREATE TABLE Ayarlar (Anahtar TEXT PRIMARY KEY, Deger TEXT);
 -- per test kind. Dates are text (yyyy-MM-dd). vwGrafikKarot holds each column once: its lower-case twins (onaylayan, aks,
 -- dosya, karotno) cannot sit beside Onaylayan, Aks, Dosya, KarotNo in SQLite, which compares names case-insensitively.
 
-CREATE TABLE BetonNumune (
+CREATE TABLE BetonDeney (
     "LabNo" TEXT,
     "RaporNo" TEXT,
     "BakRNo" TEXT,
@@ -101,9 +101,9 @@ CREATE TABLE BetonNumune (
 CREATE VIEW vwGrafik AS
     SELECT *, CAST(DosyaProgram AS INTEGER) AS Program, Dosya AS MuayeneSiraNo, CAST(DosyaSira AS INTEGER) AS SiraNo,
         CAST(BetonYasi AS INTEGER) AS Gun
-    FROM BetonNumune;
+    FROM BetonDeney;
 
-CREATE TABLE CelikNumune (
+CREATE TABLE CelikDeney (
     "LabNo" TEXT,
     "RaporNo" TEXT,
     "BakRNo" TEXT,
@@ -150,9 +150,9 @@ CREATE TABLE CelikNumune (
     "ToplamIhzarat" REAL
 );
 
-CREATE VIEW vwGrafikCelik AS SELECT * FROM CelikNumune;
+CREATE VIEW vwGrafikCelik AS SELECT * FROM CelikDeney;
 
-CREATE TABLE KarotNumune (
+CREATE TABLE KarotDeney (
     "LabNo" TEXT,
     "RaporNo" TEXT,
     "BakRNo" TEXT,
@@ -191,9 +191,9 @@ CREATE TABLE KarotNumune (
     "KirimTarih" TEXT
 );
 
-CREATE VIEW vwGrafikKarot AS SELECT * FROM KarotNumune;
+CREATE VIEW vwGrafikKarot AS SELECT * FROM KarotDeney;
 
-CREATE TABLE TestCekiciNumune (
+CREATE TABLE TestCekiciDeney (
     "TNSayi" INTEGER NOT NULL PRIMARY KEY,
     "Belediye" TEXT,
     "LabNo" TEXT,
@@ -225,7 +225,7 @@ CREATE TABLE TestCekiciNumune (
     "MinimumBasincDayanimi" REAL
 );
 
-CREATE VIEW vwGrafikTestCekici AS SELECT * FROM TestCekiciNumune;
+CREATE VIEW vwGrafikTestCekici AS SELECT * FROM TestCekiciDeney;
 
 -- Report footnotes (Tip: 1 Beton, 2 Celik, 3 Karot, 4 TestCekici) and, in file_content, a stored report layout (file_type 4).
 CREATE TABLE RaporDipNot (

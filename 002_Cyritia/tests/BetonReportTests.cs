@@ -42,7 +42,7 @@ namespace Cyritia.Tests
 
         private void Numune(string labNo, int yas, double dayanim)
         {
-            db.Execute("INSERT INTO BetonNumune (RaporNo, LabNo, BetonYasi, BasincDayanimi, DosyaProgram, DosyaSira, Dosya, Slamp) " +
+            db.Execute("INSERT INTO BetonDeney (RaporNo, LabNo, BetonYasi, BasincDayanimi, DosyaProgram, DosyaSira, Dosya, Slamp) " +
                 "VALUES ('R1', @p0, @p1, @p2, '6', '1', '/yok.txt', 0)", labNo, yas, dayanim);
         }
 

@@ -36,7 +36,7 @@ namespace Cyritia.Tests
 
         private void CelikSatiri(string raporNo, string irsaliye, double anmaCap)
         {
-            db.Execute("INSERT INTO CelikNumune (RaporNo, Irsaliye, TeminYeri, AnmaCap, AlinmaTarihi) VALUES (@p0, @p1, 'Depo', @p2, '2024-03-05')",
+            db.Execute("INSERT INTO CelikDeney (RaporNo, Irsaliye, TeminYeri, AnmaCap, AlinmaTarihi) VALUES (@p0, @p1, 'Depo', @p2, '2024-03-05')",
                 raporNo, irsaliye, anmaCap);
         }
 

@@ -11,8 +11,8 @@ namespace Cyritia.Tests
         {
             using (LabDatabase db = new LabDatabase())
             {
-                db.Execute("INSERT INTO BetonNumune (RaporNo, DosyaProgram, DosyaSira, Dosya, BetonYasi, KirilmaYuku, RaporTarihi, Baslik1, Slamp) VALUES (@p0, '6', '2', '/data/a.txt', 28, 512.5, '2024-03-01', 'B', 10)", "R1");
-                db.Execute("INSERT INTO BetonNumune (RaporNo, DosyaProgram, DosyaSira, Dosya, BetonYasi, Baslik1, Slamp) VALUES ('R2', '4', '1', '/data/b.txt', 7, 'B', 10)");
+                db.Execute("INSERT INTO BetonDeney (RaporNo, DosyaProgram, DosyaSira, Dosya, BetonYasi, KirilmaYuku, RaporTarihi, Baslik1, Slamp) VALUES (@p0, '6', '2', '/data/a.txt', 28, 512.5, '2024-03-01', 'B', 10)", "R1");
+                db.Execute("INSERT INTO BetonDeney (RaporNo, DosyaProgram, DosyaSira, Dosya, BetonYasi, Baslik1, Slamp) VALUES ('R2', '4', '1', '/data/b.txt', 7, 'B', 10)");
                 DsGrafik ds = new DsGrafik();
 
                 int count = new vwGrafikTableAdapter().Fill(ds.vwGrafik, "R1");
@@ -52,10 +52,10 @@ namespace Cyritia.Tests
         {
             using (LabDatabase db = new LabDatabase())
             {
-                db.Execute("INSERT INTO CelikNumune (RaporNo, AnmaCap, Akma, DosyaSira) VALUES ('R1', 12, 420.5, '2')");
-                db.Execute("INSERT INTO CelikNumune (RaporNo, AnmaCap, Akma, DosyaSira) VALUES ('R1', 10, 410, '1')");
-                db.Execute("INSERT INTO KarotNumune (RaporNo, KarotNo, Aks, \"KirilmaYükü\") VALUES ('R1', 3, 'A-1', 250.5)");
-                db.Execute("INSERT INTO TestCekiciNumune (TNSayi, RaporNo, YibfNo, Aks, ROrtalama) VALUES (7, 'R1', 1234, 'B', 31.5)");
+                db.Execute("INSERT INTO CelikDeney (RaporNo, AnmaCap, Akma, DosyaSira) VALUES ('R1', 12, 420.5, '2')");
+                db.Execute("INSERT INTO CelikDeney (RaporNo, AnmaCap, Akma, DosyaSira) VALUES ('R1', 10, 410, '1')");
+                db.Execute("INSERT INTO KarotDeney (RaporNo, KarotNo, Aks, \"KirilmaYükü\") VALUES ('R1', 3, 'A-1', 250.5)");
+                db.Execute("INSERT INTO TestCekiciDeney (TNSayi, RaporNo, YibfNo, Aks, ROrtalama) VALUES (7, 'R1', 1234, 'B', 31.5)");
                 DsGrafik ds = new DsGrafik();
 
                 new vwGrafikCelikTableAdapter().FillByGroupFooter(ds.vwGrafikCelik, "R1");

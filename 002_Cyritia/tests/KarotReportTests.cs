@@ -51,7 +51,7 @@ namespace Cyritia.Tests
 
         private void HammerRows(string raporNo)
         {
-            db.Execute("INSERT INTO TestCekiciNumune (TNSayi, RaporNo, BlokKat, ROrtalama) VALUES (1, @p0, 'B1', 32.5), (2, @p0, 'B2', 30)", raporNo);
+            db.Execute("INSERT INTO TestCekiciDeney (TNSayi, RaporNo, BlokKat, ROrtalama) VALUES (1, @p0, 'B1', 32.5), (2, @p0, 'B2', 30)", raporNo);
             db.Execute("INSERT INTO RaporDipNot (RaporNo, Tip, DipNot, file_type) VALUES (@p0, 4, 'dip not', 0)", raporNo);
         }
 
@@ -73,7 +73,7 @@ namespace Cyritia.Tests
         [Fact]
         public void HammerReportWithoutFootnoteStopsUnlessOperator()
         {
-            db.Execute("INSERT INTO TestCekiciNumune (TNSayi, RaporNo, BlokKat) VALUES (1, 'R2', 'B1')");
+            db.Execute("INSERT INTO TestCekiciDeney (TNSayi, RaporNo, BlokKat) VALUES (1, 'R2', 'B1')");
 
             RptTestCekiciDeney refused = new RptTestCekiciDeney("R2");
             ReportSettings.IsLoginOperator = true;
