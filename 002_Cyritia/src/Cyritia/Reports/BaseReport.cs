@@ -2,6 +2,7 @@ using DevExpress.XtraPrinting.BarCode;
 using DevExpress.XtraReports.UI;
 using Helpers;
 using System;
+using System.Linq;
 using System.Text;
 
 namespace Cyritia.Reports
@@ -81,6 +82,15 @@ namespace Cyritia.Reports
             }
         }
 
+
+        /// <summary>Shows or hides the detail rows; the reports show them once their checks have passed.</summary>
+        protected void SetDetailVisible(bool visible)
+        {
+            foreach (DetailBand detail in Bands.OfType<DetailBand>())
+            {
+                detail.Visible = visible;
+            }
+        }
 
         public virtual void ApplyAfterLayoutLoaded()
         {

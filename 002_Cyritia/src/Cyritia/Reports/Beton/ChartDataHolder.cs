@@ -13,25 +13,9 @@ namespace Cyritia.Reports.Beton
     {
         public string TableAdi { get; set; }
 
-        public string TakipNo
-        {
-            get { return TableAdi; }
-            set { TableAdi = value; }
-        }
-
         public bool IsEmpty { get; private set; }
 
-        public bool HasError
-        {
-            get { return IsEmpty; }
-        }
-
         public string Baslik
-        {
-            get { return TableAdi; }
-        }
-
-        public string ErrorMessage
         {
             get { return TableAdi; }
         }
@@ -55,11 +39,6 @@ namespace Cyritia.Reports.Beton
                 ErrorReporter.LogError(ex, this, table);
                 throw;
             }
-        }
-
-        public DataTable GetData()
-        {
-            return GetTable();
         }
     }
 }

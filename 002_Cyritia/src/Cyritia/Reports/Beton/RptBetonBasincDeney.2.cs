@@ -345,15 +345,15 @@ namespace Cyritia.Reports.Beton
                     {
                         chartData = new ChartDataHolder();
                         firstRow = dsGrafik.vwGrafik.Rows[0];
-                        chartData.TakipNo = ResourceStrings.GetMessage(58042) + firstRow[ResourceStrings.GetMessage(123)];
-                        dt = chartData.GetData();
-                        // A null table or a reported error stops the report, and the holder's
-                        // message is carried into the exception.
-                        if (dt == null || chartData.HasError)
+                        chartData.TableAdi = ResourceStrings.GetMessage(58042) + firstRow[ResourceStrings.GetMessage(123)];
+                        dt = chartData.GetTable();
+                        // A null or empty table stops the report, and the holder's table name is
+                        // carried into the exception.
+                        if (dt == null || chartData.IsEmpty)
                         {
                             throw new Exception(
                                 ResourceStrings.GetMessage(36820) +
-                                chartData.ErrorMessage);
+                                chartData.Baslik);
                         }
 
                         num = dt.Rows.Count;

@@ -241,11 +241,5 @@ namespace Cyritia.Reports.Beton
         }
 
         #endregion
-
-        /// <summary>Shows or hides the specimen rows; they show once the report's checks have passed.</summary>
-        private void SetDetailVisible(bool visible)
-        {
-            Detail.Visible = visible;
-        }
     }
 }

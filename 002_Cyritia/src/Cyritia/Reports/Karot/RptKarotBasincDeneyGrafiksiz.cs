@@ -141,7 +141,7 @@ namespace Cyritia.Reports.Karot
                 }
             }
 
-            Detail.Visible = true;
+            SetDetailVisible(true);
 
             int result = vwGrafikKarotTableAdapter.Fill(dsGrafik.vwGrafikKarot, raporNo);
             // Construction also stops when the report has no data rows, so nothing is averaged.
