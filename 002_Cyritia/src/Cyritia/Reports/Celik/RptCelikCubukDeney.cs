@@ -263,10 +263,12 @@ namespace Cyritia.Reports.Celik
                 label = sender as XRLabel;
                 if (label != null)
                 {
-                    // The placeholder becomes the total page count, which is known only when the
-                    // page prints.
-                    label.Text = label.Text.Replace(ResourceStrings.GetMessage(36375),
-                        e.PageCount.ToString(CultureInfo.CurrentCulture));
+                    var isSingleLine = label.Text;
+                    var title = ResourceStrings.GetMessage(36375);
+                    var sira = e.PageCount;
+                    // The placeholder is replaced with the page count, written with invariant
+                    // digits.
+                    label.Text = isSingleLine.Replace(title, sira.ToString(CultureInfo.InvariantCulture));
                 }
             }
             catch (Exception exception)

@@ -153,10 +153,10 @@ namespace Cyritia.Reports.Karot
         {
             try
             {
-                // Suppressed by default, so only the pages matched below get a break.
+                // Suppressed by default, so only the rows matched below get a break.
                 e.Cancel = true;
                 {
-                    // The break prints only on page 6 and then every twelfth page after it, such
+                    // The break prints only at row 6 and then every twelfth row after it, such
                     // as 18 (18-6=12) and 30. Row 12 fails the CurrentRowIndex > 12 test, and (12-6)%12 is
                     // 6 anyway.
                     if (CurrentRowIndex == 6 || (CurrentRowIndex > 12 && ((CurrentRowIndex - 6)%12 == 0)))
@@ -175,7 +175,7 @@ namespace Cyritia.Reports.Karot
         {
             try
             {
-                // On pages 1 to 6 this chart prints only with admin authority. From page 7 on, the
+                // On rows 1 to 6 this chart prints only with admin authority. From row 7 on, the
                 // print is never cancelled here.
                 if (CurrentRowIndex <= 6)
                     e.Cancel = !ReportSettings.HasAdminAuthority;
