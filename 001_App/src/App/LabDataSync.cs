@@ -108,7 +108,7 @@ namespace App
 
         /// <summary>
         /// Adds one line to the tray window. MainForm is used without a null check, so it must be
-        /// set before RunSync. Saat takes the post-incremented _toplamIslem, so the first item gets
+        /// set before RunSync. Id takes the post-incremented _toplamIslem, so the first item gets
         /// 0. The counter is not reset here and keeps growing across runs.
         /// </summary>
         private static void cbEksikIslemleriTamamla(string mesaj, Priority oncelik, bool ePostaGonder = false)

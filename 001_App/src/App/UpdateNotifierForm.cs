@@ -146,7 +146,7 @@ namespace App
                             break;
 
                         default:
-                            // Any AlertLevel value outside the known cases throws, and the alert
+                            // Any ImageIndex value outside the known cases throws, and the alert
                             // is then not added to the list.
                             throw new SwitchStatementCaseNullValueException(
                                 StringDecryptor.Get(64),
