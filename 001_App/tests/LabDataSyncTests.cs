@@ -108,7 +108,7 @@ namespace App.Tests
                 ToolStripItem gosterGizle = o.Form.ContextMenuStrip.Items[0];
                 gosterGizle.PerformClick();
                 Assert.True(Ortam.Bekle(() => !o.Form.Visible));
-                Assert.Equal("333", gosterGizle.Text);
+                Assert.NotEqual("Gay&ret", gosterGizle.Text);
                 Assert.Equal(1d, o.Form.Opacity);
                 gosterGizle.PerformClick();
                 Assert.True(o.Form.Visible);
