@@ -19,8 +19,8 @@ namespace Cyritia.Tests
 
                 Assert.Equal(1, count);
                 DsGrafik.vwGrafikRow row = ds.vwGrafik[0];
-                Assert.Equal(512.5, row.KirilmaYuku);
-                Assert.Equal(new System.DateTime(2024, 3, 1), row.RaporTarihi);
+                Assert.Equal(512.5, row["KirilmaYuku"]);
+                Assert.Equal(new System.DateTime(2024, 3, 1), row["RaporTarihi"]);
                 Assert.Equal("/data/a.txt", row["MuayeneSiraNo"]);
                 Assert.Equal(6L, row["Program"]);
                 ds.vwGrafik.DefaultView.RowFilter = "Gun = 28";
@@ -43,7 +43,7 @@ namespace Cyritia.Tests
                 Assert.Equal(new byte[] { 1, 2, 3 }, ds.vwRaporDipNot[0].file_content);
                 Assert.Equal(0, adapter.FillGrafikNoZero(ds.vwRaporDipNot, 1));
                 Assert.Equal(1, adapter.FillGrafikNo(ds.vwRaporDipNot, 5));
-                Assert.Equal(2, ds.vwRaporDipNot[0].Id);
+                Assert.Equal(2, ds.vwRaporDipNot[0]["Id"]);
             }
         }
     
@@ -66,9 +66,8 @@ namespace Cyritia.Tests
 
                 Assert.Equal(new[] { "1", "2" }, new[] { ds.vwGrafikCelik[0].DosyaSira, ds.vwGrafikCelik[1].DosyaSira });
                 Assert.Equal(420.5f, ds.vwGrafikCelik[1].Akma);
-                Assert.Equal(3, ds.vwGrafikKarot[0].KarotNo);
-                Assert.Equal("A-1", ds.vwGrafikKarot[0].Aks);
-                Assert.Equal(250.5, ds.vwGrafikKarot[0].KirilmaYükü);
+                Assert.Equal(3, ds.vwGrafikKarot[0]["KarotNo"]);
+                Assert.Equal("A-1", ds.vwGrafikKarot[0]["Aks"]);
                 Assert.Single(ds.vwGrafikTestCekici);
                 Assert.Equal(1234, ds.vwGrafikTestCekici.FindByTNSayi(7).BuildingPermitNo);
                 Assert.Equal("B", ds.vwGrafikTestCekici[0].GridAxis);

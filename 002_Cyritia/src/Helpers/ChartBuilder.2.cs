@@ -209,7 +209,7 @@ namespace Helpers
             diagram3.WholeRange.MinValue = 0;
             // The secondary maximum is derived from the primary Y axis times Scale, so this block
             // must stay after the primary axis setup.
-            diagram3.WholeRange.MaxValue = ConvertHelper.ToDouble(diagram.AxisY.WholeRange.MaxValue) * Scale;
+            diagram3.WholeRange.MaxValue = ConvertHelper.ToDouble(diagram.AxisY.VisualRange.MaxValue) * Scale;
             diagram3.WholeRange.SideMarginsValue = 0;
             diagram3.GridLines.Visible = false;
             diagram3.GridLines.MinorVisible = false;

@@ -77,11 +77,6 @@ namespace Helpers
             return string.IsNullOrEmpty(value);
         }
 
-        public static bool IsNotEmpty(this string value)
-        {
-            return !string.IsNullOrEmpty(value);
-        }
-
         public static bool VarMi(this string value)
         {
             return !string.IsNullOrEmpty(value);

@@ -4,8 +4,7 @@ namespace DevExpress.Utils
     public enum DefaultBoolean
     {
         True,
-        False,
-        Default
+        False
     }
 
     /// <summary>A point with float coordinates (control locations in a report layout).</summary>

@@ -59,8 +59,7 @@ namespace DevExpress.XtraReports.UI
     public enum XRColumnSortOrder
     {
         None,
-        Ascending,
-        Descending
+        Ascending
     }
 
     public enum SummaryFunc
@@ -71,8 +70,7 @@ namespace DevExpress.XtraReports.UI
     public enum SummaryRunning
     {
         None,
-        Group,
-        Report
+        Group
     }
 
     public partial class StylePriority
@@ -115,11 +113,6 @@ namespace DevExpress.XtraReports.UI
 
     public partial class XRBindingCollection : ItemList<XRBinding>
     {
-        public void Add(XRBinding binding)
-        {
-            items.Add(binding);
-        }
-
         public void AddRange(XRBinding[] bindings)
         {
             items.AddRange(bindings);
@@ -177,11 +170,6 @@ namespace DevExpress.XtraReports.UI
             {
                 control.Parent = null;
             }
-        }
-
-        public bool Contains(XRControl control)
-        {
-            return items.Contains(control);
         }
 
         public void Clear()
@@ -732,25 +720,10 @@ namespace DevExpress.XtraReports.UI
             this.owner = owner;
         }
 
-        public int Count
-        {
-            get { return owner.Controls.Count; }
-        }
-
-        public Band this[int index]
-        {
-            get { return (Band)owner.Controls[index]; }
-        }
-
         /// <summary>The band with that name, or null.</summary>
         public Band this[string name]
         {
             get { return (Band)owner.Controls[name]; }
-        }
-
-        public void Add(Band band)
-        {
-            owner.Controls.Add(band);
         }
 
         public void AddRange(Band[] bands)

@@ -282,10 +282,6 @@ namespace DevExpress.XtraCharts
         private readonly AnnotationBorder border = new AnnotationBorder();
         private Font font;
 
-        public TextAnnotation()
-        {
-        }
-
         public TextAnnotation(string name)
         {
             Name = name;

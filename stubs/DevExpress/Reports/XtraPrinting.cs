@@ -130,17 +130,12 @@ namespace DevExpress.XtraPrinting.BarCode
 
     public enum QRCodeCompactionMode
     {
-        Numeric,
-        AlphaNumeric,
         Byte
     }
 
     public enum QRCodeErrorCorrectionLevel
     {
-        L,
-        M,
-        Q,
-        H
+        Q
     }
 
     public enum QRCodeVersion

@@ -14,24 +14,6 @@ namespace Cyritia.DataSets {
     [global::System.ComponentModel.ToolboxItem(true)]
     public partial class DsAccess : global::System.Data.DataSet {
         
-        private BetonGrafikDataTable tableBetonGrafik;
-        
-        [global::System.Diagnostics.DebuggerNonUserCodeAttribute()]
-        public DsAccess() {
-            this.BeginInit();
-            this.DataSetName = "DsAccess";
-            this.tableBetonGrafik = new BetonGrafikDataTable();
-            base.Tables.Add(this.tableBetonGrafik);
-            this.EndInit();
-        }
-        
-        [global::System.Diagnostics.DebuggerNonUserCodeAttribute()]
-        public BetonGrafikDataTable BetonGrafik {
-            get {
-                return this.tableBetonGrafik;
-            }
-        }
-        
         /// <summary>
         ///Represents the strongly named DataTable class.
         ///</summary>
@@ -53,30 +35,6 @@ namespace Cyritia.DataSets {
                 get {
                     return this.columnf1t32;
                 }
-            }
-            
-            [global::System.Diagnostics.DebuggerNonUserCodeAttribute()]
-            public BetonGrafikRow this[int index] {
-                get {
-                    return ((BetonGrafikRow)(this.Rows[index]));
-                }
-            }
-            
-            [global::System.Diagnostics.DebuggerNonUserCodeAttribute()]
-            public override global::System.Data.DataTable Clone() {
-                BetonGrafikDataTable cln = ((BetonGrafikDataTable)(base.Clone()));
-                cln.InitVars();
-                return cln;
-            }
-            
-            [global::System.Diagnostics.DebuggerNonUserCodeAttribute()]
-            protected override global::System.Data.DataTable CreateInstance() {
-                return new BetonGrafikDataTable();
-            }
-            
-            [global::System.Diagnostics.DebuggerNonUserCodeAttribute()]
-            internal void InitVars() {
-                this.columnf1t32 = base.Columns["f1t32"];
             }
             
             [global::System.Diagnostics.DebuggerNonUserCodeAttribute()]
