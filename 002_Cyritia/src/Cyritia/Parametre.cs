@@ -159,9 +159,6 @@ namespace Cyritia
         // Firmaya özel beton grafiği ("BlokKur")
         public string GrafikTipi { get; set; }
 
-        // Ortalama dayanımın bölündüğü dayanım sınıfı oranı
-        public double DayanimSinifOran { get; set; }
-
         // 28 günlük Fck grafiği için dip not
         public int? BetonGrafikFckId { get; set; }
 
