@@ -9,13 +9,7 @@ namespace Helpers
     /// </summary>
     public static class ReportSettings
     {
-        private static ReportOptions _current = new ReportOptions();
-
-        public static ReportOptions Current
-        {
-            get { return _current; }
-            set { _current = value ?? new ReportOptions(); }
-        }
+        public static ReportOptions Current { get; set; } = new ReportOptions();
 
         public static ReportError LastError { get; set; }
 
