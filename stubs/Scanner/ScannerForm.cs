@@ -23,15 +23,7 @@ public partial class ScannerForm : Form
     public ScannerForm(int documentId, ArchiveTypes.ScanMode mode, string server, string folder, bool duplex,
         ArchiveTypes.Yazilimlar software, ArchiveTypes.OutputKind output, string fileName, string licenceDate)
     {
-        DocumentId = documentId;
-        Mode = mode;
         Server = server;
-        Folder = folder;
-        Duplex = duplex;
-        Software = software;
-        Output = output;
-        FileName = fileName;
-        LicenceDate = licenceDate;
 
         Text = "Tarayıcı";
         ClientSize = new Size(320, 140);
@@ -46,21 +38,5 @@ public partial class ScannerForm : Form
         CancelButton = close;
     }
 
-    public int DocumentId { get; private set; }
-
-    public ArchiveTypes.ScanMode Mode { get; private set; }
-
     public string Server { get; private set; }
-
-    public string Folder { get; private set; }
-
-    public bool Duplex { get; private set; }
-
-    public ArchiveTypes.Yazilimlar Software { get; private set; }
-
-    public ArchiveTypes.OutputKind Output { get; private set; }
-
-    public string FileName { get; private set; }
-
-    public string LicenceDate { get; private set; }
 }
