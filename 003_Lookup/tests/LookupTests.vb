@@ -52,7 +52,7 @@ Public Class LookupTests
         Using form As New MainForm()
             Dim shown As List(Of ScannerForm) = CloseWhenShown(Of ScannerForm)()
             form.SaveButton.PerformClick()
-            Assert.Equal("/srv/lab.db", shown.Single().Server)
+            Assert.Contains("/srv/lab.db", shown.Single().Controls(0).Text)
         End Using
     End Sub
 

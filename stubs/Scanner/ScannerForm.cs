@@ -23,8 +23,6 @@ public partial class ScannerForm : Form
     public ScannerForm(int documentId, ArchiveTypes.ScanMode mode, string server, string folder, bool duplex,
         ArchiveTypes.Yazilimlar software, ArchiveTypes.OutputKind output, string fileName, string licenceDate)
     {
-        Server = server;
-
         Text = "Tarayıcı";
         ClientSize = new Size(320, 140);
         var job = new Label
@@ -37,6 +35,4 @@ public partial class ScannerForm : Form
         Controls.Add(close);
         CancelButton = close;
     }
-
-    public string Server { get; private set; }
 }
