@@ -1,4 +1,5 @@
 using DevExpress.XtraReports.UI;
+using Helpers;
 using Cyritia.DataSets;
 using Cyritia.DataSets.DsGrafikTableAdapters;
 
@@ -61,7 +62,7 @@ namespace Cyritia.Reports.Karot
             // GroupHeader1: logo, report header, barcode
             // 
             GroupHeader1.Controls.AddRange(new XRControl[] { pbxLogo, xrTable1, barCode });
-            GroupHeader1.Name = nameof(GroupHeader1);
+            GroupHeader1.Name = ResourceStrings.GetMessage(36171);
             GroupHeader1.RepeatEveryPage = true;
             pbxLogo.Name = nameof(pbxLogo);
             pbxLogo.PrintOnPage += pbxLogo_PrintOnPage;
