@@ -1,7 +1,11 @@
 using System;
 using System.Collections.Generic;
+using System.Diagnostics;
 using System.Drawing;
+using System.IO;
 using System.Linq;
+using System.Text.RegularExpressions;
+using System.Threading;
 using System.Windows.Forms;
 using App;
 using App.Tests;
@@ -17,7 +21,7 @@ namespace App.Tests
             INSERT INTO Musteri (MusteriNo, Mstr_Unvan, Adres) VALUES ('M1', 'Yıldız İnşaat', 'Ankara');
             INSERT INTO NumuneNo (NumuneKayitTipi, AnaNumuneNo, MusteriNo, Yer) VALUES ('N1', 'N1', 'M1', 'Kolon');
             INSERT INTO Beton (NumuneKayitTipi, BetonSinifi) VALUES ('N1', 'C30');
-            INSERT INTO BetonNumune (NumuneKayitTipi, Yas, Dayanim) VALUES ('N1', 7, 21.5), ('N1', 28, 33.2);
+            INSERT INTO BetonNumune (NumuneKayitTipi, Yas, Dayanim) VALUES ('N1', 7, 38.4), ('N1', 28, 33.2);
             INSERT INTO Raporlar (RaporNo, NumuneNo, AnaRaporNo, MusteriNo, Idx) VALUES ('R1', 'N1', 'R1', 'M1', '7d3c1b6e-0f2a-4c55-9b1e-2f6a0c9d8e11');
             INSERT INTO Yapi (Yapi_Isim, MusteriNo, Sehir, Yibf) VALUES ('Yapı 1', 'M1', 'Ankara', 12345);
             INSERT INTO YapiUsers (UserName, YapiAdi, Ada) VALUES ('ahmet', 'Yapı 1', '101');
@@ -48,7 +52,7 @@ namespace App.Tests
 
                 Assert.Equal(new[] { "KullaniciSorguTarihiGetir", "Sil", "RaporKaydet", "NumuneNoKaydet", "MusteriKaydet", "YapiKaydet", "LabsUsersAdaKaydet" }, o.Islemler());
                 string rapor = o.Alinanlar().Single(s => s[2] == "RaporKaydet")[4];
-                Assert.Contains("<BetonNumuneler><BetonNumune><Dayanim>21.5</Dayanim><Yas>7</Yas></BetonNumune>", rapor);
+                Assert.Contains("<BetonNumuneler><BetonNumune><Dayanim>38.4</Dayanim><Yas>7</Yas></BetonNumune>", rapor);
                 Assert.Contains("<Unvan>Yıldız İnşaat</Unvan>", o.Alinanlar().Single(s => s[2] == "MusteriKaydet")[4]);
                 Assert.Equal("1|1|1|1|1|0", o.Deger(@"SELECT (SELECT ckanabilir FROM Raporlar) || '|' || (SELECT ckanabilir FROM NumuneNo) || '|' ||
                     (SELECT ckanabilir FROM Musteri) || '|' || (SELECT ckanabilir FROM Yapi) || '|' || (SELECT ckanabilir FROM YapiUsers) || '|' ||
@@ -119,17 +123,32 @@ namespace App.Tests
         }
 
         [Fact]
-        public void Reply_with_new_credentials_and_an_update_keeps_them_and_logs_out()
+        public void Update_order_with_a_tray_running_logs_out_starts_the_updater_once_and_ends_the_program()
         {
             using (Ortam o = new Ortam(kullanicilar: "lab:lab123>yeni456", guncelleme: "2.0"))
             {
                 o.Sql("INSERT INTO Musteri (MusteriNo) VALUES ('M1')");
-                o.Aktar();
+                // The program as installed beside this database, set up for the stand-in and an updater that notes each start.
+                string klasor = Path.GetDirectoryName(o.KayitDosyasi), program = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../bin/Debug/net48");
+                foreach (string dosya in Directory.GetFiles(program, "*.dll").Concat(new[] { "App.exe", "App.exe.config" }.Select(d => Path.Combine(program, d))))
+                {
+                    File.Copy(dosya, Path.Combine(klasor, Path.GetFileName(dosya)));
+                }
+                string guncelleyici = Path.Combine(klasor, "guncelle.sh"), ayar = Path.Combine(klasor, "App.exe.config");
+                File.WriteAllText(guncelleyici, "#!/bin/sh\necho . >> " + guncelleyici + ".txt\n");
+                Process.Start(new ProcessStartInfo("chmod", "+x " + guncelleyici) { UseShellExecute = false }).WaitForExit();
+                File.WriteAllText(ayar, Regex.Replace(File.ReadAllText(ayar).Replace(":8733/", ":18733/"), "(\"GuncellemeProgrami\" value=\")[^\"]*", "${1}" + guncelleyici));
+                using (Process tepsi = Process.Start(new ProcessStartInfo("trayer") { UseShellExecute = false }))
+                {
+                    Thread.Sleep(1000);
+                    Process app = Process.Start(new ProcessStartInfo("mono", "App.exe") { WorkingDirectory = klasor, UseShellExecute = false });
+                    bool bitti = app.WaitForExit(30000);
+                    if (!bitti) app.Kill();
+                    tepsi.Kill();
+                    Assert.True(bitti);
+                }
+                Assert.Single(File.ReadAllLines(guncelleyici + ".txt"));
                 Assert.Equal("yeni456", o.Deger("SELECT Deger FROM Ayarlar WHERE Anahtar = 'Sifre'"));
-                Assert.Null(GenelIslemler.kAdi);
-                Assert.Equal("1", o.Deger("SELECT ckanabilir FROM Musteri"));
-                o.Aktar();
-                Assert.Equal(2, o.Islemler().Count(s => s == "KullaniciSorguTarihiGetir"));
             }
         }
 

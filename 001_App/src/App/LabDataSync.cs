@@ -100,9 +100,10 @@ namespace App
             {
                 ClientSession.LogOut();
                 ClientSession.GuncellemeBaslat();
-                // Application.Exit returns to its caller, so the calling method still goes on to
-                // read Success.
-                Application.Exit();
+                // Application.Exit closes and disposes the forms on the thread that calls it, so it
+                // runs on the form's thread. It returns to its caller, so the calling method still
+                // goes on to read Success.
+                MainForm.Invoke(new MethodInvoker(Application.Exit));
             }
         }
 
@@ -1267,7 +1268,7 @@ namespace App
                 // A database error anywhere in the run, including the lock lookup, shows the
                 // message and then ends the application.
                 DialogResult dlg = MessageBox.Show(s.Message, "");
-                Application.Exit();
+                MainForm.Invoke(new MethodInvoker(Application.Exit));
             }
             catch (Exception ex)
             {
@@ -1275,7 +1276,7 @@ namespace App
                 // application exits.
                 GenelIslemler.HataKaydet(ex, null, new string[0]);
                 MessageBox.Show(ex.Message, "");
-                Application.Exit();
+                MainForm.Invoke(new MethodInvoker(Application.Exit));
             }
         }
 
