@@ -235,7 +235,7 @@ CREATE TABLE RaporDipNot (
     "GrafikNo" INTEGER,
     "FirmaId" TEXT,
     "DipNot" TEXT,
-    "file_type" INTEGER,
+    "file_type" INTEGER NOT NULL DEFAULT 0,
     "file_content" BLOB
 );
 

@@ -32,6 +32,9 @@ namespace Cyritia.Tests
         private static void Ayarlar()
         {
             ReportSettings.IsDesignMode = false;
+            ReportSettings.ZKKayitli = false;
+            ReportSettings.SondakikaGrafik = false;
+            ReportSettings.Aciklama = false;
             ReportSettings.AkrediteMi = false;
             ReportSettings.EskiGrafikGossel = false;
             ReportSettings.GrafikGossAdet = 3;
@@ -136,6 +139,7 @@ namespace Cyritia.Tests
         [Fact]
         public void EkliRaporAciklamaKipindeAciklamalariGosterir()
         {
+            ReportSettings.SondakikaGrafik = true;
             ReportSettings.Aciklama = true;
             ReportSettings.Parametre.BetonGrafikFckId = 7;
             DipNot(7, "", 3);

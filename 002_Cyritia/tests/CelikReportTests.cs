@@ -22,6 +22,7 @@ namespace Cyritia.Tests
         public CelikReportTests()
         {
             ReportSettings.IsDesignMode = false;
+            ReportSettings.RaporDipNotuAlme = false;
             ReportSettings.QrDipNotGoster = false;
             ReportSettings.Current = new ReportOptions();
         }
@@ -29,6 +30,7 @@ namespace Cyritia.Tests
         public void Dispose()
         {
             ReportSettings.IsDesignMode = false;
+            ReportSettings.RaporDipNotuAlme = false;
             ReportSettings.QrDipNotGoster = false;
             db.Dispose();
             files.Dispose();
@@ -100,12 +102,12 @@ namespace Cyritia.Tests
         }
 
         [Fact]
-        public void CelikCubukDeney_PageLabelShowsThePageCount()
+        public void CelikCubukDeney_PageLabelShowsThePageIndex()
         {
             var report = new RptCelikCubukDeney("R1");
             report.CreateDocument();
 
-            Assert.Equal("1", Assert.Single(Printed(report, "xrLabel2")).Text);
+            Assert.Equal("0", Assert.Single(Printed(report, "xrLabel2")).Text);
             Assert.False(Assert.Single(Printed(report, "qrCode")).Visible);
         }
 
@@ -122,9 +124,9 @@ namespace Cyritia.Tests
         }
 
         [Fact]
-        public void CelikCubukDeneyEkli_DesignModeKeepsOneEmptyChartPage()
+        public void CelikCubukDeneyEkli_RaporDipNotuAlmeKeepsOneEmptyChartPage()
         {
-            ReportSettings.IsDesignMode = true;
+            ReportSettings.RaporDipNotuAlme = true;
 
             var report = new RptCelikCubukDeneyEkli("R1");
 

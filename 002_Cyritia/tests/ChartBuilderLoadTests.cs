@@ -104,13 +104,22 @@ namespace Cyritia.Tests
         }
 
         [Fact]
-        public void Program23ReadsTabbedRowsPerChannel()
+        public void Program23ReadsTabbedRowsPerChannelForBothHeaderKinds()
         {
             // Header kind at line 4, diameter 100 at line 20, width 0 (round): Scale = 7,854; first channel at line 18.
             Dictionary<int, string> header = new Dictionary<int, string> { { 4, "个别人发" }, { 18, "3" }, { 20, "100" }, { 21, "0" }, { 22, "0" } };
-            string path = files.Write(43, header, new[] { "0\t1,5\t15,708", "0\t3\t31,416", "" }, "\r\n");
+            string[] rows = { "0\t1,5\t15,708", "0\t3\t31,416", "" };
+            string path = files.Write(43, header, rows, "\r\n");
 
             List<DataPoint> points = new ChartBuilder().LoadSeriesByCode(22, path, out string message);
+
+            Assert.Equal("", message);
+            Assert.Equal("3:0/0 3:1,5/2 3:3/4", Points(points));
+
+            // The other header kind (padded at line 4) always takes the circle area, whatever the width.
+            header[4] = "  合同    名称  ";
+            header[21] = "5";
+            points = new ChartBuilder().LoadSeriesByCode(22, files.Write(43, header, rows, "\r\n"), out message);
 
             Assert.Equal("", message);
             Assert.Equal("3:0/0 3:1,5/2 3:3/4", Points(points));

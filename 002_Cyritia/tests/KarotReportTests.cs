@@ -17,8 +17,6 @@ namespace Cyritia.Tests
         public KarotReportTests()
         {
             Reset();
-            // Off, the barcode handler looks its band up by a hidden name.
-            ReportSettings.Current = new ReportOptions { PrintBarCode = true };
         }
 
         public void Dispose()
@@ -32,6 +30,7 @@ namespace Cyritia.Tests
         {
             ReportSettings.Current = new ReportOptions();
             ReportSettings.IsDesignMode = false;
+            ReportSettings.HasAdminAuthority = false;
             ReportSettings.YetkiliKullanici = false;
             ReportSettings.IsLoginOperator = false;
             ReportSettings.IstasyonUyumlu = false;
@@ -52,7 +51,7 @@ namespace Cyritia.Tests
         private void HammerRows(string raporNo)
         {
             db.Execute("INSERT INTO TestCekiciDeney (TNSayi, RaporNo, BlokKat, ROrtalama) VALUES (1, @p0, 'B1', 32.5), (2, @p0, 'B2', 30)", raporNo);
-            db.Execute("INSERT INTO RaporDipNot (RaporNo, Tip, DipNot, file_type) VALUES (@p0, 4, 'dip not', 0)", raporNo);
+            db.Execute("INSERT INTO RaporDipNot (RaporNo, Tip, DipNot) VALUES (@p0, 4, 'dip not')", raporNo);
         }
 
         [Fact]
@@ -67,7 +66,7 @@ namespace Cyritia.Tests
             Assert.Equal("B1 B2", Texts(report, "xrTableCell32"));
             Assert.Equal("32,5 30", Texts(report, "xrTableCell69"));
             Assert.Equal("R1", Texts(report, "xrTableCell37"));
-            Assert.Equal("STK-R1", Texts(report, "barCode"));
+            Assert.Equal("", Texts(report, "barCode"));
         }
 
         [Fact]

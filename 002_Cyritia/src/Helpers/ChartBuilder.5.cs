@@ -221,7 +221,7 @@ namespace Helpers
                     Scale = unitAmount * tHeightAmount / 1000;
                 }
             }
-            else if (fileName == "合同    名称  ")
+            else if (fileName == "合同    名称")
             {
                 double unitAmount = txts[20].Replace(ResourceStrings.GetMessage(48451), ResourceStrings.GetMessage(48454)).Trim().ToDouble();
                 Scale = Math.PI * Math.Pow(unitAmount, 2) / 4 / 1000;

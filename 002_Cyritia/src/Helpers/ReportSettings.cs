@@ -25,28 +25,28 @@ namespace Helpers
 
         public static KarotAyarlari KarotAyarlari { get; set; } = new KarotAyarlari();
 
-        // Tasarım (örnek rapor) modu: örnek dip not ve boş bir grafik sayfası; raporlar bu bayrağı şu adlarla okur.
+        // Tasarım (örnek rapor) modu: örnek dip not ve boş bir grafik sayfası.
         public static bool IsDesignMode { get; set; }
 
-        public static bool ZKKayitli { get => IsDesignMode; set => IsDesignMode = value; }
+        public static bool ZKKayitli { get; set; }
 
-        public static bool SondakikaGrafik { get => IsDesignMode; set => IsDesignMode = value; }
+        public static bool SondakikaGrafik { get; set; }
 
-        public static bool Aciklama { get => IsDesignMode; set => IsDesignMode = value; }
+        public static bool Aciklama { get; set; }
 
-        public static bool RaporDipNotuAlme { get => IsDesignMode; set => IsDesignMode = value; }
+        public static bool RaporDipNotuAlme { get; set; }
 
-        public static bool UseCustomHeader { get => IsDesignMode; set => IsDesignMode = value; }
+        public static bool UseCustomHeader { get; set; }
 
-        public static bool HasAdminAuthority { get => IsDesignMode; set => IsDesignMode = value; }
+        public static bool HasAdminAuthority { get; set; }
 
-        public static bool KarotGrafigiYeni { get => IsDesignMode; set => IsDesignMode = value; }
+        public static bool KarotGrafigiYeni { get; set; }
 
-        public static bool IsCustomerCalleno { get => IsDesignMode; set => IsDesignMode = value; }
+        public static bool IsCustomerCalleno { get; set; }
 
-        public static bool UseExtendedChart { get => IsDesignMode; set => IsDesignMode = value; }
+        public static bool UseExtendedChart { get; set; }
 
-        public static bool IsComponentVisible { get => IsDesignMode; set => IsDesignMode = value; }
+        public static bool IsComponentVisible { get; set; }
 
         // Rapor dip notu bulunmasa da devam edilsin mi (rapor türüne göre)
         public static bool AkrediteMi { get; set; }

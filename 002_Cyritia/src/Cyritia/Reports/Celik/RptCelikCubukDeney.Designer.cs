@@ -104,7 +104,7 @@ namespace Cyritia.Reports.Celik
             // xrLabel2
             // 
             xrLabel2.Name = nameof(xrLabel2);
-            xrLabel2.Text = ResourceStrings.GetMessage(36375);
+            xrLabel2.Text = "GRAFİK";
             xrLabel2.PrintOnPage += new DevExpress.XtraReports.UI.PrintOnPageEventHandler(xrLabel2_PrintOnPage);
             // 
             // GroupHeader1

@@ -264,9 +264,9 @@ namespace Cyritia.Reports.Celik
                 if (label != null)
                 {
                     var isSingleLine = label.Text;
-                    var title = ResourceStrings.GetMessage(36375);
-                    var sira = e.PageCount;
-                    // The placeholder is replaced with the page count, written with invariant
+                    const string title = "GRAFİK";
+                    var sira = e.PageIndex;
+                    // The title word is replaced with the page index, written with invariant
                     // digits.
                     label.Text = isSingleLine.Replace(title, sira.ToString(CultureInfo.InvariantCulture));
                 }

@@ -1241,7 +1241,7 @@ namespace Cyritia.Reports.Karot
     xrTable2});
    GroupHeader3.HeightF = 45.00001F;
    GroupHeader3.Level = 2;
-   GroupHeader3.Name = nameof(GroupHeader3);
+   GroupHeader3.Name = ResourceStrings.GetMessage(36171);
    GroupHeader3.RepeatEveryPage = true;
    // 
    // barCode
