@@ -22,7 +22,7 @@ Public NotInheritable Class LoginForm
                 ElseIf CStr(dt.Rows(0)("")) <> PasswordEdit.Text Then
                     MsgBox("", MsgBoxStyle.Critical Or MsgBoxStyle.SystemModal)
                 Else
-                    SaveSetting("", "", "", UsernameEdit.Text)
+                    SaveSetting(StringTable.GetString(2734), StringTable.GetString(2751), StringTable.GetString(2762), UsernameEdit.Text)
                     Program.ReportFolder = CStr(dt.Rows(0)(""))
                     Me.DialogResult = Windows.Forms.DialogResult.OK
                     Close()
@@ -35,7 +35,7 @@ Public NotInheritable Class LoginForm
     End Sub
 
     Private Sub LoginForm_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
-        UsernameEdit.Text = GetSetting("", "", "", "")
+        UsernameEdit.Text = GetSetting(StringTable.GetString(2734), StringTable.GetString(2751), StringTable.GetString(2762), "")
         If UsernameEdit.Text <> "" Then PasswordEdit.Focus()
         ServerLabel.Text = Program.TemplateText
     End Sub

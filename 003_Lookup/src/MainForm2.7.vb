@@ -22,19 +22,6 @@ Partial Public NotInheritable Class MainForm2
         _gridControl.DataSource = table
     End Sub
 
-    Private Sub OnListClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles _saveButton.Click
-        LoadData(_mode)
-    End Sub
-
-    ''' <summary>
-    ''' Marks every row of the list as selected.
-    ''' </summary>
-    Private Sub OnSelectAllClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles _selectAllButton.Click
-        For i As Integer = 0 To Batch.Invoke(_reportGridView) - 1
-            CellWriter.Invoke(_reportGridView, i, StringTable.GetString(7286), True)
-        Next
-    End Sub
-
     ''' <summary>
     ''' Reads the document of the key and opens the web site in the browser; the caller has already
     ''' put the form in the state that waits for the page.

@@ -47,22 +47,27 @@ Public Class LookupTests
     End Sub
 
     <Fact>
+    Public Sub Login_opens_with_the_user_name_that_the_main_window_shows()
+        ' The name an earlier login kept; the login query that would keep it is not in the code.
+        SaveSetting(StringTable.GetString(2734), StringTable.GetString(2751), StringTable.GetString(2762), "ahmet")
+        Try
+            Using main As New MainForm(), login As New LoginForm()
+                login.Show()
+                Assert.Equal("ahmet", login.UsernameEdit.Text)
+                Assert.Equal(main.UserStatusItem.Caption, login.UsernameEdit.Text)
+            End Using
+        Finally
+            DeleteSetting(StringTable.GetString(2734), StringTable.GetString(2751), StringTable.GetString(2762))
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Save_button_opens_the_scanner_with_the_settings_file_server()
         Program.TemplateText = "/srv/lab.db"
         Using form As New MainForm()
             Dim shown As List(Of ScannerForm) = CloseWhenShown(Of ScannerForm)()
             form.SaveButton.PerformClick()
             Assert.Contains("/srv/lab.db", shown.Single().Controls(0).Text)
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub Select_all_marks_every_document_of_the_list()
-        Using form As MainForm2 = NewList("A1", "A2")
-            form.Show()
-            form._selectAllButton.PerformClick()
-            Dim table As DataTable = CType(form._gridControl.DataSource, DataTable)
-            Assert.All(table.Rows.Cast(Of DataRow), Sub(r) Assert.Equal(True, r(StringTable.GetString(7286))))
         End Using
     End Sub
 
