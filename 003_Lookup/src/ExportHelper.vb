@@ -247,9 +247,9 @@ Public NotInheritable Class ExportHelper
                     ' hasExtra stays False unless both settings-row checks pass.
                     If (table.Rows(EmbeddedData.ReadInt32(6896)).Item(StringTable.GetString(21534)).ToString = "") = (EmbeddedData.ReadInt32(6908) <> 0) Then hasExtra = EmbeddedData.ReadInt32(6912) <> 0
                 End If
-                writer = New StreamWriter(GetSetting(StringTable.GetString(4766), StringTable.GetString(2751), StringTable.GetString(16888), "") & StringTable.GetString(21545), EmbeddedData.ReadInt32(6916) <> 0, Encoding.UTF8)
-                ' This Catch swallows any write error, including a non-numeric choice index at the
-                ' Choose call. The file is then closed and launched anyway, possibly cut short.
+                writer = New StreamWriter(GetSetting(StringTable.GetString(2734), StringTable.GetString(2751), StringTable.GetString(16888), "") & StringTable.GetString(21545), EmbeddedData.ReadInt32(6916) <> 0, Encoding.UTF8)
+                ' Any write error, including a non-numeric choice index at the Choose call, closes
+                ' the file and goes on to the outer Catch, so a file cut short is not launched.
                 Try
                     writer.WriteLine(StringTable.GetString(21574))
                     writer.WriteLine(StringTable.GetString(21665))
@@ -265,7 +265,7 @@ Public NotInheritable Class ExportHelper
                     writer.WriteLine(StringTable.GetString(22276) & firstOption.ToString.ToLower & StringTable.GetString(22299))
                     writer.WriteLine(StringTable.GetString(22324) & secondOption.ToString.ToLower & StringTable.GetString(22367))
                     ' Under Option Strict Off, this Object comparison is late-bound. A DBNull cell
-                    ' can throw here, which the inner Catch swallows.
+                    ' can throw here, which the inner Catch passes on.
                     writer.WriteLine(StringTable.GetString(22412) & IIf(pages.Rows(EmbeddedData.ReadInt32(6944)).Item(StringTable.GetString(22425)) = StringTable.GetString(4840), StringTable.GetString(20614), StringTable.GetString(20603)) & StringTable.GetString(22434))
                     If pages.Rows(EmbeddedData.ReadInt32(6952)).Item(StringTable.GetString(22449)) <> EmbeddedData.ReadInt32(6956) Then writer.WriteLine(StringTable.GetString(22488) & pages.Rows(EmbeddedData.ReadInt32(6964)).Item(StringTable.GetString(22449)) & StringTable.GetString(22529))
                     writer.WriteLine(StringTable.GetString(22572) & settingValue & StringTable.GetString(22599))
@@ -291,6 +291,8 @@ Public NotInheritable Class ExportHelper
                     writer.WriteLine(StringTable.GetString(22951))
                     writer.WriteLine(StringTable.GetString(23010))
                 Catch ex As Exception
+                    writer.Close()
+                    Throw
                 End Try
                 writer.Close()
                 Program.LaunchFile(StringTable.GetString(23035) & GetSetting(StringTable.GetString(2734), StringTable.GetString(2751), StringTable.GetString(16888), "") & StringTable.GetString(23038), CType(EmbeddedData.ReadInt32(7012), ProcessWindowStyle))

@@ -5,10 +5,11 @@ Partial Public NotInheritable Class MainForm2
     Private Sub OnRunReportClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles _openReportMenuItem.Click
         Try
             ' The report path is the Config value joined with a fixed entry; any failure while
-            ' building or showing the report is caught here, so the click ends without a message.
+            ' building or showing the report is caught here and shown in a message.
             Dim request As New PdfViewerForm(Scheduler.Run(PathJoiner.Run(Config, StringTable.GetString(7501))))
             DialogRunner.Run(request)
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
