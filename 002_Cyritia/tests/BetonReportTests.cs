@@ -41,6 +41,7 @@ namespace Cyritia.Tests
             ReportSettings.Current = new ReportOptions();
             ReportSettings.Laboratuvar = new LaboratuvarAyarlari();
             ReportSettings.Parametre = new Parametre();
+            ReportSettings.Company = new FirmaBilgisi();
         }
 
         private void Numune(string labNo, int yas, double dayanim)
@@ -95,6 +96,8 @@ namespace Cyritia.Tests
             RptBetonBasincDeney report = new RptBetonBasincDeney("R1", "7");
             Assert.Null(report.Hata);
             Assert.True(report.GrafikVar);
+            // The company whose reports take their heading from a chart table: no rows here, so no heading.
+            ReportSettings.Company.Code = ResourceStrings.GetMessage(36437);
 
             report.CreateDocument();
 

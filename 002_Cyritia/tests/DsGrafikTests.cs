@@ -55,7 +55,7 @@ namespace Cyritia.Tests
                 db.Execute("INSERT INTO CelikDeney (RaporNo, AnmaCap, Akma, DosyaSira) VALUES ('R1', 12, 420.5, '2')");
                 db.Execute("INSERT INTO CelikDeney (RaporNo, AnmaCap, Akma, DosyaSira) VALUES ('R1', 10, 410, '1')");
                 db.Execute("INSERT INTO KarotDeney (RaporNo, KarotNo, Aks, \"KirilmaYükü\") VALUES ('R1', 3, 'A-1', 250.5)");
-                db.Execute("INSERT INTO TestCekiciDeney (TNSayi, RaporNo, YibfNo, Aks, ROrtalama) VALUES (7, 'R1', 1234, 'B', 31.5)");
+                db.Execute("INSERT INTO TestCekiciDeney (TNSayi, RaporNo, YibfNo, Aks, ROrtalama, AdaPaftaParsel) VALUES (7, 'R1', 1234, 'B', 31.5, '12/3')");
                 DsGrafik ds = new DsGrafik();
 
                 new vwGrafikCelikTableAdapter().FillByGroupFooter(ds.vwGrafikCelik, "R1");
@@ -71,6 +71,7 @@ namespace Cyritia.Tests
                 Assert.Single(ds.vwGrafikTestCekici);
                 Assert.Equal(1234, ds.vwGrafikTestCekici.FindByTNSayi(7).BuildingPermitNo);
                 Assert.Equal("B", ds.vwGrafikTestCekici[0].GridAxis);
+                Assert.Equal("12/3", ((DsGrafik)ds.Copy()).vwGrafikTestCekici[0].AdaPaftaParsel);
             }
         }
     }

@@ -34,8 +34,8 @@ namespace Cyritia.DataSets {
                 this.columnKirilmaYuku = base.Columns["KirilmaYuku"];
                 this.columnBasincDayanimi = base.Columns["BasincDayanimi"];
                 this.columnFck = base.Columns["Fck"];
-                this.columnFck_1 = base.Columns["Fck_1"];
-                this.columnFck_3 = base.Columns["Fck_3"];
+                this.columnFck_1 = base.Columns["Fck-1"];
+                this.columnFck_3 = base.Columns["Fck-3"];
                 this.columnDeneyiYapan = base.Columns["DeneyiYapan"];
                 this.columnAciklamaId = base.Columns["AciklamaId"];
                 this.columnAciklama = base.Columns["Aciklama"];

@@ -341,7 +341,7 @@ namespace Cyritia.Reports.Beton
                     // later saves and restores.
                     dsGrafik.vwGrafik.DefaultView.RowFilter = ResourceStrings.GetMessage(36400) + reportDay;
                     FckAyarla();
-                    if (string.Equals(ReportSettings.Company.Code, ResourceStrings.GetMessage(36437)))
+                    if (string.Equals(ReportSettings.Company.Code, ResourceStrings.GetMessage(36437)) && dsGrafik.vwGrafik.Rows.Count > 0)
                     {
                         chartData = new ChartDataHolder();
                         firstRow = dsGrafik.vwGrafik.Rows[0];

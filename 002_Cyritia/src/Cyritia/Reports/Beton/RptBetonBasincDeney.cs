@@ -320,7 +320,7 @@ namespace Cyritia.Reports.Beton
                 // still get a chart.
                 if (jk == dtGraph.Rows.Count - 1)
                 {
-                    if (!_grafikList.Contains(grafik))
+                    if (!_grafikList.Contains(grafik) && grafik.IndexMap.Count > 0)
                     {
                         _grafikList.Add(grafik);
                     }

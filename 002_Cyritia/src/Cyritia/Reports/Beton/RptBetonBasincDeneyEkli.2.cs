@@ -279,7 +279,7 @@ namespace Cyritia.Reports.Beton
                     FckAyarla();
 
                     // BLOK KUR
-                    if (ReportSettings.Parametre.GrafikTipi == "BlokKur")
+                    if (ReportSettings.Parametre.GrafikTipi == "BlokKur" && dsGrafik.vwGrafik.Rows.Count > 0)
                     {
                         grafik = new ChartDataHolder();
 

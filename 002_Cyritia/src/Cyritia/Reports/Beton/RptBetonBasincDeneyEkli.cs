@@ -314,7 +314,7 @@ namespace Cyritia.Reports.Beton
                     // check stops the same page instance from being added twice.
                     if (dataIndex == table.Rows.Count - 1)
                     {
-                        if (!_grafikList.Contains(grafikData))
+                        if (!_grafikList.Contains(grafikData) && grafikData.IndexMap.Count > 0)
                         {
                             _grafikList.Add(grafikData);
                         }

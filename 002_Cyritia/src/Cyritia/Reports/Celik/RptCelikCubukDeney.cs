@@ -112,7 +112,7 @@ namespace Cyritia.Reports.Celik
                     }
 
                     if (satirIndex == dsGrafik.vwGrafikCelik.Count - 1 &&
-                        !_grafikList.Contains(grafikObj))
+                        !_grafikList.Contains(grafikObj) && grafikObj.IndexMap.Count > 0)
                     {
                         _grafikList.Add(grafikObj);
                     }
@@ -401,6 +401,8 @@ namespace Cyritia.Reports.Celik
                 // follow the detail.
                 if (rowCount > 9 && rowCount <= 29)
                     GroupFooter2.PageBreak = PageBreak.BeforeBand;
+                else
+                    GroupFooter2.PageBreak = PageBreak.None;
 
                 // Worked example: 14 rows give ceil(14/3) = 5 charts, 5 % 3 = 2 charts in the last
                 // row, so that row starts at chart 5 - 2 + 1 = 4. With 18 rows, 6 % 3 = 0 counts

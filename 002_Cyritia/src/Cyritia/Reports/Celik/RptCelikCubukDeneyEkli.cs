@@ -88,7 +88,7 @@ namespace Cyritia.Reports.Celik
                 var sayac = 1;
                 var gruplu = new List<DataPoint>();
 
-                var rowNot = dsGrafik.vwRaporDipNot[0];
+                var rowNot = dsGrafik.vwRaporDipNot.FirstOrDefault();
                 for (var satirIndex = 0; satirIndex < dsGrafik.vwGrafikCelik.Count; satirIndex++)
                 {
                     var row = dsGrafik.vwGrafikCelik[satirIndex];
@@ -139,9 +139,10 @@ namespace Cyritia.Reports.Celik
                             }
                         }
 
-                        // Only points with this row's part size are kept. Their order comes from
-                        // SiraNo, not from the row position as in the other branch.
-                        var filtreli = gruplu.Where(x => x.Id == row.AnmaCap).ToList();
+                        // Only points with this row's part size are kept, as copies, so that points an
+                        // earlier row reused keep that row's tags. Their order comes from SiraNo, not
+                        // from the row position as in the other branch.
+                        var filtreli = gruplu.Where(x => x.Id == row.AnmaCap).Select(x => new DataPoint { Id = x.Id, Yuk = x.Yuk, Zaman = x.Zaman, DosyaPath = x.DosyaPath, Index = x.Index, RowIndex = x.RowIndex, OrgZaman = x.OrgZaman, Baseline = x.Baseline }).ToList();
                         foreach (DataPoint nokta in filtreli)
                         {
                             nokta.Id = satirIndex + 1;
@@ -169,7 +170,7 @@ namespace Cyritia.Reports.Celik
                     // On the last row the page still being filled is added, so a remainder smaller
                     // than a full chart is not lost.
                     if (satirIndex == dsGrafik.vwGrafikCelik.Count - 1 &&
-                        !_grafikList.Contains(grafikObj))
+                        !_grafikList.Contains(grafikObj) && grafikObj.IndexMap.Count > 0)
                     {
                         _grafikList.Add(grafikObj);
                     }

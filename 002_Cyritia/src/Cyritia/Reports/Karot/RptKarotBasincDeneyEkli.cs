@@ -121,7 +121,7 @@ namespace Cyritia.Reports.Karot
                     // Flushes the page still open after the last row.
                     if (index == dsGrafik.vwGrafikKarot.Rows.Count - 1) //ilerleyince index artacağı için -1 yaptık.
                     {
-                        if (!_grafikList.Contains(grafik))
+                        if (!_grafikList.Contains(grafik) && grafik.IndexMap.Count > 0)
                         {
                             _grafikList.Add(grafik);
                         }

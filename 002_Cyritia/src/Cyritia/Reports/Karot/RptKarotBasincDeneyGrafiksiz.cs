@@ -211,8 +211,8 @@ namespace Cyritia.Reports.Karot
             if (rp != null)
             {
                 var data = rp.Text;
-                var p = e.PageIndex;
-                // The [PageNo] placeholder takes the page index, written with invariant culture.
+                var p = e.PageIndex + 1;
+                // The [PageNo] placeholder takes the page number, written with invariant culture.
                 rp.Text = data.Replace("[PageNo]", p.ToString(CultureInfo.InvariantCulture));
             }
         }

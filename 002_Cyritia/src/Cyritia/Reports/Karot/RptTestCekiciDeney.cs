@@ -264,7 +264,7 @@ namespace Cyritia.Reports.Karot
   }
 
   /// <summary>
-  /// Turns the dotted separator under a detail row solid when that row ends a page. The index
+  /// Draws the separator under a detail row dotted, or solid when that row ends a page. The index
   /// counts rows from the start of the report and is never reset per page, so 5 is the sixth row
   /// overall and 11 the twelfth. A single-page report instead uses the last record on the page.
   /// </summary>
@@ -274,6 +274,7 @@ namespace Cyritia.Reports.Karot
 
    try
    {
+    xrLine2.LineStyle = DashStyle.Dot;
     pc = PageCount;
 
     if (pc == 1)
