@@ -51,6 +51,7 @@ namespace Cyritia.Tests
             Assert.Equal(2, chart.Series.Count);
             Assert.Equal("0/0 1,5/2 3/5", Points(chart.Series[0]));
             Assert.Equal("0/0 2/3", Points(chart.Series[1]));
+            Assert.Equal(2, chart.Annotations.Count);
             TextAnnotation callout = chart.Annotations.Last();
             Assert.Equal("8", callout.Text);
             Assert.Same(chart.Series[1].Points[1], ((SeriesPointAnchorPoint)callout.AnchorPoint).SeriesPoint);
@@ -61,6 +62,21 @@ namespace Cyritia.Tests
             Assert.Equal(10d, diagram.AxisY.WholeRange.MaxValue);
             // The load axis: the stress axis maximum times the cross-section Scale of the file.
             Assert.Equal(1000d, (double)diagram.SecondaryAxesY.Single().WholeRange.MaxValue, 6);
+        }
+
+        [Fact]
+        public void SwiftPlotChartWithTheCustomPaletteGivesEachCalloutItsLineColour()
+        {
+            ReportSettings.Current.IsShowPaletteInBloodPressureChart = true;
+            ChartPageData page = new ChartPageData("7");
+            page.Points.AddRange(new[] { new DataPoint { Id = 1, Index = 1, Zaman = 1, Yuk = 2 }, new DataPoint { Id = 2, Index = 2, Zaman = 1, Yuk = 3 } });
+            page.IndexMap.Add(1, 1);
+            page.IndexMap.Add(2, 2);
+            XRChart chart = new XRChart();
+
+            new ChartBuilder().BuildSwiftPlotChart(ref chart, page);
+
+            Assert.Equal(new[] { Color.Red, Color.Blue }, chart.Annotations.Select(a => a.BackColor));
         }
 
         [Fact]

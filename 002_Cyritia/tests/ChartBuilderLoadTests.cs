@@ -60,14 +60,14 @@ namespace Cyritia.Tests
         [Fact]
         public void Program12ReadsASummaryFileWithCrlfLines()
         {
-            // Scale = 100 * 50 / 1000 = 5; readings from line 16 every 0,79; the last two are dropped.
+            // Scale = 100 * 50 / 1000 = 5; readings divided by it from line 16 every 0,79; the last two are dropped.
             string path = files.Write(15, new Dictionary<int, string> { { 4, "100" }, { 5, "200" }, { 6, "50" } },
                 new[] { "10", "15", "20", "25", "" }, "\r\n");
 
             List<DataPoint> points = new ChartBuilder().LoadSeries(12, path, out string message);
 
             Assert.Equal("", message);
-            Assert.Equal("1:0/0 1:0/10 1:0,79/15 1:1,58/20", Points(points));
+            Assert.Equal("1:0/0 1:0/2 1:0,79/3 1:1,58/4", Points(points));
         }
 
         [Fact]
@@ -104,6 +104,24 @@ namespace Cyritia.Tests
         }
 
         [Fact]
+        public void Program13SectionsEndAtABlankRowAndNeed999Lines()
+        {
+            // Rows from line 20: elongation, load, -; on a 10 mm bar 3,927 kN is 50 N/mm2. Total 10 at 10 %: baseline 100.
+            string sep = ResourceStrings.GetMessage(51815);
+            string[] rows = { "1" + sep + "3,927" + sep + "0", "2" + sep + "7,854" + sep + "0" };
+            string path = files.Write(19, new Dictionary<int, string>(), rows.Concat(Enumerable.Repeat("", 990)));
+            string shortFile = files.Write(0, new Dictionary<int, string>(), Enumerable.Repeat(new string('1', 120), 10));
+
+            List<DataPoint> points = ChartBuilder.BuildPoints(13, path, 3, 10, 10, 0, 1000, 10m, out string message);
+            List<DataPoint> none = ChartBuilder.BuildPoints(13, shortFile, 3, 10, 10, 0, 1000, 10m, out string shortMessage);
+
+            Assert.Equal("", message);
+            Assert.Equal("3:1/50 3:2/100", Points(points));
+            Assert.Empty(none);
+            Assert.Equal(ResourceStrings.GetMessage(51653), shortMessage);
+        }
+
+        [Fact]
         public void Program23ReadsTabbedRowsPerChannelForBothHeaderKinds()
         {
             // Header kind at line 4, diameter 100 at line 20, width 0 (round): Scale = 7,854; first channel at line 18.
@@ -133,12 +151,16 @@ namespace Cyritia.Tests
             // 15: records from line 44: number, -, elongation, stress.
             string rows = files.Write(43, new Dictionary<int, string>(), new[] { "0", "-", "1,5", "200", "0", "-", "3", "350", "" });
 
+            // Two lines after the last whole record make no record.
+            string rowsPadded = files.Write(43, new Dictionary<int, string>(), new[] { "0", "-", "1,5", "200", "0", "-", "3", "350", "", "" });
+
             List<DataPoint> steel = ChartBuilder.BuildPoints(14, segments, 2, 0, 10, 0, 0, 0m, out string message14);
             List<DataPoint> steelRows = ChartBuilder.BuildPoints(15, rows, 0, 0, 0, 0, 0, 0m, out string message15);
 
             Assert.Equal("", message14);
             Assert.Equal("2:1,5/100 2:3/200", Points(steel));
             Assert.Equal("1:1,5/200 1:3/350", Points(steelRows));
+            Assert.Equal("1:1,5/200 1:3/350", Points(ChartBuilder.BuildPoints(15, rowsPadded, 0, 0, 0, 0, 0, 0m, out message15)));
         }
 
         [Fact]

@@ -18,20 +18,26 @@ namespace Helpers
         public void BuildSwiftPlotChart(ref XRChart chart, ChartPageData printData)
         {
             chart.Legend.Visibility = DefaultBoolean.False;
-            // Clearing the series lets the same chart be rebuilt without duplicate lines.
+            // Clearing the series and callouts lets the same chart be rebuilt without duplicate
+            // lines or callouts.
             chart.Series.Clear();
+            chart.Annotations.Clear();
+            chart.AnnotationRepository.Clear();
             chart.PaletteName = ResourceStrings.GetMessage(47609);
 
             // This palette is registered under the same name it is then selected by, and it
-            // replaces the palette chosen above.
+            // replaces the palette chosen above. A rebuild finds it already registered.
             if (ReportSettings.Current.IsShowPaletteInBloodPressureChart)
             {
                 Palette sysColorPalette = new Palette(ResourceStrings.GetMessage(47626));
-                sysColorPalette.Add(new PaletteEntry());
-                sysColorPalette.Add(new PaletteEntry());
-                sysColorPalette.Add(new PaletteEntry());
+                sysColorPalette.Add(new PaletteEntry(Color.Red));
+                sysColorPalette.Add(new PaletteEntry(Color.Blue));
+                sysColorPalette.Add(new PaletteEntry(Color.Green));
                 Palette palette = sysColorPalette;
-                chart.PaletteRepository.Add(ResourceStrings.GetMessage(47626), palette);
+                if (chart.PaletteRepository[ResourceStrings.GetMessage(47626)] == null)
+                {
+                    chart.PaletteRepository.Add(ResourceStrings.GetMessage(47626), palette);
+                }
                 chart.PaletteName = ResourceStrings.GetMessage(47626);
             }
 

@@ -27,12 +27,16 @@ namespace Helpers
             if (ReportSettings.Current.Monochrome)
             {
                 // Every entry is black, so in monochrome all lines and callout backgrounds are
-                // black, and the white callout text stays readable.
+                // black, and the white callout text stays readable. A rebuild finds the palette
+                // already registered.
                 var _Palette = new Palette("Grayscale");
                 _Palette.Add(Color.Black);
                 _Palette.Add(Color.Black);
                 _Palette.Add(Color.Black);
-                chart1.PaletteRepository.Add("Grayscale", _Palette);
+                if (chart1.PaletteRepository["Grayscale"] == null)
+                {
+                    chart1.PaletteRepository.Add("Grayscale", _Palette);
+                }
                 chart1.PaletteName = "Grayscale";
             }
 
@@ -60,9 +64,8 @@ namespace Helpers
                 txA.TextColor = Color.White;
                 txA.ConnectorStyle = AnnotationConnectorStyle.Tail;
                 txA.Font = new Font(txA.Font.FontFamily, 7f);
-                // Throws on a series with no points.
-                ISeriesPoint lastPoint = ((IEnumerable<ISeriesPoint>)series.Points).Last();
-                txA.AnchorPoint = new SeriesPointAnchorPoint((SeriesPoint)lastPoint);
+                // Anchored to the point that holds it, the last one with a positive value.
+                txA.AnchorPoint = new SeriesPointAnchorPoint(labelPoint);
                 // Fetched after the series is added so the count includes it; indexing by series
                 // position gives the callout the same colour as its line.
                 PaletteEntry[] entries = chart1.GetPaletteEntries(chart1.Series.Count);

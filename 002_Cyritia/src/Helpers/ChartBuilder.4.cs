@@ -221,17 +221,17 @@ namespace Helpers
 
             // Readings below zero or above this limit from record 310 are left out.
             double ef = ConvertHelper.ToDouble(ec[310 - 1].Replace(ResourceStrings.GetMessage(48451), ResourceStrings.GetMessage(48454)));
-            int eg = -1;
             foreach (int eh in ed)
             {
+                int eg = -1;
                 o.Insert(0, new Sample() { Id = eh, Yuk = 0d, Zaman = 0d, DosyaPath = e });
                 // Series n reads the 1000 records from index 741 + (n - 1) * 1000, so series 1
                 // covers indexes 741 to 1740.
                 int ei = 742 - 1 + (eh - 1) * 1000;
                 while (ei < 741 + eh * 1000)
                 {
-                    // The counter wraps to 0 after 1000, so positions run from 0 to 150 in steps
-                    // of 0.15.
+                    // The counter starts again for each series, so its positions run from 0 in
+                    // steps of 0.15; past 1000 it wraps to 0.
                     eg += 1;
                     if (eg > 1000)
                     {

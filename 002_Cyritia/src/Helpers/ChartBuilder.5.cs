@@ -65,8 +65,9 @@ namespace Helpers
                 for (int i = 0; i < okTxts.Length; i++)
                 {
                     string item = okTxts[i];
-                    // A '.' in the reading is swapped for ',' before conversion.
-                    points.Add(new DataPoint() { Id = 1, Yuk = item.Replace('.', ',').ToDouble(), Zaman = position, DosyaPath = fileContent });
+                    // A '.' in the reading is swapped for ',' before conversion, and the reading is
+                    // divided by the scale.
+                    points.Add(new DataPoint() { Id = 1, Yuk = item.Replace('.', ',').ToDouble() / Scale, Zaman = position, DosyaPath = fileContent });
 
                     // Readings are spaced 0.79 apart, so the third reading sits at 1.58.
                     position += 0.79;
@@ -94,7 +95,7 @@ namespace Helpers
             }
 
             string[] txts = text.Split(new string[] { "\r\n" }, StringSplitOptions.None);
-            if (txts.Length < 75)
+            if (txts.Length < 234)
             {
                 error = "该文件格式不正确,请重新确认!";
                 points.Clear();

@@ -238,10 +238,11 @@ namespace Helpers
 
                 int ss = 0;
 
-                // An empty series ends the load with an empty list and no warning.
+                // An empty series ends the load with an empty list and the no-raw-data warning.
                 if (string.IsNullOrEmpty(row.f1t32))
                 {
                     if (dList != null) dList.Clear();
+                    WarrningOnly = ResourceStrings.GetMessage(50776);
                     return dList;
                 }
 

@@ -122,11 +122,11 @@ namespace Helpers
             {
                 string line = lines[lineIndex].Trim().Replace(ResourceStrings.GetMessage(48451), ResourceStrings.GetMessage(48454));
                 string[] parts = line.Split(new string[] { ResourceStrings.GetMessage(51815) }, StringSplitOptions.RemoveEmptyEntries);
-                // A short row whose first field is zero ends the data. Any other miscounted row
-                // discards everything read so far.
+                // An empty row, or a short row whose first field is zero, ends the data. Any other
+                // miscounted row discards everything read so far.
                 if (parts.Length != 3)
                 {
-                    if (Convert.ToDecimal(parts[0]) == 0m)
+                    if (parts.Length == 0 || Convert.ToDecimal(parts[0]) == 0m)
                     {
                         break;
                     }

@@ -60,9 +60,9 @@ namespace Helpers
 					// absolute value. Together with the loop increment this steps four lines per
 					// sample.
 					iIndex = iIndex + 3;
-					// Stops when at most one line follows the current record, so such a single
-					// trailing line is never parsed as an index.
-					if (iIndex >= arrWorkingString.Length - 2)
+					// Stops when fewer than four lines follow the current record, so trailing
+					// lines that make no whole record are never parsed as one.
+					if (iIndex >= arrWorkingString.Length - 4)
 					{
 						break;
 					}
@@ -190,10 +190,10 @@ namespace Helpers
 					return m_Measuerments;
 				}
 
-                iPointCounter = -1;
                 foreach (int Combination in arriFoundLegend)
 				{
 					iCombination = Combination;
+					iPointCounter = -1;
 
 					// A zero-valued sample carrying only the channel number opens each channel's
 					// series, even if no values follow.
@@ -208,9 +208,8 @@ namespace Helpers
                     // starts at 1704.
                     for (iValueIndex = 704 + (iCombination - 1) * 1000; iValueIndex < 704 + iCombination * 1000; iValueIndex++)
 					{
-						// The counter is not reset per channel, so each channel's x positions
-						// continue from where the previous channel stopped. It wraps to 0 once it
-						// passes 1000; at 0.265 per point, 1000 gives 265.
+						// The counter starts again for each channel, so each channel's x positions
+						// run from 0 at 0.265 per point. It wraps to 0 once it passes 1000.
 						iPointCounter++;
 						if (iPointCounter > 1000)
 						{
@@ -358,11 +357,12 @@ namespace Helpers
                 for (iIndex = 0; iIndex < (m_DataTable.Rows.Count); iIndex++)
                 {
                     m_BetonGrafikRow = (DsAccess.BetonGrafikRow)m_DataTable.Rows[iIndex];
-                    // A row with empty raw data ends the read with an empty list and an empty
-                    // error text.
+                    // A row with empty raw data ends the read with an empty list and the
+                    // no-raw-data error text.
                     if (String.IsNullOrEmpty(m_BetonGrafikRow.f1t32))                    
                     {                        
                         m_Measuerments.Clear();
+                        sExecutionMessage = "Die angegebene Datei hatte keinen Beton Grafik Rohdaten!";
                         return m_Measuerments;
                     }
 

@@ -331,6 +331,11 @@ namespace DevExpress.XtraCharts
             items.Add(annotation);
             return annotation;
         }
+
+        public void Clear()
+        {
+            items.Clear();
+        }
     }
 
     public partial class AnnotationCollection : ItemList<TextAnnotation>
@@ -339,6 +344,11 @@ namespace DevExpress.XtraCharts
         {
             items.Add(annotation);
             return items.Count - 1;
+        }
+
+        public void Clear()
+        {
+            items.Clear();
         }
     }
 
