@@ -68,12 +68,16 @@ namespace App.Tests
         {
             using (Ortam o = new Ortam())
             {
-                o.Form.Show();
                 ToolStripItem elle = o.Menu("&Tümünü Gor. Geldi İşaretle");
+                List<Thread> degistirenler = new List<Thread>();
+                elle.EnabledChanged += (s, e) => degistirenler.Add(Thread.CurrentThread);
+                o.Form.Show();
                 Assert.True(Ortam.Bekle(() => o.Liste().Contains("Aktarılacak kayıt bulunamadı.") && elle.Enabled));
                 elle.PerformClick();
-                Assert.True(Ortam.Bekle(() => o.Liste().Count(s => s == "Aktarılacak kayıt bulunamadı.") == 2));
+                Assert.True(Ortam.Bekle(() => o.Liste().Count(s => s == "Aktarılacak kayıt bulunamadı.") == 2 && elle.Enabled));
                 Assert.Equal(2, o.Islemler().Count);
+                // The item is disabled and enabled again on the window's thread, for both runs.
+                Assert.Equal(4, degistirenler.Count(t => t == Thread.CurrentThread));
             }
         }
 
@@ -200,6 +204,24 @@ namespace App.Tests
             }
         }
 
+        [Fact]
+        public void Failed_sign_in_releases_the_lock_and_the_next_run_sends()
+        {
+            using (Ortam o = new Ortam(false))
+            {
+                o.Sql("INSERT INTO Raporlar (RaporNo, AnaRaporNo) VALUES ('R1', 'R1')");
+                o.Aktar();
+                Assert.Equal(-1L, o.Deger("SELECT IslemPeriyod FROM Bilgisayar"));
+                o.SunucuyuBaslat("lab:baska");
+                o.Aktar();
+                Assert.Equal(-1L, o.Deger("SELECT IslemPeriyod FROM Bilgisayar"));
+                o.SunucuyuDurdur();
+                o.SunucuyuBaslat();
+                o.Aktar();
+                Assert.Equal("1", o.Deger("SELECT ckanabilir FROM Raporlar"));
+            }
+        }
+
         private static T Bul<T>(Control kap) where T : Control
         {
             return kap.Controls.OfType<T>().FirstOrDefault() ?? kap.Controls.Cast<Control>().Select(Bul<T>).FirstOrDefault(c => c != null);
@@ -224,6 +246,8 @@ namespace App.Tests
             public Hedef Alt { get; set; }
             public List<string> Liste { get; set; }
             public int Bos { get; set; } = 5;
+            public int? Sira { get; set; }
+            public string Ad { get { return "sabit"; } }
         }
 
         [Fact]
@@ -236,6 +260,9 @@ namespace App.Tests
             Assert.Null(hedef.Alt);
             Assert.Null(hedef.Liste);
             Assert.Equal(0, hedef.Bos);
+            PropertyCopier.CopyProperties(new { Sira = 3L, Ad = "x" }, hedef);
+            Assert.Equal(3, hedef.Sira);
+            Assert.Equal("sabit", hedef.Ad);
             Assert.Throws<FormatException>(() => PropertyCopier.CopyProperties(new Kaynak { Sayi = "abc" }, new Hedef()));
         }
     }

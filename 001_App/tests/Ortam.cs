@@ -100,7 +100,7 @@ namespace App.Tests
         /// <summary>
         /// Starts the stand-in as a program of its own (stubs/LabServices) and waits until it listens.
         /// </summary>
-        private void SunucuyuBaslat(string kullanicilar, string guncelleme)
+        internal void SunucuyuBaslat(string kullanicilar = "lab:lab123", string guncelleme = null)
         {
             string exe = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../../../stubs/LabServices/bin/Debug/net48/LabServices.exe");
             servis = Process.Start(new ProcessStartInfo("mono", string.Format("\"{0}\" 18733 \"{1}\" \"{2}\" \"{3}\"", exe, KayitDosyasi, kullanicilar, guncelleme))

@@ -66,9 +66,9 @@ namespace App
                 int islemPeriyod = _Bilgisayar.IslemPeriyod;
                 DateTime simdi = DateTime.Now;
                 TimeSpan timeSpan = simdi.Subtract(BaslangicZamani);
-                // TimeSpan.Seconds is only the seconds component of the elapsed time, ranging from
-                // 0 to 59. With IslemPeriyod 15 and 13 seconds elapsed, Kalan is 2.
-                return islemPeriyod - timeSpan.Seconds;
+                // The whole elapsed time counts, also past a minute. With IslemPeriyod 15 and 13
+                // seconds elapsed, Kalan is 2.
+                return islemPeriyod - (int) timeSpan.TotalSeconds;
             }
         }
         #endregion Properties
@@ -1197,9 +1197,9 @@ namespace App
                 _IslemBulundu = false;
                 // A sign-in that throws leaves _sonuc unset, so an earlier run's result must not stand.
                 _sonuc = null;
-                // A WCF client cannot be reopened once closed. Every run that signs in ends with
-                // _client.Close(), so the next run builds a new client here.
-                if (_client == null || _client.State == CommunicationState.Closed)
+                // A WCF client cannot be reopened once closed, nor used once faulted. Every run that
+                // takes the lock closes or aborts the client, so the next run builds a new one here.
+                if (_client == null || _client.State == CommunicationState.Closed || _client.State == CommunicationState.Faulted)
                 {
                     _client = new LabServicesClient();
                 }
@@ -1256,6 +1256,12 @@ namespace App
                                 LogInfo("Aktarılacak kayıt bulunamadı.", true);
                             }
                         }
+                    }
+                    if (_sonuc == null || !_sonuc.Success)
+                    {
+                        // A failed sign-in releases the lock too, and aborts the client.
+                        cbIslemBitti();
+                        _client.Abort();
                     }
                 }
                 else

@@ -7,9 +7,10 @@ namespace App
     public static class PropertyCopier
     {
         /// <summary>
-        /// Copies public instance property values onto target properties with the same name,
-        /// ignoring case and "ignorednamepart"; a null source or target does nothing. Lists and
-        /// targets of a type no value converts to (such as a nested contract) are left to the caller.
+        /// Copies public instance property values (indexers aside) onto writable target properties
+        /// with the same name, ignoring case and "ignorednamepart"; a null source or target does
+        /// nothing. Lists and targets of a type no value converts to (such as a nested contract)
+        /// are left to the caller.
         /// </summary>
         public static void CopyProperties(object source, object target)
         {
@@ -18,14 +19,14 @@ namespace App
                 return;
             }
             PropertyInfo[] sourceProperties = source.GetType().GetProperties(BindingFlags.Instance | BindingFlags.Public);
-            PropertyInfo[] targetProperties = target.GetType().GetProperties(BindingFlags.Instance | BindingFlags.Public | BindingFlags.SetProperty);
-            foreach (PropertyInfo sourceProperty in sourceProperties.Where(p => p.PropertyType.Name != "List`1"))
+            PropertyInfo[] targetProperties = target.GetType().GetProperties(BindingFlags.Instance | BindingFlags.Public | BindingFlags.SetProperty).Where(p => p.CanWrite).ToArray();
+            foreach (PropertyInfo sourceProperty in sourceProperties.Where(p => p.PropertyType.Name != "List`1" && p.GetIndexParameters().Length == 0))
             {
                 PropertyInfo current = sourceProperty;
                 // SingleOrDefault throws InvalidOperationException if two target properties match
                 // after this normalising, such as names differing only in case.
                 PropertyInfo targetProperty = targetProperties.SingleOrDefault(p => p.Name.ToLower().Replace("ignorednamepart", "") == current.Name.ToLower().Replace("ignorednamepart", ""));
-                object value = source.GetType().GetProperty(current.Name).GetValue(source, null);
+                object value = current.GetValue(source, null);
                 if (targetProperty != null)
                 {
                     if (value != null)
@@ -42,7 +43,7 @@ namespace App
                         {
                             // Convert.ChangeType throws when the value cannot be converted, such
                             // as "abc" to int.
-                            object converted = Convert.ChangeType(value, targetProperty.PropertyType);
+                            object converted = Convert.ChangeType(value, targetType);
                             targetProperty.SetValue(target, converted, null);
                         }
                     }

@@ -235,14 +235,24 @@ namespace App
 
         /// <summary>
         /// Periodic tick from the System.Timers.Timer. No SynchronizingObject is set here, so it
-        /// runs on a thread-pool thread. If a sync is still running, the timer is stopped rather
-        /// than left to fire again; RunWorkerCompleted starts it once that sync ends.
+        /// arrives on a thread-pool thread and is passed to the form's thread, where the manual
+        /// trigger also checks and starts the worker. If a sync is still running or being started,
+        /// the timer is stopped rather than left to fire again; RunWorkerCompleted starts it once
+        /// that sync ends.
         /// </summary>
         private void Whatever(object sender, System.Timers.ElapsedEventArgs e)
         {
+            if (InvokeRequired)
+            {
+                if (!IsDisposed)
+                {
+                    Invoke(new System.Timers.ElapsedEventHandler(Whatever), sender, e);
+                }
+                return;
+            }
             try
             {
-                if (_dataCheckBackgroundWorker.IsBusy)
+                if (_dataCheckBackgroundWorker.IsBusy || (_dataCheckThread != null && _dataCheckThread.IsAlive))
                 {
                     Timer.Stop();
                     return;
@@ -260,6 +270,17 @@ namespace App
 
         private void CheckForData()
         {
+            // Runs on its own thread: the menu item and the worker are handled on the form's
+            // thread, so the worker's completion comes back there. Invoke keeps this thread alive
+            // until the worker has started, which the busy checks rely on.
+            if (InvokeRequired)
+            {
+                if (!IsDisposed)
+                {
+                    Invoke(new MethodInvoker(CheckForData));
+                }
+                return;
+            }
             System.Data.SqlClient.SqlException sqlEx = default;
             Exception ex = default;
             long? labId = default;
