@@ -34,13 +34,13 @@ namespace App
             this.imageList1 = new System.Windows.Forms.ImageList(this.components);
             this.islemMenu = new System.Windows.Forms.ContextMenuStrip(this.components);
             this.gormezdenGelToolStripMenuItem = new System.Windows.Forms.ToolStripMenuItem();
-            this.tümünüSilToolStripMenuItem = new System.Windows.Forms.ToolStripMenuItem();
-            this.tümünüGormezdenGelToolStripMenuItem = new System.Windows.Forms.ToolStripMenuItem();
+            this.aktarToolStripMenuItem = new System.Windows.Forms.ToolStripMenuItem();
+            this.cikisToolStripMenuItem = new System.Windows.Forms.ToolStripMenuItem();
             this.notifyIcon1 = new System.Windows.Forms.NotifyIcon(this.components);
-            this.checkForDataIfNotBusyTimer = new System.Windows.Forms.Timer(this.components);
+            this.fadeOutTimer = new System.Windows.Forms.Timer(this.components);
             this.panel1 = new System.Windows.Forms.Panel();
             this.toolTip1 = new System.Windows.Forms.ToolTip(this.components);
-            this.progressFillTimer = new System.Windows.Forms.Timer(this.components);
+            this.autoHideTimer = new System.Windows.Forms.Timer(this.components);
             this.progressPanel = new ProgressPanel();
             this.islemMenu.SuspendLayout();
             this.panel1.SuspendLayout();
@@ -96,8 +96,8 @@ namespace App
             // 
             this.islemMenu.Items.AddRange(new System.Windows.Forms.ToolStripItem[] {
             this.gormezdenGelToolStripMenuItem,
-            this.tümünüSilToolStripMenuItem,
-            this.tümünüGormezdenGelToolStripMenuItem});
+            this.aktarToolStripMenuItem,
+            this.cikisToolStripMenuItem});
             this.islemMenu.Name = "azaltmaMenu";
             this.islemMenu.Size = new System.Drawing.Size(114, 70);
             // 
@@ -108,20 +108,20 @@ namespace App
             this.gormezdenGelToolStripMenuItem.Text = "Gay&ret";
             this.gormezdenGelToolStripMenuItem.Click += new System.EventHandler(this.gormezdenGelToolStripMenuItem_Click);
             // 
-            // tümünüSilToolStripMenuItem
+            // aktarToolStripMenuItem
             // 
-            this.tümünüSilToolStripMenuItem.Name = "tümünüSilToolStripMenuItem";
-            this.tümünüSilToolStripMenuItem.Size = new System.Drawing.Size(113, 22);
-            this.tümünüSilToolStripMenuItem.Text = "&Tümünü Gor. Geldi İşaretle";
-            this.tümünüSilToolStripMenuItem.ToolTipText = StringDecryptor.Get(588);
-            this.tümünüSilToolStripMenuItem.Click += new System.EventHandler(this.tümünüSilToolStripMenuItem_Click);
+            this.aktarToolStripMenuItem.Name = "aktarToolStripMenuItem";
+            this.aktarToolStripMenuItem.Size = new System.Drawing.Size(113, 22);
+            this.aktarToolStripMenuItem.Text = "&Tümünü Gor. Geldi İşaretle";
+            this.aktarToolStripMenuItem.ToolTipText = StringDecryptor.Get(588);
+            this.aktarToolStripMenuItem.Click += new System.EventHandler(this.aktarToolStripMenuItem_Click);
             // 
-            // tümünüGormezdenGelToolStripMenuItem
+            // cikisToolStripMenuItem
             // 
-            this.tümünüGormezdenGelToolStripMenuItem.Name = "tümünüGormezdenGelToolStripMenuItem";
-            this.tümünüGormezdenGelToolStripMenuItem.Size = new System.Drawing.Size(113, 22);
-            this.tümünüGormezdenGelToolStripMenuItem.Text = "Tüm&ünü Temizle [x]";
-            this.tümünüGormezdenGelToolStripMenuItem.Click += new System.EventHandler(this.tümünüGormezdenGelToolStripMenuItem_Click);
+            this.cikisToolStripMenuItem.Name = "cikisToolStripMenuItem";
+            this.cikisToolStripMenuItem.Size = new System.Drawing.Size(113, 22);
+            this.cikisToolStripMenuItem.Text = "Tüm&ünü Temizle [x]";
+            this.cikisToolStripMenuItem.Click += new System.EventHandler(this.cikisToolStripMenuItem_Click);
             // 
             // notifyIcon1
             // 
@@ -130,9 +130,9 @@ namespace App
             this.notifyIcon1.Visible = true;
             this.notifyIcon1.MouseDoubleClick += new System.Windows.Forms.MouseEventHandler(this.notifyIcon1_MouseDoubleClick);
             // 
-            // checkForDataIfNotBusyTimer
+            // fadeOutTimer
             // 
-            this.checkForDataIfNotBusyTimer.Tick += new System.EventHandler(this.checkForDataIfNotBusyTimer_Tick);
+            this.fadeOutTimer.Tick += new System.EventHandler(this.fadeOutTimer_Tick);
             // 
             // panel1
             // 
@@ -147,11 +147,11 @@ namespace App
             // 
             this.toolTip1.IsBalloon = true;
             // 
-            // progressFillTimer
+            // autoHideTimer
             // 
-            this.progressFillTimer.Enabled = true;
-            this.progressFillTimer.Interval = 3000;
-            this.progressFillTimer.Tick += new System.EventHandler(this.progressFillTimer_Tick);
+            this.autoHideTimer.Enabled = true;
+            this.autoHideTimer.Interval = 3000;
+            this.autoHideTimer.Tick += new System.EventHandler(this.autoHideTimer_Tick);
             // 
             // progressPanel
             // 
@@ -197,13 +197,13 @@ namespace App
         private System.Windows.Forms.ColumnHeader columnHeader2;
         private System.Windows.Forms.ContextMenuStrip islemMenu;
         private System.Windows.Forms.ToolStripMenuItem gormezdenGelToolStripMenuItem;
-        private System.Windows.Forms.ToolStripMenuItem tümünüSilToolStripMenuItem;
+        private System.Windows.Forms.ToolStripMenuItem aktarToolStripMenuItem;
         private System.Windows.Forms.NotifyIcon notifyIcon1;
-        private System.Windows.Forms.Timer checkForDataIfNotBusyTimer;
+        private System.Windows.Forms.Timer fadeOutTimer;
         private System.Windows.Forms.Panel panel1;
-        private System.Windows.Forms.ToolStripMenuItem tümünüGormezdenGelToolStripMenuItem;
+        private System.Windows.Forms.ToolStripMenuItem cikisToolStripMenuItem;
         private System.Windows.Forms.ToolTip toolTip1;
-        private System.Windows.Forms.Timer progressFillTimer;
+        private System.Windows.Forms.Timer autoHideTimer;
         private ProgressPanel progressPanel;
     }
 }

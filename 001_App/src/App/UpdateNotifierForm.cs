@@ -202,13 +202,13 @@ namespace App
             {
                 // Default interval
                 Timer.Interval = ExpiryTimerInterval;
-                Timer.Elapsed += Whatever;
+                Timer.Elapsed += Timer_Elapsed;
                 // 5 ms per fade step. 100 steps of 0.01 take Opacity from 1 to 0, about half a
                 // second at best; the WinForms timer resolution makes it slower in practice.
-                checkForDataIfNotBusyTimer.Interval = 5;
+                fadeOutTimer.Interval = 5;
                 // Overrides the designer's 3000 ms. A visible window starts fading after 10
                 // seconds unless the pointer is over the list.
-                progressFillTimer.Interval = 10000;
+                autoHideTimer.Interval = 10000;
 
                 // Frame the window
                 UpdateNotifierForm targetForm = this;
@@ -240,13 +240,13 @@ namespace App
         /// the timer is stopped rather than left to fire again; RunWorkerCompleted starts it once
         /// that sync ends.
         /// </summary>
-        private void Whatever(object sender, System.Timers.ElapsedEventArgs e)
+        private void Timer_Elapsed(object sender, System.Timers.ElapsedEventArgs e)
         {
             if (InvokeRequired)
             {
                 if (!IsDisposed)
                 {
-                    Invoke(new System.Timers.ElapsedEventHandler(Whatever), sender, e);
+                    Invoke(new System.Timers.ElapsedEventHandler(Timer_Elapsed), sender, e);
                 }
                 return;
             }
@@ -291,8 +291,8 @@ namespace App
                 Timer.Stop();
                 // Disabled during a sync so the manual trigger cannot be pressed again;
                 // RunWorkerCompleted re-enables it.
-                tümünüSilToolStripMenuItem.Enabled = false;
-                tümünüSilToolStripMenuItem.ToolTipText = StringDecryptor.Get(209);
+                aktarToolStripMenuItem.Enabled = false;
+                aktarToolStripMenuItem.ToolTipText = StringDecryptor.Get(209);
 
                 try
                 {
@@ -336,8 +336,8 @@ namespace App
                     LabDataSync.LogError(e.Error.Message, false);
                 }
 
-                tümünüSilToolStripMenuItem.Enabled = true;
-                tümünüSilToolStripMenuItem.ToolTipText = "";
+                aktarToolStripMenuItem.Enabled = true;
+                aktarToolStripMenuItem.ToolTipText = "";
                 // The timer restarts only after a sync finishes. Runs are therefore five minutes
                 // apart counted from the end of the previous sync, not on a fixed clock.
                 Timer.Enabled = true;
@@ -377,16 +377,16 @@ namespace App
             {
                 if (Visible)
                 {
-                    checkForDataIfNotBusyTimer.Enabled = true;
-                    checkForDataIfNotBusyTimer.Start();
-                    progressFillTimer.Stop();
+                    fadeOutTimer.Enabled = true;
+                    fadeOutTimer.Start();
+                    autoHideTimer.Stop();
                     gormezdenGelToolStripMenuItem.Text = StringDecryptor.Get(333);
                     return;
                 }
 
                 Show();
-                progressFillTimer.Enabled = true;
-                progressFillTimer.Start();
+                autoHideTimer.Enabled = true;
+                autoHideTimer.Start();
                 gormezdenGelToolStripMenuItem.Text = "Gay&ret";
             }
             catch (Exception ex)
@@ -396,7 +396,7 @@ namespace App
             }
         }
 
-        private void checkForDataIfNotBusyTimer_Tick(object sender, EventArgs e)
+        private void fadeOutTimer_Tick(object sender, EventArgs e)
         {
             try
             {
@@ -408,7 +408,7 @@ namespace App
                         Hide();
                         // Restored after hiding so the next Show is fully opaque.
                         Opacity = 1d;
-                        checkForDataIfNotBusyTimer.Stop();
+                        fadeOutTimer.Stop();
                     }
                 }
             }
@@ -419,7 +419,7 @@ namespace App
             }
         }
 
-        private void tümünüSilToolStripMenuItem_Click(object sender, EventArgs e)
+        private void aktarToolStripMenuItem_Click(object sender, EventArgs e)
         {
             try
             {
@@ -466,7 +466,7 @@ namespace App
             }
         }
 
-        private void progressFillTimer_Tick(object sender, EventArgs e)
+        private void autoHideTimer_Tick(object sender, EventArgs e)
         {
             try
             {
@@ -484,7 +484,7 @@ namespace App
             try
             {
                 // Pause auto-hide while the pointer is over the list; MouseLeave resumes it.
-                progressFillTimer.Stop();
+                autoHideTimer.Stop();
             }
             catch (Exception ex)
             {
@@ -497,7 +497,7 @@ namespace App
         {
             try
             {
-                progressFillTimer.Start();
+                autoHideTimer.Start();
             }
             catch (Exception ex)
             {
@@ -506,7 +506,7 @@ namespace App
             }
         }
 
-        private void tümünüGormezdenGelToolStripMenuItem_Click(object sender, EventArgs e)
+        private void cikisToolStripMenuItem_Click(object sender, EventArgs e)
         {
             try
             {
