@@ -112,7 +112,7 @@ namespace App
         /// set before RunSync. Id takes the post-incremented _toplamIslem, so the first item gets
         /// 0. The counter is not reset here and keeps growing across runs.
         /// </summary>
-        private static void cbEksikIslemleriTamamla(string mesaj, Priority oncelik, bool ePostaGonder = false)
+        private static void Log(string mesaj, Priority oncelik, bool ePostaGonder = false)
         {
             TrayItem ClassDeger = null;
             try
@@ -135,30 +135,30 @@ namespace App
 
         public static void LogError(string mesaj, bool ePostaGonder = false)
         {
-            cbEksikIslemleriTamamla(mesaj, Priority.Critical, ePostaGonder);
+            Log(mesaj, Priority.Critical, ePostaGonder);
         }
 
         private static void LogInfo(string mesaj, bool ePostaGonder = false)
         {
-            cbEksikIslemleriTamamla(mesaj, Priority.None, ePostaGonder);
+            Log(mesaj, Priority.None, ePostaGonder);
         }
 
         private static void LogMedium(string mesaj, bool ePostaGonder = false)
         {
-            cbEksikIslemleriTamamla(mesaj, Priority.Medium, ePostaGonder);
+            Log(mesaj, Priority.Medium, ePostaGonder);
         }
 
         private static void LogLow(string mesaj, bool ePostaGonder = false)
         {
-            cbEksikIslemleriTamamla(mesaj, Priority.Low, ePostaGonder);
+            Log(mesaj, Priority.Low, ePostaGonder);
         }
 
         private static void LogHigh(string mesaj, bool ePostaGonder = false)
         {
-            cbEksikIslemleriTamamla(mesaj, Priority.High, ePostaGonder);
+            Log(mesaj, Priority.High, ePostaGonder);
         }
 
-        private static void cbOturumAc()
+        private static void OturumAc()
         {
             Kullanici kullanici = null;
             try
@@ -209,7 +209,7 @@ namespace App
             }
         }
 
-        private static void cbIslemBasliyorum()
+        private static void RaporlariGetir()
         {
             PrmRaporlar prmRaporlar = null;
             try
@@ -230,7 +230,7 @@ namespace App
         /// audit insert or the form are rethrown to RunSync, which shows them and exits the
         /// application.
         /// </summary>
-        private static bool cbIslemOnayla()
+        private static bool RaporlariAktar()
         {
             decimal ic = 0;
             int sayi = 0;
@@ -244,7 +244,7 @@ namespace App
             {
                 LogMedium("Raporlarda eksik belge aranıyor...", false);
 
-                cbIslemBasliyorum();
+                RaporlariGetir();
                 LogInfo("Gelen rapor sayısı : ", false);
                 if (_raporlar.Count > 0)
                 {
@@ -266,7 +266,7 @@ namespace App
                         // until the last record.
                         MainForm.SetProgress(Convert.ToInt32((ic / _sure) * 100));
 
-                        if (!cbTamamlamadavet(dr))
+                        if (!RaporAktar(dr))
                         {
                             eksik = true;
                             sayi++;
@@ -314,7 +314,7 @@ namespace App
             }
         }
 
-        private static void cbIslemOnaylaNumuneNo()
+        private static void NumuneleriGetir()
         {
             PrmNumuneno prm = null;
             try
@@ -330,10 +330,10 @@ namespace App
         }
 
         /// <summary>
-        /// Same flow as cbIslemOnayla, for samples fetched from the server time onward, each sent
-        /// through cbTamamlamadavetNumune.
+        /// Same flow as RaporlariAktar, for samples fetched from the server time onward, each sent
+        /// through NumuneAktar.
         /// </summary>
-        private static bool cbIslemOnaylaNumune()
+        private static bool NumuneleriAktar()
         {
             decimal ic = 0;
             int sayi = 0;
@@ -347,7 +347,7 @@ namespace App
             {
                 LogMedium("Numunelerde eksik belge aranıyor...", false);
 
-                cbIslemOnaylaNumuneNo();
+                NumuneleriGetir();
                 LogInfo("Gelen numune sayısı : ", false);
                 if (_numunelerNo.Count > 0)
                 {
@@ -363,7 +363,7 @@ namespace App
 
                         MainForm.SetProgress(Convert.ToInt32((ic / _sure) * 100));
 
-                        if (!cbTamamlamadavetNumune(dr))
+                        if (!NumuneAktar(dr))
                         {
                             eksik = true;
                             sayi++;
@@ -410,7 +410,7 @@ namespace App
         /// local flags are saved. It never rethrows, so the caller's loop always moves on to the
         /// next report.
         /// </summary>
-        private static bool cbTamamlamadavet(Raporlar rapor)
+        private static bool RaporAktar(Raporlar rapor)
         {
             Rapor dr_ = null;
             NumuneNo numune = null;
@@ -420,7 +420,7 @@ namespace App
             try
             {
                 // The lock is renewed before the record is built and sent.
-                cbButunlukIslemeYolla();
+                KilidiYenile();
                 dr_ = new Rapor();
                 PropertyCopier.CopyProperties(rapor, dr_);
                 prm = new PrmNumuneno();
@@ -429,7 +429,7 @@ namespace App
                 numune = NumuneNoBLL.NumunenoGetir(prm);
                 if (numune != null)
                 {
-                    cbNumunelerEksiklerinOlusmasiniSagla(numune, out nNo);
+                    ServisNumunesiOlustur(numune, out nNo);
                     dr_.NumuneNo = nNo;
                 }
 
@@ -490,18 +490,18 @@ namespace App
         }
 
         /// <summary>
-        /// Same rules as cbTamamlamadavet, for a sample sent on its own: the flag is "1" only after
+        /// Same rules as RaporAktar, for a sample sent on its own: the flag is "1" only after
         /// acceptance, "0" after a rejection or other general error, and unchanged after a
         /// connection, timeout or SQL failure.
         /// </summary>
-        private static bool cbTamamlamadavetNumune(NumuneNo dr)
+        private static bool NumuneAktar(NumuneNo dr)
         {
             Numuneno nNo;
             Sonuc sonuc = null;
             try
             {
-                cbButunlukIslemeYolla();
-                cbNumunelerEksiklerinOlusmasiniSagla(dr, out nNo);
+                KilidiYenile();
+                ServisNumunesiOlustur(dr, out nNo);
 
                 sonuc = _client.NumuneNoKaydet(_kullanici, nNo);
                 SonucKontrol(sonuc);
@@ -547,7 +547,7 @@ namespace App
         /// concrete, steel and core parts follow, each attached only when its query returns a
         /// record.
         /// </summary>
-        private static void cbNumunelerEksiklerinOlusmasiniSagla(NumuneNo dr, out Numuneno nNo)
+        private static void ServisNumunesiOlustur(NumuneNo dr, out Numuneno nNo)
         {
             nNo = new Numuneno();
             PropertyCopier.CopyProperties(dr, nNo);
@@ -619,7 +619,7 @@ namespace App
         /// Customers are fetched by ckanabilir "0", the value a failed send writes back, rather
         /// than by server time.
         /// </summary>
-        private static void cbMusteriIslemEngelle()
+        private static void MusterileriGetir()
         {
             PrmMusteri prm = null;
             try
@@ -635,9 +635,9 @@ namespace App
         }
 
         /// <summary>
-        /// Same flow as cbIslemOnayla, for customers. The return value follows the same rule.
+        /// Same flow as RaporlariAktar, for customers. The return value follows the same rule.
         /// </summary>
-        private static bool cbMusteriIslemEngelleOnay()
+        private static bool MusterileriAktar()
         {
             decimal ic = 0;
             int sayi = 0;
@@ -651,7 +651,7 @@ namespace App
             {
                 LogMedium("Musterilere mesaj gidiyor...", false);
 
-                cbMusteriIslemEngelle();
+                MusterileriGetir();
                 LogInfo("Gelen rapor sayısı : ", false);
                 if (_musteri.Count > 0)
                 {
@@ -667,7 +667,7 @@ namespace App
 
                         MainForm.SetProgress(Convert.ToInt32((ic / _sure) * 100));
 
-                        if (!cbmusterikarsiislemengelle(dr))
+                        if (!KayitAktar(dr))
                         {
                             eksik = true;
                             sayi++;
@@ -708,13 +708,13 @@ namespace App
             }
         }
 
-        private static bool cbmusterikarsiislemengelle(Entity.Musteri _mus)
+        private static bool KayitAktar(Entity.Musteri _mus)
         {
             LabClient.LabService.Musteri servisMusteri = null;
             Sonuc sonuc = null;
             try
             {
-                cbButunlukIslemeYolla();
+                KilidiYenile();
                 servisMusteri = new LabClient.LabService.Musteri();
                 PropertyCopier.CopyProperties(_mus, servisMusteri);
 
@@ -761,7 +761,7 @@ namespace App
         /// Buildings are fetched by ckanabilir "0", the value a failed send writes back, rather
         /// than by server time.
         /// </summary>
-        private static void cbYapiIslemEngelle()
+        private static void YapilariGetir()
         {
             PrmYapi prm = null;
             try
@@ -777,9 +777,9 @@ namespace App
         }
 
         /// <summary>
-        /// Same flow as cbIslemOnayla, for buildings.
+        /// Same flow as RaporlariAktar, for buildings.
         /// </summary>
-        private static bool cbYapiIslemEngelleOnay()
+        private static bool YapilariAktar()
         {
             decimal ic = 0;
             int sayi = 0;
@@ -793,7 +793,7 @@ namespace App
             {
                 LogMedium("Yapılara mesaj gidiyor...", false);
 
-                cbYapiIslemEngelle();
+                YapilariGetir();
                 LogInfo("Gelen rapor sayısı : ", false);
                 if (_yapilar.Count > 0)
                 {
@@ -811,7 +811,7 @@ namespace App
 
                         // The overload is chosen by argument type, so a Yapi goes to the Structure
                         // overload below.
-                        if (!cbmusterikarsiislemengelle(dr))
+                        if (!KayitAktar(dr))
                         {
                             eksik = true;
                             sayi++;
@@ -852,13 +852,13 @@ namespace App
             }
         }
 
-        private static bool cbmusterikarsiislemengelle(Yapi yapi)
+        private static bool KayitAktar(Yapi yapi)
         {
             Structure servisYapi = null;
             Sonuc sonuc = null;
             try
             {
-                cbButunlukIslemeYolla();
+                KilidiYenile();
                 servisYapi = new Structure();
                 PropertyCopier.CopyProperties(yapi, servisYapi);
 
@@ -904,7 +904,7 @@ namespace App
         /// <summary>
         /// Users are fetched with an empty parameter object, so no time or flag filter is set here.
         /// </summary>
-        private static void cbYapiUsersIslemEngelle()
+        private static void YapiKullanicilariniGetir()
         {
             try
             {
@@ -917,9 +917,9 @@ namespace App
         }
 
         /// <summary>
-        /// Same flow as cbIslemOnayla, for building users.
+        /// Same flow as RaporlariAktar, for building users.
         /// </summary>
-        private static bool cbYapiUsersIslemEngelleOnay()
+        private static bool YapiKullanicilariniAktar()
         {
             decimal ic = 0;
             int sayi = 0;
@@ -933,7 +933,7 @@ namespace App
             {
                 LogMedium("YapiUsers mesaj gidiyor...", false);
 
-                cbYapiUsersIslemEngelle();
+                YapiKullanicilariniGetir();
                 LogInfo("Gelen rapor sayısı : ", false);
                 if (_yapiyonetici.Count > 0)
                 {
@@ -950,7 +950,7 @@ namespace App
                         MainForm.SetProgress(Convert.ToInt32((ic / _sure) * 100));
 
                         // A YapiUsers goes to the LabsUsersAda overload below.
-                        if (!cbmusterikarsiislemengelle(dr))
+                        if (!KayitAktar(dr))
                         {
                             eksik = true;
                             sayi++;
@@ -991,13 +991,13 @@ namespace App
             }
         }
 
-        private static bool cbmusterikarsiislemengelle(YapiUsers yapiyonetici)
+        private static bool KayitAktar(YapiUsers yapiyonetici)
         {
             LabsUsersAda servisKullanici = null;
             Sonuc sonuc = null;
             try
             {
-                cbButunlukIslemeYolla();
+                KilidiYenile();
                 servisKullanici = new LabsUsersAda();
                 PropertyCopier.CopyProperties(yapiyonetici, servisKullanici);
 
@@ -1044,7 +1044,7 @@ namespace App
         /// <summary>
         /// Deleted records are fetched from the server time onward.
         /// </summary>
-        private static void cbSilinenKayitlarIslemEngelle()
+        private static void SilinenKayitlariGetir()
         {
             PrmSilinenKayitlar prm = null;
             try
@@ -1060,10 +1060,10 @@ namespace App
         }
 
         /// <summary>
-        /// Same flow as cbIslemOnayla, for deleted records. The audit row takes its table and field
+        /// Same flow as RaporlariAktar, for deleted records. The audit row takes its table and field
         /// names from each record.
         /// </summary>
-        private static bool cbSilinenKayitlarIslemEngelleOnay()
+        private static bool SilinenKayitlariAktar()
         {
             decimal ic = 0;
             int sayi = 0;
@@ -1077,7 +1077,7 @@ namespace App
             {
                 LogMedium("Silinen Kayitlar mesaj gidiyor...", false);
 
-                cbSilinenKayitlarIslemEngelle();
+                SilinenKayitlariGetir();
                 LogInfo("Gelen rapor sayısı : ", false);
                 if (_silinenKayitlar.Count > 0)
                 {
@@ -1093,7 +1093,7 @@ namespace App
 
                         MainForm.SetProgress(Convert.ToInt32((ic / _sure) * 100));
 
-                        if (!cbSilinenKayitlarkarsiislemengelle(dr))
+                        if (!SilinenKayitAktar(dr))
                         {
                             eksik = true;
                             sayi++;
@@ -1134,13 +1134,13 @@ namespace App
             }
         }
 
-        private static bool cbSilinenKayitlarkarsiislemengelle(SilinenKayitlar _sil)
+        private static bool SilinenKayitAktar(SilinenKayitlar _sil)
         {
             Sonuc sonuc = null;
             GenelSil genelSil = null;
             try
             {
-                cbButunlukIslemeYolla();
+                KilidiYenile();
                 LabServicesClient client = _client;
                 Kullanici kullanici = _kullanici;
 
@@ -1209,7 +1209,7 @@ namespace App
                 // The sync only runs when BilgisayarGetir returns null for this machine name. Any
                 // record it returns is treated as a run in progress, so this call only logs it.
                 // The record written below, with IslemPeriyod set to MAX_COUNT, acts as the lock,
-                // and cbIslemBitti releases it by writing -1.
+                // and IslemBitti releases it by writing -1.
                 if (_Bilgisayar == null)
                 {
                     // BaslangicZamani must be set before the lock is written, because Kalan
@@ -1220,25 +1220,25 @@ namespace App
                     bilgisayar.IslemPeriyod = MAX_COUNT;
                     _Bilgisayar = bilgisayar;
                     BilgisayarBLL.BilgisayarGuncelle(_Bilgisayar, MAX_COUNT, null);
-                    // cbOturumAc catches its own errors, so the _sonuc checks below decide whether
+                    // OturumAc catches its own errors, so the _sonuc checks below decide whether
                     // anything is sent.
-                    cbOturumAc();
+                    OturumAc();
                     if (_sonuc != null)
                     {
                         if (_sonuc.Success)
                         {
-                            eksik = cbSilinenKayitlarIslemEngelleOnay();
+                            eksik = SilinenKayitlariAktar();
                             // The step call sits on the left of the conditional, so every step
                             // runs even after an earlier one reported failures. eksik only ever
                             // goes from false to true.
-                            eksik = cbIslemOnayla() ? true : eksik;
-                            eksik = cbIslemOnaylaNumune() ? true : eksik;
-                            eksik = cbMusteriIslemEngelleOnay() ? true : eksik;
-                            eksik = cbYapiIslemEngelleOnay() ? true : eksik;
-                            eksik = cbYapiUsersIslemEngelleOnay() ? true : eksik;
+                            eksik = RaporlariAktar() ? true : eksik;
+                            eksik = NumuneleriAktar() ? true : eksik;
+                            eksik = MusterileriAktar() ? true : eksik;
+                            eksik = YapilariAktar() ? true : eksik;
+                            eksik = YapiKullanicilariniAktar() ? true : eksik;
                             // Reached only after a successful sign-in. The lock is released after
                             // all six steps and before the client is closed.
-                            cbIslemBitti();
+                            IslemBitti();
                             _client.Close();
                             if (_IslemBulundu)
                             {
@@ -1260,7 +1260,7 @@ namespace App
                     if (_sonuc == null || !_sonuc.Success)
                     {
                         // A failed sign-in releases the lock too, and aborts the client.
-                        cbIslemBitti();
+                        IslemBitti();
                         _client.Abort();
                     }
                 }
@@ -1286,7 +1286,7 @@ namespace App
             }
         }
 
-        private static void cbButunlukIslemeYolla()
+        private static void KilidiYenile()
         {
             // This runs before every record is sent, so a long run keeps renewing its lock. Once
             // Kalan drops to 2 or less, MAX_COUNT is written to the machine record again. Example:
@@ -1301,7 +1301,7 @@ namespace App
             }
         }
 
-        private static void cbIslemBitti()
+        private static void IslemBitti()
         {
             // Writing -1 both in memory and in the stored record marks this machine's run as
             // finished.
