@@ -93,7 +93,7 @@ namespace App
 
             if (sonuc.hata != null)
             {
-                DialogResult dlg = MessageBox.Show(sonuc.hata);
+                MessageBox.Show(sonuc.hata);
             }
 
             if (sonuc.updateInfo != null)
@@ -114,16 +114,15 @@ namespace App
         /// </summary>
         private static void Log(string mesaj, Priority oncelik, bool ePostaGonder = false)
         {
-            TrayItem ClassDeger = null;
+            TrayItem item = null;
             try
             {
-                UpdateNotifierForm frm = MainForm;
-                ClassDeger = new TrayItem();
-                ClassDeger.Id = _toplamIslem++;
-                ClassDeger.Islem = mesaj;
-                ClassDeger.ImageIndex = oncelik;
-                ClassDeger.ShowToolTipBalon = ePostaGonder;
-                frm.AddItemToList(ClassDeger);
+                item = new TrayItem();
+                item.Id = _toplamIslem++;
+                item.Islem = mesaj;
+                item.ImageIndex = oncelik;
+                item.ShowToolTipBalon = ePostaGonder;
+                MainForm.AddItemToList(item);
             }
             catch (Exception ex)
             {
@@ -1005,8 +1004,8 @@ namespace App
                 SonucKontrol(sonuc);
                 if (sonuc.Success == true)
                 {
-                    // ckanabilir is an int on this type, so the string converts to 1.
-                    yapiyonetici.ckanabilir = Convert.ToInt32("1");
+                    // ckanabilir is an int on this type.
+                    yapiyonetici.ckanabilir = 1;
                     YapiUsersBLL.YapiUsersDegistir(yapiyonetici, null);
                     return true;
                 }
@@ -1030,7 +1029,7 @@ namespace App
                 GenelIslemler.HataKaydet(hata, null, new string[0]);
                 try
                 {
-                    yapiyonetici.ckanabilir = Convert.ToInt32("0");
+                    yapiyonetici.ckanabilir = 0;
                     YapiUsersBLL.YapiUsersDegistir(yapiyonetici, null);
                 }
                 catch (Exception exs)
@@ -1141,9 +1140,6 @@ namespace App
             try
             {
                 KilidiYenile();
-                LabServicesClient client = _client;
-                Kullanici kullanici = _kullanici;
-
                 genelSil = new GenelSil();
                 // The field name sent comes from RaporNoAlanAdiGetir, while the audit row uses the
                 // RaporNoAlanAdi property.
@@ -1151,7 +1147,7 @@ namespace App
                 genelSil.tableName = _sil.tableName;
                 genelSil.RaporNo = _sil.RaporNoAlanAdiDegeri;
 
-                sonuc = client.Delete(kullanici, genelSil);
+                sonuc = _client.Delete(_kullanici, genelSil);
                 SonucKontrol(sonuc);
                 if (sonuc.Success == true)
                 {
@@ -1273,7 +1269,7 @@ namespace App
             {
                 // A database error anywhere in the run, including the lock lookup, shows the
                 // message and then ends the application.
-                DialogResult dlg = MessageBox.Show(s.Message, "");
+                MessageBox.Show(s.Message, "");
                 MainForm.Invoke(new MethodInvoker(Application.Exit));
             }
             catch (Exception ex)

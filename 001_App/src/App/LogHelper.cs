@@ -4,7 +4,7 @@ namespace App
 
     public static class LogHelper
     {
-        public static void Error1(Exception ex, long? labId, params string[] degerler)
+        public static void Error(Exception ex, long? labId, params string[] degerler)
         {
             ExceptionLogger.Kaydet(ex, labId, degerler);
         }

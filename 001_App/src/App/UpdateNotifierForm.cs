@@ -173,11 +173,9 @@ namespace App
                     li.ToolTipText = ao.Islem;
                     li.Tag = ao.Islem;
 
-                    ListViewItem.ListViewSubItemCollection a = li.SubItems;
-
                     s = new ListViewItem.ListViewSubItem();
                     s.Text = ao.CreatedAt.ToString(StringDecryptor.Get(170));
-                    ListViewItem.ListViewSubItem d = a.Add(s);
+                    li.SubItems.Add(s);
                     latestAlertsListViewItemList.Add(li);
                 }
                 ListView.Items.Clear();
@@ -211,11 +209,10 @@ namespace App
                 autoHideTimer.Interval = 10000;
 
                 // Frame the window
-                UpdateNotifierForm targetForm = this;
                 location = new System.Drawing.Point();
                 location.X = Screen.PrimaryScreen.WorkingArea.Width - this.Width;
                 location.Y = Screen.PrimaryScreen.WorkingArea.Height - this.Height;
-                targetForm.Location = location;
+                Location = location;
 
                 // These handlers must be attached before InitializeDataCheckThread runs, because
                 // CheckForData calls RunWorkerAsync straight away.
@@ -297,7 +294,7 @@ namespace App
                 try
                 {
                     // A failure here is only logged. The sync below still starts either way.
-                    SqlWrapperGuncellemeWebFormuDatalariniKaydet.InserUpdateStats(2, (SqlTransaction)null);
+                    SqlWrapperGuncellemeWebFormuDatalariniKaydet.InserUpdateStats(2, null);
                 }
                 catch (SqlException exSql)
                 {
@@ -307,8 +304,7 @@ namespace App
                 catch (Exception exRegular)
                 {
                     ex = exRegular;
-                    long? labId1 = labId;
-                    LogHelper.Error1(ex, labId1, new string[0]);
+                    LogHelper.Error(ex, labId, new string[0]);
                     LabDataSync.LogError(ex.Message, true);
                 }
 
@@ -330,9 +326,7 @@ namespace App
             {
                 if (e.Error != null)
                 {
-                    Exception exception = e.Error;
-                    long? labId1 = labId;
-                    LogHelper.Error1(exception, labId1, new string[0]);
+                    LogHelper.Error(e.Error, labId, new string[0]);
                     LabDataSync.LogError(e.Error.Message, false);
                 }
 
