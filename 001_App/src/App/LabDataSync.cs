@@ -231,9 +231,9 @@ namespace App
         /// </summary>
         private static bool RaporlariAktar()
         {
-            decimal ic = 0;
+            decimal bakilan = 0;
             int sayi = 0;
-            decimal _sure = 0;
+            decimal toplam = 0;
             bool eksik = false;
             string log = "";
             bool bulundu = false;
@@ -253,17 +253,17 @@ namespace App
                     // message.
                     _IslemBulundu = true;
                     // Count is above zero here, so the division below cannot divide by zero.
-                    _sure = _raporlar.Count;
+                    toplam = _raporlar.Count;
 
                     foreach (Raporlar dr in _raporlar)
                     {
                         bulundu = true;
-                        ic += 1;
+                        bakilan += 1;
 
                         // Decimal keeps the fraction. Record 3 of 8 gives 37.5, which
                         // Convert.ToInt32 rounds to even, giving 38. Integer division would show 0
                         // until the last record.
-                        MainForm.SetProgress(Convert.ToInt32((ic / _sure) * 100));
+                        MainForm.SetProgress(Convert.ToInt32((bakilan / toplam) * 100));
 
                         if (!RaporAktar(dr))
                         {
@@ -286,7 +286,7 @@ namespace App
                         YapilanIslemlerBLL.YapilanIslemleriEkle(Islem, null);
                         // log is only set inside the loop, so the closing message reports the
                         // counts as of the last record.
-                        log = String.Format("Analiz tamamlanmıştır. Kayıt sayısı:{0}, bakılanlar:{1}, Eksik kayıt:{2}", _sure, ic, sayi);
+                        log = String.Format("Analiz tamamlanmıştır. Kayıt sayısı:{0}, bakılanlar:{1}, Eksik kayıt:{2}", toplam, bakilan, sayi);
                         MainForm.SetStatusText(log);
                     }
 
@@ -334,9 +334,9 @@ namespace App
         /// </summary>
         private static bool NumuneleriAktar()
         {
-            decimal ic = 0;
+            decimal bakilan = 0;
             int sayi = 0;
-            decimal _sure = 0;
+            decimal toplam = 0;
             bool eksik = false;
             string log = "";
             bool bulundu = false;
@@ -353,14 +353,14 @@ namespace App
                     LogMedium("Numunelerde eksik belge aranıyor...", false);
 
                     _IslemBulundu = true;
-                    _sure = _numunelerNo.Count;
+                    toplam = _numunelerNo.Count;
 
                     foreach (NumuneNo dr in _numunelerNo)
                     {
                         bulundu = true;
-                        ic += 1;
+                        bakilan += 1;
 
-                        MainForm.SetProgress(Convert.ToInt32((ic / _sure) * 100));
+                        MainForm.SetProgress(Convert.ToInt32((bakilan / toplam) * 100));
 
                         if (!NumuneAktar(dr))
                         {
@@ -378,7 +378,7 @@ namespace App
                         Islem.Tarih = DateTime.Now;
                         Islem.Aciklama = "Tamamlama Kontrolü Yapıldı";
                         YapilanIslemlerBLL.YapilanIslemleriEkle(Islem, null);
-                        log = String.Format("Analiz tamamlanmıştır. Kayıt sayısı:{0}, bakılanlar:{1}, Eksik kayıt:{2}", _sure, ic, sayi);
+                        log = String.Format("Analiz tamamlanmıştır. Kayıt sayısı:{0}, bakılanlar:{1}, Eksik kayıt:{2}", toplam, bakilan, sayi);
                         MainForm.SetStatusText(log);
                     }
 
@@ -638,9 +638,9 @@ namespace App
         /// </summary>
         private static bool MusterileriAktar()
         {
-            decimal ic = 0;
+            decimal bakilan = 0;
             int sayi = 0;
-            decimal _sure = 0;
+            decimal toplam = 0;
             bool eksik = false;
             string log = "";
             bool bulundu = false;
@@ -657,14 +657,14 @@ namespace App
                     LogMedium("Raporlarda eksik belge aranıyor...", false);
 
                     _IslemBulundu = true;
-                    _sure = _musteri.Count;
+                    toplam = _musteri.Count;
 
                     foreach (Entity.Musteri dr in _musteri)
                     {
                         bulundu = true;
-                        ic += 1;
+                        bakilan += 1;
 
-                        MainForm.SetProgress(Convert.ToInt32((ic / _sure) * 100));
+                        MainForm.SetProgress(Convert.ToInt32((bakilan / toplam) * 100));
 
                         if (!KayitAktar(dr))
                         {
@@ -682,7 +682,7 @@ namespace App
                         Islem.Tarih = DateTime.Now;
                         Islem.Aciklama = "Tamamlama Kontrolü Yapıldı";
                         YapilanIslemlerBLL.YapilanIslemleriEkle(Islem, null);
-                        log = String.Format("Analiz tamamlanmıştır. Kayıt sayısı:{0}, bakılanlar:{1}, Eksik kayıt:{2}", _sure, ic, sayi);
+                        log = String.Format("Analiz tamamlanmıştır. Kayıt sayısı:{0}, bakılanlar:{1}, Eksik kayıt:{2}", toplam, bakilan, sayi);
                         MainForm.SetStatusText(log);
                     }
 
@@ -780,9 +780,9 @@ namespace App
         /// </summary>
         private static bool YapilariAktar()
         {
-            decimal ic = 0;
+            decimal bakilan = 0;
             int sayi = 0;
-            decimal _sure = 0;
+            decimal toplam = 0;
             bool eksik = false;
             string log = "";
             bool bulundu = false;
@@ -799,14 +799,14 @@ namespace App
                     LogMedium("Raporlarda eksik belge aranıyor...", false);
 
                     _IslemBulundu = true;
-                    _sure = _yapilar.Count;
+                    toplam = _yapilar.Count;
 
                     foreach (Yapi dr in _yapilar)
                     {
                         bulundu = true;
-                        ic += 1;
+                        bakilan += 1;
 
-                        MainForm.SetProgress(Convert.ToInt32((ic / _sure) * 100));
+                        MainForm.SetProgress(Convert.ToInt32((bakilan / toplam) * 100));
 
                         // The overload is chosen by argument type, so a Yapi goes to the Structure
                         // overload below.
@@ -826,7 +826,7 @@ namespace App
                         Islem.Tarih = DateTime.Now;
                         Islem.Aciklama = "Tamamlama Kontrolü Yapıldı";
                         YapilanIslemlerBLL.YapilanIslemleriEkle(Islem, null);
-                        log = String.Format("Analiz tamamlanmıştır. Kayıt sayısı:{0}, bakılanlar:{1}, Eksik kayıt:{2}", _sure, ic, sayi);
+                        log = String.Format("Analiz tamamlanmıştır. Kayıt sayısı:{0}, bakılanlar:{1}, Eksik kayıt:{2}", toplam, bakilan, sayi);
                         MainForm.SetStatusText(log);
                     }
 
@@ -920,9 +920,9 @@ namespace App
         /// </summary>
         private static bool YapiKullanicilariniAktar()
         {
-            decimal ic = 0;
+            decimal bakilan = 0;
             int sayi = 0;
-            decimal _sure = 0;
+            decimal toplam = 0;
             bool eksik = false;
             string log = "";
             bool bulundu = false;
@@ -939,14 +939,14 @@ namespace App
                     LogMedium("Raporlarda eksik belge aranıyor...", false);
 
                     _IslemBulundu = true;
-                    _sure = _yapiyonetici.Count;
+                    toplam = _yapiyonetici.Count;
 
                     foreach (YapiUsers dr in _yapiyonetici)
                     {
                         bulundu = true;
-                        ic += 1;
+                        bakilan += 1;
 
-                        MainForm.SetProgress(Convert.ToInt32((ic / _sure) * 100));
+                        MainForm.SetProgress(Convert.ToInt32((bakilan / toplam) * 100));
 
                         // A YapiUsers goes to the LabsUsersAda overload below.
                         if (!KayitAktar(dr))
@@ -965,7 +965,7 @@ namespace App
                         Islem.Tarih = DateTime.Now;
                         Islem.Aciklama = "Tamamlama Kontrolü Yapıldı";
                         YapilanIslemlerBLL.YapilanIslemleriEkle(Islem, null);
-                        log = String.Format("Analiz tamamlanmıştır. Kayıt sayısı:{0}, bakılanlar:{1}, Eksik kayıt:{2}", _sure, ic, sayi);
+                        log = String.Format("Analiz tamamlanmıştır. Kayıt sayısı:{0}, bakılanlar:{1}, Eksik kayıt:{2}", toplam, bakilan, sayi);
                         MainForm.SetStatusText(log);
                     }
 
@@ -1064,9 +1064,9 @@ namespace App
         /// </summary>
         private static bool SilinenKayitlariAktar()
         {
-            decimal ic = 0;
+            decimal bakilan = 0;
             int sayi = 0;
-            decimal _sure = 0;
+            decimal toplam = 0;
             bool eksik = false;
             string log = "";
             bool bulundu = false;
@@ -1083,14 +1083,14 @@ namespace App
                     LogMedium("Silinmiş Kayıtlar aranıyor...", false);
 
                     _IslemBulundu = true;
-                    _sure = _silinenKayitlar.Count;
+                    toplam = _silinenKayitlar.Count;
 
                     foreach (SilinenKayitlar dr in _silinenKayitlar)
                     {
                         bulundu = true;
-                        ic += 1;
+                        bakilan += 1;
 
-                        MainForm.SetProgress(Convert.ToInt32((ic / _sure) * 100));
+                        MainForm.SetProgress(Convert.ToInt32((bakilan / toplam) * 100));
 
                         if (!SilinenKayitAktar(dr))
                         {
@@ -1108,7 +1108,7 @@ namespace App
                         Islem.Tarih = DateTime.Now;
                         Islem.Aciklama = "Silinen Kayıtlar Tamamlama Kontrolü Yapıldı";
                         YapilanIslemlerBLL.YapilanIslemleriEkle(Islem, null);
-                        log = String.Format("Analiz tamamlanmıştır. Kayıt sayısı:{0}, bakılanlar:{1}, Eksik kayıt:{2}", _sure, ic, sayi);
+                        log = String.Format("Analiz tamamlanmıştır. Kayıt sayısı:{0}, bakılanlar:{1}, Eksik kayıt:{2}", toplam, bakilan, sayi);
                         MainForm.SetStatusText(log);
                     }
 
