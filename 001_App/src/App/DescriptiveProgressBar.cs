@@ -47,7 +47,7 @@ namespace App
                     Rectangle chunks = new Rectangle(bounds.X, bounds.Y, (int) Math.Round((float) this.Value / (float) this.Maximum * bounds.Width), bounds.Height);
                     ProgressBarRenderer.DrawHorizontalChunks(graphics, chunks);
                 }
-                string text = string.Format("{0:0}%", (object) ((float) this.Value / (float) this.Maximum * 100));
+                string text = string.Format("{0:0}%", (float) this.Value / (float) this.Maximum * 100);
                 // The bold copy is disposed after every paint.
                 using (Font font = new Font(this.Font, FontStyle.Bold))
                 {

@@ -15,10 +15,10 @@ namespace App
         /// </summary>
         internal bool handled = true;
 
-        internal ProcessEventArgs(Process d, Exception e)
+        internal ProcessEventArgs(Process process, Exception error)
         {
-            this.process = d;
-            this.error = e;
+            this.process = process;
+            this.error = error;
         }
 
         public Process Process

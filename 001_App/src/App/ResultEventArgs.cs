@@ -11,10 +11,10 @@ namespace App
         internal bool succeeded;
         internal Exception error;
 
-        public ResultEventArgs(bool d, Exception e)
+        public ResultEventArgs(bool succeeded, Exception error)
         {
-            this.succeeded = d;
-            this.error = e;
+            this.succeeded = succeeded;
+            this.error = error;
         }
 
         public bool Succeeded

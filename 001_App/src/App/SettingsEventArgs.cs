@@ -12,10 +12,10 @@ namespace App
         internal Dictionary<string, string> settings;
         internal Exception error;
 
-        internal SettingsEventArgs(Dictionary<string, string> d, Exception e)
+        internal SettingsEventArgs(Dictionary<string, string> settings, Exception error)
         {
-            this.settings = d;
-            this.error = e;
+            this.settings = settings;
+            this.error = error;
         }
 
         public Dictionary<string, string> Settings
