@@ -22,11 +22,10 @@ namespace App
             PropertyInfo[] targetProperties = target.GetType().GetProperties(BindingFlags.Instance | BindingFlags.Public | BindingFlags.SetProperty).Where(p => p.CanWrite).ToArray();
             foreach (PropertyInfo sourceProperty in sourceProperties.Where(p => p.PropertyType.Name != "List`1" && p.GetIndexParameters().Length == 0))
             {
-                PropertyInfo current = sourceProperty;
                 // SingleOrDefault throws InvalidOperationException if two target properties match
                 // after this normalising, such as names differing only in case.
-                PropertyInfo targetProperty = targetProperties.SingleOrDefault(p => p.Name.ToLower().Replace("ignorednamepart", "") == current.Name.ToLower().Replace("ignorednamepart", ""));
-                object value = current.GetValue(source, null);
+                PropertyInfo targetProperty = targetProperties.SingleOrDefault(p => p.Name.ToLower().Replace("ignorednamepart", "") == sourceProperty.Name.ToLower().Replace("ignorednamepart", ""));
+                object value = sourceProperty.GetValue(source, null);
                 if (targetProperty != null)
                 {
                     if (value != null)
