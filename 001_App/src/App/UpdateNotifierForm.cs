@@ -113,7 +113,7 @@ namespace App
             }
             System.Windows.Forms.ToolTipIcon ballonTipIcon = default;
             List<ListViewItem> latestAlertsListViewItemList = null;
-            TrayItem ao = null;
+            TrayItem alert = null;
             ListViewItem li = null;
             ListViewItem.ListViewSubItem s = null;
 
@@ -167,14 +167,14 @@ namespace App
 
                 foreach (var item in enumerate)
                 {
-                    ao = item;
+                    alert = item;
                     li = new ListViewItem();
-                    li.Text = ao.Islem;
-                    li.ToolTipText = ao.Islem;
-                    li.Tag = ao.Islem;
+                    li.Text = alert.Islem;
+                    li.ToolTipText = alert.Islem;
+                    li.Tag = alert.Islem;
 
                     s = new ListViewItem.ListViewSubItem();
-                    s.Text = ao.CreatedAt.ToString(StringDecryptor.Get(170));
+                    s.Text = alert.CreatedAt.ToString(StringDecryptor.Get(170));
                     li.SubItems.Add(s);
                     latestAlertsListViewItemList.Add(li);
                 }
@@ -184,7 +184,7 @@ namespace App
             }
             catch (Exception ex)
             {
-                ExceptionLogger.ReportError(ex, this, feed, ballonTipIcon, latestAlertsListViewItemList, ao, li, s);
+                ExceptionLogger.ReportError(ex, this, feed, ballonTipIcon, latestAlertsListViewItemList, alert, li, s);
                 throw;
             }
         }
