@@ -149,30 +149,6 @@ Friend NotInheritable Class ErrorLog
     End Sub
 End Class
 
-Friend NotInheritable Class AppInitializer
-    Public Shared Sub Initialize()
-        Application.EnableVisualStyles()
-    End Sub
-End Class
-
-Friend NotInheritable Class ErrorDialog
-    Public Shared Sub Invoke(ByVal appName As String, ByVal section As String, ByVal key As String, ByVal setting As String)
-        SaveSetting(appName, section, key, setting)
-    End Sub
-End Class
-
-Friend NotInheritable Class ConfigSource
-    Public Shared Function Invoke() As String
-        Return Application.StartupPath
-    End Function
-End Class
-
-Friend NotInheritable Class SingletonHolder55
-    Public Shared Function Invoke(ByVal appName As String, ByVal section As String, ByVal key As String, ByVal [default] As String) As String
-        Return GetSetting(appName, section, key, [default])
-    End Function
-End Class
-
 Friend NotInheritable Class Dialogs
     Public Shared Function Invoke(ByVal prompt As Object, ByVal buttons As MsgBoxStyle, ByVal title As Object) As MsgBoxResult
         Return MsgBox(prompt, buttons, title)
@@ -183,24 +159,6 @@ Friend NotInheritable Class ValueHolder
     Public Shared ReadOnly Value As Object = Nothing
 End Class
 
-Friend NotInheritable Class StreamFactory
-    Public Shared Function Invoke(ByVal path As String) As StreamReader
-        Return New StreamReader(path)
-    End Function
-End Class
-
-Friend NotInheritable Class SingletonHolder05
-    Public Shared Function Run(ByVal reader As TextReader) As String
-        Return reader.ReadLine()
-    End Function
-End Class
-
-Friend NotInheritable Class StreamCloser
-    Public Shared Sub Run(ByVal reader As TextReader)
-        reader.Close()
-    End Sub
-End Class
-
 Friend NotInheritable Class FeatureFlags
     Public Shared Function Invoke() As Boolean
         Return Debugger.IsAttached
@@ -208,36 +166,6 @@ Friend NotInheritable Class FeatureFlags
     Public Shared Function GetValue() As Boolean
         Return Invoke()
     End Function
-End Class
-
-Friend NotInheritable Class Tracker
-    Public Shared Sub Invoke(ByVal form As Form)
-        Application.Run(form)
-    End Sub
-End Class
-
-Friend NotInheritable Class AppLifecycle
-    Public Shared Sub Invoke()
-        ProjectData.EndApp()
-    End Sub
-End Class
-
-Friend NotInheritable Class Mirror
-    Public Shared Sub Run(ByVal proc As Process)
-        proc.WaitForExit()
-    End Sub
-End Class
-
-Friend NotInheritable Class Bundle
-    Public Shared Sub Run(ByVal proc As Process)
-        proc.Close()
-    End Sub
-End Class
-
-Friend NotInheritable Class SingletonHolder84
-    Public Shared Sub Invoke(ByVal text As String, ByVal caption As String)
-        MessageBox.Show(text, caption)
-    End Sub
 End Class
 
 Friend NotInheritable Class Queue

@@ -6,38 +6,37 @@ Public NotInheritable Class Program
 
     <STAThread>
     Public Shared Sub Main()
-        AppInitializer.Initialize()
-        ErrorDialog.Invoke(StringTable.GetString(16851), StringTable.GetString(16866), StringTable.GetString(16881), ConfigSource.Invoke())
-        Dim settingsFile As String = SingletonHolder55.Invoke(StringTable.GetString(2734), StringTable.GetString(2751), StringTable.GetString(16888), "")
+        Application.EnableVisualStyles()
+        SaveSetting(StringTable.GetString(16851), StringTable.GetString(16866), StringTable.GetString(16881), Application.StartupPath)
+        Dim settingsFile As String = GetSetting(StringTable.GetString(2734), StringTable.GetString(2751), StringTable.GetString(16888), "")
 
         ' When the settings file counts as missing, only a message is shown and Main returns
         ' without opening a window.
-        Dim missing As Boolean = Clock.Invoke(settingsFile, "", EmbeddedData.ReadInt32(6500) <> 0) = EmbeddedData.ReadInt32(6504)
+        Dim missing As Boolean = Operators.CompareString(settingsFile, "", EmbeddedData.ReadInt32(6500) <> 0) = EmbeddedData.ReadInt32(6504)
         If missing Then
-            Dim answer As MsgBoxResult = Dialogs.Invoke(StringTable.GetString(16897), EmbeddedData.ReadInt32(6508), ValueHolder.Value)
+            MsgBox(StringTable.GetString(16897), EmbeddedData.ReadInt32(6508))
 
         Else
-            Dim reader As StreamReader = StreamFactory.Invoke(Chunker.Invoke(settingsFile, StringTable.GetString(16984)))
+            Dim reader As StreamReader = New StreamReader(settingsFile & StringTable.GetString(16984))
 
             ' The first two lines are read and discarded; the template must be the third line of
             ' the file.
-            Dim line As String = SingletonHolder05.Run(reader)
-            line = SingletonHolder05.Run(reader)
-            TemplateText = SingletonHolder05.Run(reader)
+            Dim line As String = reader.ReadLine()
+            line = reader.ReadLine()
+            TemplateText = reader.ReadLine()
             ' The reader is closed before the main window runs, so the settings file is not held
             ' open for the whole session.
-            StreamCloser.Run(reader)
-            missing = FeatureFlags.Invoke()
-            If missing Then
-                Dim notice As MsgBoxResult = Dialogs.Invoke(StringTable.GetString(17009), EmbeddedData.ReadInt32(6512), ValueHolder.Value)
+            reader.Close()
+            If Debugger.IsAttached Then
+                MsgBox(StringTable.GetString(17009), EmbeddedData.ReadInt32(6512))
             End If
 
             ' This must be set before the main form is created: LoadDataTable and CountRows read
             ' it, and it stays Nothing until here.
-            ConnectionString = ResourceFormatter.Invoke(StringTable.GetString(17066), TemplateText, StringTable.GetString(17091))
+            ConnectionString = StringTable.GetString(17066) & TemplateText & StringTable.GetString(17091)
 
-            Tracker.Invoke(New MainForm())
-            AppLifecycle.Invoke()
+            Application.Run(New MainForm())
+            End
 
         End If
     End Sub
@@ -59,12 +58,12 @@ Public NotInheritable Class Program
             proc.StartInfo.FileName = path
             proc.StartInfo.WindowStyle = windowStyle
             Dim started As Boolean = proc.Start()
-            Mirror.Run(proc)
-            Bundle.Run(proc)
+            proc.WaitForExit()
+            proc.Close()
         Catch ex As Exception
             ' Any start failure ends here with a message built from the path instead of reaching
             ' the caller.
-            SingletonHolder84.Invoke(Chunker.Invoke(path, StringTable.GetString(17239)), StringTable.GetString(17292))
+            MessageBox.Show(path & StringTable.GetString(17239), StringTable.GetString(17292))
         End Try
     End Sub
 End Class
