@@ -32,7 +32,7 @@ Public NotInheritable Class CaptchaForm
 
         'doğrulama kodu boş veya eksik ise uyarı veriliyor
         If CaptchaTextBox.Text = "" Or CaptchaTextBox.Text.Length < 4 Then
-            MsgBox("Lütfen doğrulama kodunu(Captcha) kontrol edin veya internet bağlantınızın aktif olduğundan emin olun.", vbCritical, ValueHolder.Value)
+            MsgBox("Lütfen doğrulama kodunu(Captcha) kontrol edin veya internet bağlantınızın aktif olduğundan emin olun.", vbCritical)
         Else
             doc = _activeBrowser.Document
             ' When the page address does not start with ExportHelper.HeaderText, nothing is filled

@@ -298,14 +298,14 @@ Public NotInheritable Class ExportHelper
                 Program.LaunchFile(StringTable.GetString(23035) & GetSetting(StringTable.GetString(2734), StringTable.GetString(2751), StringTable.GetString(16888), "") & StringTable.GetString(23038), CType(EmbeddedData.ReadInt32(7012), ProcessWindowStyle))
                 ' The message uses the archive path from BuildArchivePath, not the path read from
                 ' the table.
-                If File.Exists(filePath) = (EmbeddedData.ReadInt32(7016) <> 0) Then MsgBox(filePath & StringTable.GetString(23063), CType(EmbeddedData.ReadInt32(7020), MsgBoxStyle), ValueHolder.Value)
+                If File.Exists(filePath) = (EmbeddedData.ReadInt32(7016) <> 0) Then MsgBox(filePath & StringTable.GetString(23063), CType(EmbeddedData.ReadInt32(7020), MsgBoxStyle))
             Else
                 ' When no pages match the date, the document goes to SendMail with the archive
                 ' path built above.
                 SendMail(filePath, CStr(table.Rows(EmbeddedData.ReadInt32(7024)).Item(StringTable.GetString(8060))), mode)
             End If
         Catch ex As Exception
-            Dim answer As MsgBoxResult = MsgBox(ex.Message, CType(EmbeddedData.ReadInt32(7028), MsgBoxStyle), ValueHolder.Value)
+            Dim answer As MsgBoxResult = MsgBox(ex.Message, CType(EmbeddedData.ReadInt32(7028), MsgBoxStyle))
         End Try
         Return EmbeddedData.ReadInt32(7032) <> 0
     End Function
@@ -321,7 +321,7 @@ Public NotInheritable Class ExportHelper
         CallByName(documents, StringTable.GetString(23174), CallType.Method, path, Reflection.Missing.Value, Reflection.Missing.Value, Reflection.Missing.Value, Reflection.Missing.Value, StringTable.GetString(23183))
         CallByName(CallByName(app, StringTable.GetString(23214), CallType.Get, StringTable.GetString(23227)), StringTable.GetString(23236), CallType.Method)
         CallByName(CallByName(app, StringTable.GetString(23214), CallType.Get, StringTable.GetString(23227)), StringTable.GetString(23255), CallType.Let, EmbeddedData.ReadInt32(7268) <> 0)
-        CallByName(app, StringTable.GetString(23255), CallType.Let, FeatureFlags.GetValue())
+        CallByName(app, StringTable.GetString(23255), CallType.Let, Debugger.IsAttached)
         CallByName(app, StringTable.GetString(23270), CallType.Let, StringTable.GetString(23281), text)
         CallByName(CallByName(app, StringTable.GetString(23298), CallType.Get), StringTable.GetString(23327), CallType.Method)
         ' Two stored mode values set a property instead of calling the method on the documents
