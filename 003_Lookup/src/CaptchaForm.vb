@@ -8,13 +8,13 @@ Public NotInheritable Class CaptchaForm
 
 #Region "Constructors"
 
-    Public Sub New(ByVal b As WebBrowser)
+    Public Sub New(ByVal browser As WebBrowser)
 
         ' Bu çağrı, form tasarımcısı için gereklidir.
         InitializeComponent()
 
         ' InitializeComponent() çağrısından sonra başlangıç işlemlerinizi gerçekleştirin.
-        _activeBrowser = b
+        _activeBrowser = browser
         ExportHelper.s5WebCaptchaSettings(_activeBrowser, CaptchaImage)
 
     End Sub

@@ -20,7 +20,7 @@ Partial Class PdfViewerForm
     'It can be modified using the Windows Form Designer.  
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
-    Private Sub Initializer()
+    Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
 
         Me.PdfViewerControl = New DevExpress.XtraPdfViewer.PdfViewer()

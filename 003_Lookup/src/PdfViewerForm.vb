@@ -10,7 +10,7 @@ Public NotInheritable Class PdfViewerForm
 
         ' This call is required by the designer.
 
-        Initializer()
+        InitializeComponent()
 
         Me.Text = bcode
         _bcode = bcode
