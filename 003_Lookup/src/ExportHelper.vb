@@ -14,7 +14,7 @@ Public NotInheritable Class ExportHelper
     End Enum
 
     ''' <summary>
-    ''' IsFatalError compares these values with a stored integer through CInt, so the numbers must
+    ''' HasPermission compares these values with a stored integer through CInt, so the numbers must
     ''' stay as they are.
     ''' </summary>
     Public Enum ColumnKind As Integer
@@ -379,7 +379,7 @@ Public NotInheritable Class ExportHelper
         picture.Image = page
     End Sub
 
-    Public Shared Function IsFatalError(ByVal kind As ColumnKind) As Boolean
+    Public Shared Function HasPermission(ByVal kind As ColumnKind) As Boolean
         Dim text As String
         Dim result As Boolean
         Select Case kind

@@ -26,7 +26,7 @@ Public NotInheritable Class MainForm
 
     Private Sub PrintButton_ItemClick(ByVal sender As Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles PrintButton.ItemClick
         Dim settingsForm As ReportPrintForm = Nothing
-        If If(ExportHelper.IsFatalError(CType(EmbeddedData.ReadInt32(608), ExportHelper.ColumnKind)), 1, 0) = EmbeddedData.ReadInt32(612) Then
+        If If(ExportHelper.HasPermission(CType(EmbeddedData.ReadInt32(608), ExportHelper.ColumnKind)), 1, 0) = EmbeddedData.ReadInt32(612) Then
             MsgBox(StringTable.GetString(2523), CType(EmbeddedData.ReadInt32(616), MsgBoxStyle))
         Else
             settingsForm = New ReportPrintForm()

@@ -17,7 +17,7 @@ Partial Public NotInheritable Class MainForm2
         Dim count As Integer
         ' When this comparison holds, only a notice is shown and nothing in the archive folder or
         ' database is touched.
-        Dim confirmed As Boolean = If(ExportHelper.IsFatalError(EmbeddedData.ReadInt32(6452)), 1, 0) = EmbeddedData.ReadInt32(6456)
+        Dim confirmed As Boolean = If(ExportHelper.HasPermission(EmbeddedData.ReadInt32(6452)), 1, 0) = EmbeddedData.ReadInt32(6456)
         If confirmed Then
             MsgBox(StringTable.GetString(2523), EmbeddedData.ReadInt32(6460))
         Else
