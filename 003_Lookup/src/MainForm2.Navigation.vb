@@ -11,8 +11,7 @@ Partial Public NotInheritable Class MainForm2
     End Property
 
     ''' <summary>
-    ''' Fills the list for the mode. The list's query is not in the code, so the list holds the
-    ''' grid's columns and no rows.
+    ''' Binds the list for the mode to an empty table with the grid's columns.
     ''' </summary>
     Private Sub LoadData(ByVal mode As LoadMode)
         Dim table As New DataTable()

@@ -48,7 +48,7 @@ Public Class LookupTests
 
     <Fact>
     Public Sub Login_opens_with_the_user_name_that_the_main_window_shows()
-        ' The name an earlier login kept; the login query that would keep it is not in the code.
+        ' The name an earlier login kept.
         SaveSetting(StringTable.GetString(2734), StringTable.GetString(2751), StringTable.GetString(2762), "ahmet")
         Try
             Using main As New MainForm(), login As New LoginForm()
