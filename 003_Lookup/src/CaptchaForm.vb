@@ -15,7 +15,7 @@ Public NotInheritable Class CaptchaForm
 
         ' InitializeComponent() çağrısından sonra başlangıç işlemlerinizi gerçekleştirin.
         _activeBrowser = browser
-        ExportHelper.s5WebCaptchaSettings(_activeBrowser, CaptchaImage)
+        ExportHelper.ShowCaptchaPage(_activeBrowser, CaptchaImage)
 
     End Sub
 

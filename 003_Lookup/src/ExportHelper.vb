@@ -373,7 +373,7 @@ Public NotInheritable Class ExportHelper
     ''' <summary>
     ''' Shows the page the browser holds, with its captcha, in the picture box.
     ''' </summary>
-    Public Shared Sub s5WebCaptchaSettings(ByVal browser As WebBrowser, ByVal picture As PictureBox)
+    Public Shared Sub ShowCaptchaPage(ByVal browser As WebBrowser, ByVal picture As PictureBox)
         Dim page As New Bitmap(browser.Width, browser.Height)
         browser.DrawToBitmap(page, New Rectangle(0, 0, browser.Width, browser.Height))
         picture.Image = page
