@@ -305,7 +305,7 @@ Public NotInheritable Class ExportHelper
                 SendMail(filePath, CStr(table.Rows(EmbeddedData.ReadInt32(7024)).Item(StringTable.GetString(8060))), mode)
             End If
         Catch ex As Exception
-            Dim answer As MsgBoxResult = MsgBox(ex.Message, CType(EmbeddedData.ReadInt32(7028), MsgBoxStyle))
+            MsgBox(ex.Message, CType(EmbeddedData.ReadInt32(7028), MsgBoxStyle))
         End Try
         Return EmbeddedData.ReadInt32(7032) <> 0
     End Function

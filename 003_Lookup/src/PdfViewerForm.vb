@@ -28,7 +28,7 @@ Public NotInheritable Class PdfViewerForm
 
         Else
 
-            Dim bilgi = MsgBox(_bcode & vbCr & "PDF_arsiv_yok", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "")
+            MsgBox(_bcode & vbCr & "PDF_arsiv_yok", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "")
 
         End If
 

@@ -21,8 +21,8 @@ Public NotInheritable Class Program
 
             ' The first two lines are read and discarded; the template must be the third line of
             ' the file.
-            Dim line As String = reader.ReadLine()
-            line = reader.ReadLine()
+            reader.ReadLine()
+            reader.ReadLine()
             TemplateText = reader.ReadLine()
             ' The reader is closed before the main window runs, so the settings file is not held
             ' open for the whole session.
@@ -57,7 +57,7 @@ Public NotInheritable Class Program
             ' its associated program.
             proc.StartInfo.FileName = path
             proc.StartInfo.WindowStyle = windowStyle
-            Dim started As Boolean = proc.Start()
+            proc.Start()
             proc.WaitForExit()
             proc.Close()
         Catch ex As Exception
