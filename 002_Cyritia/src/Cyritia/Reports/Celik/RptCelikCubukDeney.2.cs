@@ -27,7 +27,7 @@ namespace Cyritia.Reports.Celik
             {
                 try
                 {
-                    return SharedHolder084.Get(point) == ConvertHelper.ToValue((object)row.AnmaCap);
+                    return point.Id == ConvertHelper.ToValue((object)row.AnmaCap);
                 }
                 catch (Exception ex)
                 {
@@ -53,7 +53,7 @@ namespace Cyritia.Reports.Celik
             {
                 try
                 {
-                    return SlotHolder002.AreEqual(chart.Name, exChartName);
+                    return string.Equals(chart.Name, exChartName);
                 }
                 catch (Exception ex)
                 {
@@ -78,7 +78,7 @@ namespace Cyritia.Reports.Celik
             {
                 try
                 {
-                    return SlotHolder002.AreEqual(page.ChartName, chart.Name);
+                    return string.Equals(page.ChartName, chart.Name);
                 }
                 catch (Exception ex)
                 {

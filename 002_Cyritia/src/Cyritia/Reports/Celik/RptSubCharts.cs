@@ -34,7 +34,7 @@ namespace Cyritia.Reports.Celik
             _chartHelper = chartHelper;
             InitializeComponent();
             if (ReportSettings.UseExtendedChart)
-                JournalFactory.Invoke(SharedHolder018.Invoke(chart1), "", ViewType.SwiftPlot);
+                chart1.Series.Add("", ViewType.SwiftPlot);
             // Runs after chart1 exists and before ChartCiz, so the added charts are filled as
             // well.
             AddChart();
@@ -58,7 +58,7 @@ namespace Cyritia.Reports.Celik
                 }
 
                 // Chart height / width ve yerleşim düzeni
-                ScaleCache.Invoke(DefaultHolder085.Invoke(subChart), DefaultHolder085.Invoke(myChart));
+                subChart.Diagram.Assign(myChart.Diagram);
                 subChart.HeightF = myChart.HeightF;
                 // Chart Name
                 subChart.Name = "chart" + i;
@@ -94,7 +94,7 @@ namespace Cyritia.Reports.Celik
                     }
                     else
                     {
-                        SlotHolder011.Invoke(chart, ReportSettings.UseExtendedChart);
+                        chart.Visible = ReportSettings.UseExtendedChart;
                     }
                 }
             }

@@ -22,7 +22,7 @@ namespace Cyritia.Reports.Karot
                 try
                 {
                     // The group's value is converted to double before being applied to row t.
-                    QueryMarker.Apply(t, ConvertHelper.ToDouble(SessionIndex.GetValue(Values)));
+                    t.Ortalama = (decimal)ConvertHelper.ToDouble(Values.Value);
                 }
                 catch (Exception exception)
                 {
@@ -37,7 +37,7 @@ namespace Cyritia.Reports.Karot
             {
                 try
                 {
-                    return SlotHolder002.AreEqual(InstanceHolder138.GetValue(SlotHolder086.GetValue(t)), SlotHolder123.GetKey(Values));
+                    return string.Equals(t.RaporNo.Trim(), Values.Key);
                 }
                 catch (Exception exception)
                 {
