@@ -1,5 +1,5 @@
-// The parts of the typed DataSet DsGrafik that its generated pieces (DsGrafik.cs, DsGrafik.N.Designer.cs) use but do not hold:
-// the DataSet body, the tables' column fields and properties, the row classes and events, and the vwRaporDipNot table.
+// The typed DataSet DsGrafik: the DataSet body, the tables' column fields and properties, the row classes and events,
+// and the vwRaporDipNot table. The other DsGrafik files hold the rest of each table and the vwGrafikTestCekici row's columns.
 #pragma warning disable 1591
 
 namespace Cyritia.DataSets {
