@@ -22,7 +22,7 @@ namespace Cyritia.Reports.Beton
             {
                 // For any other day than this one the Fck cells are always hidden and no counting
                 // is done.
-                if (!reportDay.Equals(ResourceStrings.GetMessage(36222)))
+                if (!_gun.Equals(ResourceStrings.GetMessage(36222)))
                 {
                     cellFck1Baslik.Visible = false;
                     cellFck1.Visible = false;
@@ -192,12 +192,12 @@ namespace Cyritia.Reports.Beton
             var num = default(int);
             try
             {
-                var onay = sender as XRChart;
-                if (onay != null)
+                var chart = sender as XRChart;
+                if (chart != null)
                 {
                     // SingleOrDefault throws if two entries share this page and chart name.
                     q = _grafikList.SingleOrDefault(m =>
-                        m.PageIndex == e.PageIndex && m.ChartName == onay.Name);
+                        m.PageIndex == e.PageIndex && m.ChartName == chart.Name);
                     if (q != null)
                     {
                         if (_dosyaProgram == 6)
@@ -212,13 +212,13 @@ namespace Cyritia.Reports.Beton
 
                         // Returning here means the empty design-mode series is added only when no
                         // chart data matches this control.
-                        _chartHelper.BuildSwiftPlotChart(ref onay, q);
+                        _chartHelper.BuildSwiftPlotChart(ref chart, q);
                         return;
                     }
 
                     if (ReportSettings.IsDesignMode)
                     {
-                        onay.Series.Add("", ViewType.SwiftPlot);
+                        chart.Series.Add("", ViewType.SwiftPlot);
                     }
                 }
             }
@@ -253,24 +253,23 @@ namespace Cyritia.Reports.Beton
 
         private void xrLabel2_PrintOnPage(object sender, PrintOnPageEventArgs e)
         {
-            var sender2 = default(XRLabel);
+            var label = default(XRLabel);
             try
             {
-                sender2 = sender as XRLabel;
-                if (sender2 != null)
+                label = sender as XRLabel;
+                if (label != null)
                 {
-                    var lbl = sender2;
-                    var oldPgNo = sender2.Text;
+                    var oldPgNo = label.Text;
                     var placeholder = ResourceStrings.GetMessage(36375);
                     // The total page count is known only at PrintOnPage, so the placeholder is
                     // replaced here rather than in BeforePrint.
                     int pageCount = e.PageCount;
-                    lbl.Text = oldPgNo.Replace(placeholder, pageCount.ToString(CultureInfo.InvariantCulture));
+                    label.Text = oldPgNo.Replace(placeholder, pageCount.ToString(CultureInfo.InvariantCulture));
                 }
             }
             catch (Exception ex)
             {
-                ErrorReporter.LogError(ex, this, sender, e, sender2);
+                ErrorReporter.LogError(ex, this, sender, e, label);
                 throw;
             }
         }
@@ -339,7 +338,7 @@ namespace Cyritia.Reports.Beton
                     vwGrafikTableAdapter.Fill(dsGrafik.vwGrafik, _raporNo);
                     // The day value is concatenated into the filter expression, which FckAyarla
                     // later saves and restores.
-                    dsGrafik.vwGrafik.DefaultView.RowFilter = ResourceStrings.GetMessage(36400) + reportDay;
+                    dsGrafik.vwGrafik.DefaultView.RowFilter = ResourceStrings.GetMessage(36400) + _gun;
                     FckAyarla();
                     if (string.Equals(ReportSettings.Company.Code, ResourceStrings.GetMessage(36437)) && dsGrafik.vwGrafik.Rows.Count > 0)
                     {
@@ -384,7 +383,7 @@ namespace Cyritia.Reports.Beton
                 // always match the current fill.
                 _rptSubOrtalama = new RptSubOrtalama();
                 subOrtalama.ReportSource = _rptSubOrtalama;
-                _rptSubOrtalama.Gun = reportDay;
+                _rptSubOrtalama.Gun = _gun;
                 _rptSubOrtalama.RaporNo = _raporNo;
             }
             catch (Exception ex)

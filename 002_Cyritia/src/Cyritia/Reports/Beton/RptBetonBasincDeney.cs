@@ -15,7 +15,7 @@ namespace Cyritia.Reports.Beton
     {
         private readonly int _dosyaProgram;
         private readonly string _raporNo;
-        private readonly string reportDay;
+        private readonly string _gun;
         private RptSubOrtalama _rptSubOrtalama;
 
         private System.ComponentModel.IContainer components;
@@ -168,7 +168,7 @@ namespace Cyritia.Reports.Beton
         public RptBetonBasincDeney(string raporNo, string gun)
         {
             _raporNo = raporNo;
-            reportDay = gun;
+            _gun = gun;
 
             InitializeComponent();
 
@@ -189,7 +189,7 @@ namespace Cyritia.Reports.Beton
             ((QRCodeGenerator)qrCode.Symbology).ErrorCorrectionLevel = QRCodeErrorCorrectionLevel.Q;
             ((QRCodeGenerator)qrCode.Symbology).Version = QRCodeVersion.AutoVersion;
 
-            int result = _raporDipNotTableAdapter.FillBy(dsGrafik.vwRaporDipNot, raporNo, 1);
+            _raporDipNotTableAdapter.FillBy(dsGrafik.vwRaporDipNot, raporNo, 1);
             // A missing footnote stops the report only when it is not accredited. Accredited
             // reports go on with the footnotes loaded below.
             if (dsGrafik.vwRaporDipNot.Count == 0 && !ReportSettings.AkrediteMi)
@@ -201,10 +201,10 @@ namespace Cyritia.Reports.Beton
 
             if (ReportSettings.AkrediteMi)
             {
-                int result1 = _raporDipNotTableAdapter.FillBy(dsGrafik.vwRaporDipNot, 1);
+                _raporDipNotTableAdapter.FillBy(dsGrafik.vwRaporDipNot, 1);
             }
 
-            int rows = vwGrafikTableAdapter.FillBy(dsGrafik.vwGrafik, raporNo);
+            vwGrafikTableAdapter.FillBy(dsGrafik.vwGrafik, raporNo);
             if (dsGrafik.vwGrafik.Count == 0)
             {
                 Hata = "Bu rapora ait grafik bulunmamaktadır!";

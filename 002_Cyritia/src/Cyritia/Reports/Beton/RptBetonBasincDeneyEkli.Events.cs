@@ -19,7 +19,7 @@ namespace Cyritia.Reports.Beton
         {
             string filtre = null;
             DataTable grafikData = null;
-            var dtVeri = 0;
+            var count = 0;
 
             try
             {
@@ -47,7 +47,7 @@ namespace Cyritia.Reports.Beton
 
                 // Count the distinct OZELLIK values among the 28-day rows. A row whose column
                 // cannot be read is logged with that row, and the error is rethrown.
-                dtVeri = grafikData.AsEnumerable().Select(s =>
+                count = grafikData.AsEnumerable().Select(s =>
                     {
                         try
                         {
@@ -64,14 +64,14 @@ namespace Cyritia.Reports.Beton
 
                 // With one distinct value the four cells are hidden. With 2 to 4 they keep their
                 // designed content. With none, no branch runs and the cells stay visible.
-                if (dtVeri == 1)
+                if (count == 1)
                 {
                     cellFck1Baslik.Visible = false;
                     cellFck1.Visible = false;
                     cellFck3Baslik.Visible = false;
                     cellFck3.Visible = false;
                 }
-                else if (dtVeri > 4)
+                else if (count > 4)
                 {
                     cellFck1Baslik.Text = string.Format(Strings.STANDART_SAYISI_FCK, Environment.NewLine);
                     // Clear the binding so bound data does not overwrite the fixed year text.
@@ -86,7 +86,7 @@ namespace Cyritia.Reports.Beton
             }
             catch (Exception ex)
             {
-                ErrorReporter.LogError(ex, this, filtre, grafikData, dtVeri);
+                ErrorReporter.LogError(ex, this, filtre, grafikData, count);
                 throw;
             }
         }
@@ -121,7 +121,7 @@ namespace Cyritia.Reports.Beton
                     rGrafik = dsGrafik.vwGrafik.Rows[0] as DsGrafik.vwGrafikRow;
                     if (rGrafik != null)
                     {
-                        // Only the first row's TSinir is checked. Below 30 adds the maturity
+                        // Only the first row's NumuneAdet is checked. Below 30 adds the maturity
                         // footnote; otherwise the cell stays blank from the clear above.
                         if (rGrafik.NumuneAdet < 30)
                         {
@@ -269,8 +269,8 @@ namespace Cyritia.Reports.Beton
                 if (!ReportSettings.Aciklama)
                 {
                     // Grafik hazırla
-                    var ds = _raporDipNotTableAdapter.Fill(dsGrafik.vwRaporDipNot, _raporNo, 1);
-                    var dt = vwGrafikTableAdapter.Fill(dsGrafik.vwGrafik, _raporNo);
+                    _raporDipNotTableAdapter.Fill(dsGrafik.vwRaporDipNot, _raporNo, 1);
+                    vwGrafikTableAdapter.Fill(dsGrafik.vwGrafik, _raporNo);
                     // Fill both tables before filtering, because FckAyarla and the chart block
                     // read the filled vwGrafik.
                     dsGrafik.vwGrafik.DefaultView.RowFilter = string.Format("Gun = {0}", _gun);
@@ -319,8 +319,8 @@ namespace Cyritia.Reports.Beton
                 }
                 else
                 {
-                    var gun28 = vwGrafikTableAdapter.Fill(dsGrafik.vwGrafik, ResourceStrings.GetMessage(36915));
-                    var ds28 = _raporDipNotTableAdapter.Fill(dsGrafik.vwRaporDipNot, ReportSettings.Parametre.BetonGrafikFckId.Value);
+                    vwGrafikTableAdapter.Fill(dsGrafik.vwGrafik, ResourceStrings.GetMessage(36915));
+                    _raporDipNotTableAdapter.Fill(dsGrafik.vwRaporDipNot, ReportSettings.Parametre.BetonGrafikFckId.Value);
                     // In explanation mode the charts start with a fixed 1 rather than a computed
                     // c28.
                     subCharts.ReportSource = new Karot.RptSubCharts(_grafikList, _dosyaProgram, 1, _chartHelper);

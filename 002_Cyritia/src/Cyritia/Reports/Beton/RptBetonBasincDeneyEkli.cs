@@ -324,10 +324,7 @@ namespace Cyritia.Reports.Beton
             else
             {
                 SetDetailVisible(true);
-                Cyritia.DataSets.DsGrafikTableAdapters.vwRaporDipNotTableAdapter p1 = _raporDipNotTableAdapter;
-                Cyritia.DataSets.DsGrafik.vwRaporDipNotDataTable p2 = dsGrafik.vwRaporDipNot;
-                int? p3 = Convert.ToInt32(ReportSettings.GrafikGossAdet);
-                int result = p1.FillGrafikNo(p2, p3.Value);
+                _raporDipNotTableAdapter.FillGrafikNo(dsGrafik.vwRaporDipNot, Convert.ToInt32(ReportSettings.GrafikGossAdet));
                 _grafikList.Add(new ChartPageData());
             }
         }
