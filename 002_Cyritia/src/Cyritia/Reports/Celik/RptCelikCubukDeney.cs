@@ -72,10 +72,10 @@ namespace Cyritia.Reports.Celik
                     {
                         grafikObj.Name = row.Dosya;
                         gruplu = ChartBuilder.BuildPoints(rowGrupID, row.Dosya, satirIndex, row.Kopuz,
-                            row.AnmaCap, row.Akma, row.Cekme, row.UzamaMiktari, out var dump);
+                            row.AnmaCap, row.Akma, row.Cekme, row.UzamaMiktari, out var message);
 
                         // A message from the loader, or no points, stops the charts.
-                        Hata = dump;
+                        Hata = message;
                         if (!string.IsNullOrEmpty(Hata) || gruplu.Count == 0)
                         {
                             _grafikList.Clear();
@@ -263,12 +263,12 @@ namespace Cyritia.Reports.Celik
                 label = sender as XRLabel;
                 if (label != null)
                 {
-                    var isSingleLine = label.Text;
+                    var text = label.Text;
                     const string title = "GRAFİK";
                     var sira = e.PageIndex;
                     // The title word is replaced with the page index, written with invariant
                     // digits.
-                    label.Text = isSingleLine.Replace(title, sira.ToString(CultureInfo.InvariantCulture));
+                    label.Text = text.Replace(title, sira.ToString(CultureInfo.InvariantCulture));
                 }
             }
             catch (Exception exception)

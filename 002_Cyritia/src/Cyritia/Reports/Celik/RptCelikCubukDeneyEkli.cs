@@ -47,7 +47,7 @@ namespace Cyritia.Reports.Celik
                 ((QRCodeGenerator)qrCode.Symbology).ErrorCorrectionLevel = QRCodeErrorCorrectionLevel.Q;
                 ((QRCodeGenerator)qrCode.Symbology).Version = QRCodeVersion.AutoVersion;
 
-                var rowCount = dipNotTA.Fill(dsGrafik.vwRaporDipNot, raporNo, 2);
+                dipNotTA.Fill(dsGrafik.vwRaporDipNot, raporNo, 2);
                 // With no footnote, the report stops unless the QR footnote setting is on.
                 // DipNotVar then stays unset.
                 if (dsGrafik.vwRaporDipNot.Count == 0 && !ReportSettings.QrDipNotGoster)
@@ -77,9 +77,9 @@ namespace Cyritia.Reports.Celik
                 // Clears the filter again so the chart loop sees every row.
                 dsGrafik.vwGrafikCelik.DefaultView.RowFilter = "";
 
-                var grafikVarmiDegerMi = dsGrafik.vwGrafikCelik.Count;
+                var satirSayisi = dsGrafik.vwGrafikCelik.Count;
                 // Results of 10 to 29 rows start GroupFooter2 on a new page.
-                if (grafikVarmiDegerMi >= 10 && grafikVarmiDegerMi < 30)
+                if (satirSayisi >= 10 && satirSayisi < 30)
                 {
                     GroupFooter2.PageBreak = PageBreak.BeforeBand;
                 }
@@ -88,7 +88,6 @@ namespace Cyritia.Reports.Celik
                 var sayac = 1;
                 var gruplu = new List<DataPoint>();
 
-                var rowNot = dsGrafik.vwRaporDipNot.FirstOrDefault();
                 for (var satirIndex = 0; satirIndex < dsGrafik.vwGrafikCelik.Count; satirIndex++)
                 {
                     var row = dsGrafik.vwGrafikCelik[satirIndex];
@@ -98,9 +97,9 @@ namespace Cyritia.Reports.Celik
                     {
                         gruplu = ChartBuilder.BuildPoints(rowGrupID, row.Dosya, satirIndex, row.Kopuz,
                             row.AnmaCap, row.Akma,
-                            row.Cekme, row.UzamaMiktari, out var dump);
+                            row.Cekme, row.UzamaMiktari, out var message);
 
-                        Hata = dump;
+                        Hata = message;
                         // A message from the loader, or getting no points, empties the list so
                         // GrafikVar turns false.
                         if (!string.IsNullOrEmpty(Hata) || gruplu.Count == 0)
@@ -122,16 +121,16 @@ namespace Cyritia.Reports.Celik
                     {
                         // Group-15 rows build points only when no model is set yet or the model
                         // matches. Otherwise they reuse the points built for an earlier row.
-                        var kes = row.Dosya;
-                        if (string.IsNullOrEmpty(grafikObj.Name) || string.Equals(grafikObj.Name, kes))
+                        var dosya = row.Dosya;
+                        if (string.IsNullOrEmpty(grafikObj.Name) || string.Equals(grafikObj.Name, dosya))
                         {
-                            grafikObj.Name = kes;
+                            grafikObj.Name = dosya;
 
                             gruplu = ChartBuilder.BuildPoints(rowGrupID, row.Dosya, satirIndex, row.Kopuz,
                                 row.AnmaCap,
-                                row.Akma, row.Cekme, row.UzamaMiktari, out var dump);
+                                row.Akma, row.Cekme, row.UzamaMiktari, out var message);
 
-                            Hata = dump;
+                            Hata = message;
                             if (!string.IsNullOrEmpty(Hata) || gruplu.Count == 0)
                             {
                                 _grafikList.Clear();
@@ -183,7 +182,7 @@ namespace Cyritia.Reports.Celik
 
             // The empty-footnote path loads the footnote by the list definition setting instead of
             // by report number.
-            var result = dipNotTA.Fill(dsGrafik.vwRaporDipNot,
+            dipNotTA.Fill(dsGrafik.vwRaporDipNot,
                 ReportSettings.Ayarlar.RaporListesiTanimlamaSekli.GetValueOrDefault());
             // A single empty chart page keeps GrafikVar true. It matches the chart count of 1
             // passed in DataSourceDemanded.
@@ -249,22 +248,22 @@ namespace Cyritia.Reports.Celik
 
         private void xrTableCell50_PrintOnPage(object sender, PrintOnPageEventArgs e)
         {
-            string junit = string.Empty;
+            string text = string.Empty;
             XRTableCell xrTableCell50 = null;
             try
             {
-                junit = GetCurrentColumnValue(ResourceStrings.GetMessage(3831)).ToStr();
+                text = GetCurrentColumnValue(ResourceStrings.GetMessage(3831)).ToStr();
 
                 xrTableCell50 = sender as XRTableCell;
                 if (xrTableCell50 != null)
                 {
                     // Turns the marker text in the column value into line breaks.
-                    xrTableCell50.Text = junit.Replace(ResourceStrings.GetMessage(36370), Environment.NewLine);
+                    xrTableCell50.Text = text.Replace(ResourceStrings.GetMessage(36370), Environment.NewLine);
                 }
             }
             catch (Exception ex)
             {
-                ErrorReporter.LogError(ex, this, sender, e, junit, xrTableCell50);
+                ErrorReporter.LogError(ex, this, sender, e, text, xrTableCell50);
                 throw;
             }
         }
@@ -292,20 +291,20 @@ namespace Cyritia.Reports.Celik
 
         private void xrTableCell52_PrintOnPage(object sender, PrintOnPageEventArgs e)
         {
-            string junit = string.Empty;
+            string text = string.Empty;
             XRTableCell xrTableCell52 = null;
             try
             {
-                junit = GetCurrentColumnValue(ResourceStrings.GetMessage(4255)).ToStr();
+                text = GetCurrentColumnValue(ResourceStrings.GetMessage(4255)).ToStr();
                 xrTableCell52 = sender as XRTableCell;
                 if (xrTableCell52 != null)
                 {
-                    xrTableCell52.Text = junit.Replace(ResourceStrings.GetMessage(36370), Environment.NewLine);
+                    xrTableCell52.Text = text.Replace(ResourceStrings.GetMessage(36370), Environment.NewLine);
                 }
             }
             catch (Exception ex)
             {
-                ErrorReporter.LogError(ex, this, sender, e, junit, xrTableCell52);
+                ErrorReporter.LogError(ex, this, sender, e, text, xrTableCell52);
                 throw;
             }
         }
@@ -325,7 +324,7 @@ namespace Cyritia.Reports.Celik
 
         private void RptCelikCubukDeney_DataSourceDemanded(object sender, EventArgs e)
         {
-            int ss = default;
+            int chartCount = default;
             try
             {
                 if (!ReportSettings.RaporDipNotuAlme)
@@ -337,11 +336,11 @@ namespace Cyritia.Reports.Celik
                     subDetayBilgi.ReportSource = _subReport;
                     _subReport.ShowForReport(_raporNo);
                     //yukarı yuvarla
-                    ss = Math.Ceiling(RowCount / ReportSettings.Ayarlar.ChartBasinaDusenSatirSayisi.ToDouble())
+                    chartCount = Math.Ceiling(RowCount / ReportSettings.Ayarlar.ChartBasinaDusenSatirSayisi.ToDouble())
                          .ToInt();
-                    // ss is the chart count, one per chart page: 10 rows at 4 per chart give
+                    // One chart per chart page: 10 rows at 4 per chart give
                     // 2.5 → 3, like the pages of _grafikList.
-                    subCharts.ReportSource = new RptSubCharts(_grafikList, ss, _chartHelper);
+                    subCharts.ReportSource = new RptSubCharts(_grafikList, chartCount, _chartHelper);
                     return;
                 }
 
@@ -354,7 +353,7 @@ namespace Cyritia.Reports.Celik
             }
             catch (Exception ex)
             {
-                ErrorReporter.LogError(ex, this, sender, e, ss);
+                ErrorReporter.LogError(ex, this, sender, e, chartCount);
                 throw;
             }
         }

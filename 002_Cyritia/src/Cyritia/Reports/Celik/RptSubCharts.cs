@@ -69,7 +69,7 @@ namespace Cyritia.Reports.Celik
                 // Print event
                 subChart.PrintOnPage += chart1_PrintOnPage;
 
-                int controls = Detail.Controls.Add(subChart);
+                Detail.Controls.Add(subChart);
             }
         }
 
