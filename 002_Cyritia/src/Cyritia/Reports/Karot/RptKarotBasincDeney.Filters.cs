@@ -20,9 +20,9 @@ namespace Cyritia.Reports.Karot
                     return t.BasincMukavemeti;
                 }
             }
-            catch (Exception i)
+            catch (Exception ex)
             {
-                ErrorReporter.LogError(i, t);
+                ErrorReporter.LogError(ex, t);
                 // The row is logged, and the same exception is rethrown to the caller.
                 throw;
             }
@@ -51,9 +51,9 @@ namespace Cyritia.Reports.Karot
                     }
                     return f;
                 }
-                catch (Exception i)
+                catch (Exception ex)
                 {
-                    ErrorReporter.LogError(i, this, t);
+                    ErrorReporter.LogError(ex, this, t);
                     throw;
                 }
             }
@@ -72,9 +72,9 @@ namespace Cyritia.Reports.Karot
                 // the average stored under the group's key.
                 return new KeyedAverage<string, double>(g.Key, g.Average(AverageSelector));
             }
-            catch (Exception i)
+            catch (Exception ex)
             {
-                ErrorReporter.LogError(i, g);
+                ErrorReporter.LogError(ex, g);
                 throw;
             }
         }
@@ -89,9 +89,9 @@ namespace Cyritia.Reports.Karot
                     // overwrites its own Ortalama.
                     t.Ortalama = Average.Value.ToDecimal();
                 }
-                catch (Exception i)
+                catch (Exception ex)
                 {
-                    ErrorReporter.LogError(i, this, t);
+                    ErrorReporter.LogError(ex, this, t);
                     throw;
                 }
             }
@@ -103,9 +103,9 @@ namespace Cyritia.Reports.Karot
                       // group key does.
                       return t.Dosya.ToString() == Average.Key;
                   }
-                  catch (Exception i)
+                  catch (Exception ex)
                   {
-                      ErrorReporter.LogError(i, this, t);
+                      ErrorReporter.LogError(ex, this, t);
                       throw;
                   }
               }
@@ -135,9 +135,9 @@ namespace Cyritia.Reports.Karot
                         }
                     }
                 }
-                catch (Exception i)
+                catch (Exception ex)
                 {
-                    ErrorReporter.LogError(i, this, t);
+                    ErrorReporter.LogError(ex, this, t);
                     throw;
                 }
             }

@@ -354,14 +354,14 @@ namespace Cyritia.Reports.Karot
 
         private void RptKarotBasincDeney_DataSourceDemanded(object sender, EventArgs e)
         {
-            RptTestCekiciDeney ds = null;
+            RptTestCekiciDeney testCekici = null;
             try
             {
-                ds = new RptTestCekiciDeney(_raporNo);
+                testCekici = new RptTestCekiciDeney(_raporNo);
                 // The source is assigned before the check because RowCount is read through
                 // ReportSource.
-                subTestCekici.ReportSource = ds;
-                // Admins never see the tensile subreport, and it is also hidden when it has no
+                subTestCekici.ReportSource = testCekici;
+                // Admins never see the hammer subreport, and it is also hidden when it has no
                 // rows.
                 if (ReportSettings.HasAdminAuthority || subTestCekici.ReportSource.RowCount == 0)
                 {
@@ -373,7 +373,7 @@ namespace Cyritia.Reports.Karot
             }
             catch (Exception ex)
             {
-                ErrorReporter.LogError(ex, this, sender, e, ds);
+                ErrorReporter.LogError(ex, this, sender, e, testCekici);
                 throw;
             }
         }

@@ -44,7 +44,7 @@ namespace Cyritia.Reports.Karot
                 // DipNotVar is already true here, so an empty result set returns valid but with
                 // Hata filled.
                 DipNotVar = true;
-                var length = vwGrafikKarotTableAdapter.Fill(dsGrafik.vwGrafikKarot, raporNo);
+                vwGrafikKarotTableAdapter.Fill(dsGrafik.vwGrafikKarot, raporNo);
                 if (dsGrafik.vwGrafikKarot.Rows.Count == 0)
                 {
                     Hata = ResourceStrings.GetMessage(61709);
@@ -98,11 +98,11 @@ namespace Cyritia.Reports.Karot
                     matcher.index = ConvertHelper.ToInt32(row[ResourceStrings.GetMessage(3892)]);
 
                     var detayListList = detayList.Where(matcher.MatchesIndex).ToList();
-                    foreach (DataPoint helper5 in detayListList)
+                    foreach (DataPoint point in detayListList)
                     {
                         // Id is the 1-based row position. Index is the row's own index value.
-                        helper5.Id = index + 1;
-                        helper5.Index = matcher.index;
+                        point.Id = index + 1;
+                        point.Index = matcher.index;
                     }
 
                     grafik.IndexMap.Add(index + 1, matcher.index);
@@ -162,10 +162,10 @@ namespace Cyritia.Reports.Karot
 
                 // Decimal division avoids integer truncation before Ceiling. For example, 10 rows
                 // at 4 per page gives 2.5, rounded up to 3 pages.
-                var hx = ConvertHelper.ToInt32(Math.Ceiling(RowCount / ConvertHelper.ToDecimal(ReportSettings.KarotAyarlari.GrafikSayisi)));
+                var chartCount = ConvertHelper.ToInt32(Math.Ceiling(RowCount / ConvertHelper.ToDecimal(ReportSettings.KarotAyarlari.GrafikSayisi)));
 
                 // numuneSayisi holds the value from the last row read.
-                subCharts.ReportSource = new RptSubCharts(_grafikList, numuneSayisi, hx, _chartHelper);
+                subCharts.ReportSource = new RptSubCharts(_grafikList, numuneSayisi, chartCount, _chartHelper);
             }
             else
             {
@@ -173,17 +173,17 @@ namespace Cyritia.Reports.Karot
 
                 int? dipNotTipi = ReportSettings.KarotAyarlari.DipNotTipi;
                 // DipNotTipi must be set; .Value on a null int? throws InvalidOperationException.
-                var length = dipNotAdapter.FillByTip(dsGrafik.vwRaporDipNot, dipNotTipi.Value);
+                dipNotAdapter.FillByTip(dsGrafik.vwRaporDipNot, dipNotTipi.Value);
                 DipNotVar = true;
                 // Placeholder page so GrafikVar is true in this mode.
                 _grafikList.Add(new ChartPageData());
             }
 
-            var sbDips = new RptTestCekiciDeney(raporNo);
-            subTestCekici.ReportSource = sbDips;
+            var testCekici = new RptTestCekiciDeney(raporNo);
+            subTestCekici.ReportSource = testCekici;
             // Reached only when neither early return fired. Rows with no usable data make the
             // report invalid for unauthorised users, even after DipNotVar was set true above.
-            if (subTestCekici.ReportSource.RowCount > 0 && !sbDips.DipNotVar && !ReportSettings.YetkiliKullanici)
+            if (subTestCekici.ReportSource.RowCount > 0 && !testCekici.DipNotVar && !ReportSettings.YetkiliKullanici)
             {
                 Hata = string.Format(ResourceStrings.GetMessage(64753), raporNo, Environment.NewLine);
                 DipNotVar = false;
@@ -229,21 +229,21 @@ namespace Cyritia.Reports.Karot
 
         private void xrTableCell50_PrintOnPage(object sender, PrintOnPageEventArgs e)
         {
-            string tkVal = null;
+            string text = null;
             XRTableCell cell = null;
             try
             {
-                tkVal = ConvertHelper.ToStringValue(GetCurrentColumnValue(ResourceStrings.GetMessage(3831)));
+                text = ConvertHelper.ToStringValue(GetCurrentColumnValue(ResourceStrings.GetMessage(3831)));
                 cell = sender as XRTableCell;
                 if (cell != null)
                 {
                     // The separator in the stored value becomes a line break.
-                    cell.Text = tkVal.Replace(ResourceStrings.GetMessage(36370), Environment.NewLine);
+                    cell.Text = text.Replace(ResourceStrings.GetMessage(36370), Environment.NewLine);
                 }
             }
             catch (Exception ex)
             {
-                ErrorReporter.LogEvent(ex, this, sender, e, tkVal, cell);
+                ErrorReporter.LogEvent(ex, this, sender, e, text, cell);
                 throw;
             }
         }
@@ -273,20 +273,20 @@ namespace Cyritia.Reports.Karot
 
         private void xrTableCell52_PrintOnPage(object sender, PrintOnPageEventArgs e)
         {
-            string tkVal = null;
+            string text = null;
             XRTableCell xrcell = null;
             try
             {
-                tkVal = ConvertHelper.ToStringValue(GetCurrentColumnValue(ResourceStrings.GetMessage(4255)));
+                text = ConvertHelper.ToStringValue(GetCurrentColumnValue(ResourceStrings.GetMessage(4255)));
                 xrcell = sender as XRTableCell;
                 if (xrcell != null)
                 {
-                    xrcell.Text = tkVal.Replace(ResourceStrings.GetMessage(36370), Environment.NewLine);
+                    xrcell.Text = text.Replace(ResourceStrings.GetMessage(36370), Environment.NewLine);
                 }
             }
             catch (Exception ex)
             {
-                ErrorReporter.LogEvent(ex, this, sender, e, tkVal, xrcell);
+                ErrorReporter.LogEvent(ex, this, sender, e, text, xrcell);
                 throw;
             }
         }

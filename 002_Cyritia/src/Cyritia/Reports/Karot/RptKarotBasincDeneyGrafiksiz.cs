@@ -128,7 +128,7 @@ namespace Cyritia.Reports.Karot
             ((QRCodeGenerator)qrCode.Symbology).Version = QRCodeVersion.AutoVersion;
 
             vwRaporDipNotTableAdapter notTa = new vwRaporDipNotTableAdapter();
-            int res = notTa.Fill(dsGrafik.vwRaporDipNot, raporNo, 3);
+            notTa.Fill(dsGrafik.vwRaporDipNot, raporNo, 3);
             // With no footnote rows on a station that is not compatible, Hata tells why and
             // construction stops. The map edits, data load, averages and subreport setup are then
             // skipped.
@@ -143,7 +143,7 @@ namespace Cyritia.Reports.Karot
 
             SetDetailVisible(true);
 
-            int result = vwGrafikKarotTableAdapter.Fill(dsGrafik.vwGrafikKarot, raporNo);
+            vwGrafikKarotTableAdapter.Fill(dsGrafik.vwGrafikKarot, raporNo);
             // Construction also stops when the report has no data rows, so nothing is averaged.
             if (dsGrafik.vwGrafikKarot.Rows.Count == 0)
             {
@@ -207,13 +207,13 @@ namespace Cyritia.Reports.Karot
 
         private void xrLabel2_PrintOnPage(object sender, PrintOnPageEventArgs e)
         {
-            var rp = sender as XRLabel;
-            if (rp != null)
+            var label = sender as XRLabel;
+            if (label != null)
             {
-                var data = rp.Text;
+                var data = label.Text;
                 var p = e.PageIndex + 1;
                 // The [PageNo] placeholder takes the page number, written with invariant culture.
-                rp.Text = data.Replace("[PageNo]", p.ToString(CultureInfo.InvariantCulture));
+                label.Text = data.Replace("[PageNo]", p.ToString(CultureInfo.InvariantCulture));
             }
         }
 

@@ -113,7 +113,7 @@ namespace Cyritia.Reports.Karot
   private DevExpress.XtraReports.UI.XRTableCell xrTableCell8;
   private DevExpress.XtraReports.UI.XRTableCell xrTableCell12;
   private DevExpress.XtraReports.UI.XRBarCode barCode;
-  private int cw;
+  private int _pageCount;
   private readonly DsGrafikTableAdapters.vwRaporDipNotTableAdapter _raporDipNotTableAdapter = new DsGrafikTableAdapters.vwRaporDipNotTableAdapter();
 
   public RptTestCekiciDeney(string raporNo)
@@ -240,7 +240,7 @@ namespace Cyritia.Reports.Karot
    {
     try
     {
-     return cw;
+     return _pageCount;
     }
     catch (Exception ex)
     {
@@ -253,7 +253,7 @@ namespace Cyritia.Reports.Karot
    {
     try
     {
-     cw = value;
+     _pageCount = value;
     }
     catch (Exception ex)
     {
@@ -270,14 +270,14 @@ namespace Cyritia.Reports.Karot
   /// </summary>
   private void xrLine2_PrintOnPage(object sender, PrintOnPageEventArgs e)
   {
-   int pc = default;
+   int pageCount = default;
 
    try
    {
     xrLine2.LineStyle = DashStyle.Dot;
-    pc = PageCount;
+    pageCount = PageCount;
 
-    if (pc == 1)
+    if (pageCount == 1)
     {
      if (_currentRowIndex == RowCount - 1)
      {
@@ -291,7 +291,7 @@ namespace Cyritia.Reports.Karot
       xrLine2.LineStyle = DashStyle.Solid;
      }
     }
-    else if (e.PageIndex != pc - 1)
+    else if (e.PageIndex != pageCount - 1)
     {
      if (_currentRowIndex == 11)
      {
@@ -307,19 +307,19 @@ namespace Cyritia.Reports.Karot
    }
    catch (Exception ex)
    {
-    ErrorReporter.LogError(ex, this, sender, e, pc);
+    ErrorReporter.LogError(ex, this, sender, e, pageCount);
     throw;
    }
   }
 
   private void xrTableCell50_PrintOnPage(object sender, PrintOnPageEventArgs e)
   {
-   string kl = default;
+   string text = default;
    XRTableCell cell = default;
 
    try
    {
-    kl = ConvertHelper.ToStr(GetCurrentColumnValue(ResourceStrings.GetMessage(3831)));
+    text = ConvertHelper.ToStr(GetCurrentColumnValue(ResourceStrings.GetMessage(3831)));
     cell = sender as XRTableCell;
 
     if (cell != null && cell.DataBindings.Count > 0)
@@ -327,12 +327,12 @@ namespace Cyritia.Reports.Karot
      // The resource separator in the stored value becomes a line break. The cell is Multiline, so
      // each part prints on its own line. A cell whose binding was removed by a loaded layout keeps
      // its text.
-     cell.Text = kl.Replace(ResourceStrings.GetMessage(36370), Environment.NewLine);
+     cell.Text = text.Replace(ResourceStrings.GetMessage(36370), Environment.NewLine);
     }
    }
    catch (Exception ex)
    {
-    ErrorReporter.LogError(ex, this, sender, e, kl, cell);
+    ErrorReporter.LogError(ex, this, sender, e, text, cell);
     throw;
    }
   }
@@ -347,13 +347,9 @@ namespace Cyritia.Reports.Karot
 
     if (lblGrafik != null)
     {
-     XRLabel d = lblGrafik;
-     string f = lblGrafik.Text;
-     string g = ResourceStrings.GetMessage(36375);
-     int ds = e.PageCount;
      // The total page count is only known while printing, so the placeholder is swapped per page.
      // For example, a three-page document shows 3.
-     d.Text = f.Replace(g, ds.ToString(CultureInfo.CurrentCulture));
+     lblGrafik.Text = lblGrafik.Text.Replace(ResourceStrings.GetMessage(36375), e.PageCount.ToString(CultureInfo.CurrentCulture));
     }
    }
    catch (Exception ex)
@@ -365,23 +361,23 @@ namespace Cyritia.Reports.Karot
 
   private void xrTableCell52_PrintOnPage(object sender, PrintOnPageEventArgs e)
   {
-   string kl = default;
+   string text = default;
    XRTableCell cell = default;
 
    try
    {
-    kl = ConvertHelper.ToStr(GetCurrentColumnValue(ResourceStrings.GetMessage(4255)));
+    text = ConvertHelper.ToStr(GetCurrentColumnValue(ResourceStrings.GetMessage(4255)));
     cell = sender as XRTableCell;
 
     if (cell != null)
     {
      // Unlike xrTableCell50, this one rewrites the text even when the cell has no binding.
-     cell.Text = kl.Replace(ResourceStrings.GetMessage(36370), Environment.NewLine);
+     cell.Text = text.Replace(ResourceStrings.GetMessage(36370), Environment.NewLine);
     }
    }
    catch (Exception ex)
    {
-    ErrorReporter.LogError(ex, this, sender, e, kl, cell);
+    ErrorReporter.LogError(ex, this, sender, e, text, cell);
     throw;
    }
   }
