@@ -69,8 +69,8 @@ namespace Cyritia.Tests
                 Assert.Equal(3, ds.vwGrafikKarot[0]["KarotNo"]);
                 Assert.Equal("A-1", ds.vwGrafikKarot[0]["Aks"]);
                 Assert.Single(ds.vwGrafikTestCekici);
-                Assert.Equal(1234, ds.vwGrafikTestCekici.FindByTNSayi(7).BuildingPermitNo);
-                Assert.Equal("B", ds.vwGrafikTestCekici[0].GridAxis);
+                Assert.Equal(1234, ds.vwGrafikTestCekici.FindByTNSayi(7).YibfNo);
+                Assert.Equal("B", ds.vwGrafikTestCekici[0].Aks);
                 Assert.Equal("12/3", ((DsGrafik)ds.Copy()).vwGrafikTestCekici[0].AdaPaftaParsel);
             }
         }

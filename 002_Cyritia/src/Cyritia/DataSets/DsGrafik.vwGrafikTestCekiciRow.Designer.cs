@@ -58,7 +58,7 @@ namespace Cyritia.DataSets {
             
             [global::System.Diagnostics.DebuggerNonUserCode()]
             [global::System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")]
-            public int BuildingPermitNo {
+            public int YibfNo {
                 get {
                     try {
                         return ((int)(this[this.tablevwGrafikTestCekici.YibfNoColumn]));
@@ -262,7 +262,7 @@ namespace Cyritia.DataSets {
             
             [global::System.Diagnostics.DebuggerNonUserCode()]
             [global::System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "4.0.0.0")]
-            public string GridAxis {
+            public string Aks {
                 get {
                     try {
                         return ((string)(this[this.tablevwGrafikTestCekici.AksColumn]));
