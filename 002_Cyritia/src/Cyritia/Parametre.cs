@@ -83,9 +83,9 @@ namespace Cyritia
                         // A name with no base part, such as ".pdf", gives an empty result and is
                         // rejected. On .NET Framework 4.0, invalid path characters throw here
                         // instead.
-                        var aa = System.IO.Path.GetFileNameWithoutExtension(this.ExportFileName);
+                        var fileName = System.IO.Path.GetFileNameWithoutExtension(this.ExportFileName);
 
-                        if (aa == null || !aa.Any())
+                        if (fileName == null || !fileName.Any())
                         {
                             mesaj = ResourceStrings.GetMessage(53291);
                             return false;

@@ -3,7 +3,6 @@ using DevExpress.XtraReports.UI;
 using Helpers;
 using System;
 using System.Linq;
-using System.Text;
 
 namespace Cyritia.Reports
 {
@@ -42,14 +41,12 @@ namespace Cyritia.Reports
         {
             if (ReportSettings.Current.PrintQrCode)
             {
-                String ds = ResourceStrings.GetMessage(36080);
-                ds = String.Format(ds,
+                String text = ResourceStrings.GetMessage(36080);
+                text = String.Format(text,
                     Environment.MachineName.Substring(0, 1).Replace(ResourceStrings.GetMessage(36165), ResourceStrings.GetMessage(36168)),
                     DateTime.Now);
 
-                StringBuilder sb = new StringBuilder();
-                sb.Append(ds);
-                qrCode.Text = sb.ToString();
+                qrCode.Text = text;
                 return;
             }
             // The code is hidden only when the setting is off. Otherwise Visible is left
@@ -68,8 +65,8 @@ namespace Cyritia.Reports
                 barCode.Visible = false;
 
                 // The band must exist under this name. Only the table inside it is optional.
-                Band et = this.Bands[ResourceStrings.GetMessage(36171)];
-                XRTable tablo = et.Controls[ResourceStrings.GetMessage(36196)] as XRTable;
+                Band band = this.Bands[ResourceStrings.GetMessage(36171)];
+                XRTable tablo = band.Controls[ResourceStrings.GetMessage(36196)] as XRTable;
 
                 if (null != tablo)
                 {
