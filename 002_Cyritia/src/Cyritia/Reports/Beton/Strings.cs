@@ -3,8 +3,8 @@ using Helpers;
 namespace Resources
 {
     /// <summary>
-    /// Column names and texts of the concrete reports. Each is the hidden text its twin in RptBetonBasincDeney reads
-    /// at the same place (ResourceStrings), so both reports read one value.
+    /// Column names and texts of the concrete reports. Each reads the hidden text (ResourceStrings) that
+    /// RptBetonBasincDeney reads at the same place, so both reports read one value.
     /// </summary>
     public static class Strings
     {

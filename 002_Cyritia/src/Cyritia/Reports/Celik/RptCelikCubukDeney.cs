@@ -66,8 +66,8 @@ namespace Cyritia.Reports.Celik
                     var row = dsGrafik.vwGrafikCelik[satirIndex];
                     var rowGrupID = row.DosyaProgram.ToInt();
 
-                    // Group-15 rows share one file: it is read only while no model is set or the model
-                    // matches; otherwise the points read for an earlier row are used again.
+                    // Group-15 rows share one file: it is read only while the page has no file yet or the
+                    // same one; otherwise the points read for an earlier row are used again.
                     if (rowGrupID != 15 || string.IsNullOrEmpty(grafikObj.Name) || string.Equals(grafikObj.Name, row.Dosya))
                     {
                         grafikObj.Name = row.Dosya;

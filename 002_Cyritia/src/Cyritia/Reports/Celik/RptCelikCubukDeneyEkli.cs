@@ -119,8 +119,8 @@ namespace Cyritia.Reports.Celik
                     }
                     else
                     {
-                        // Group-15 rows build points only when no model is set yet or the model
-                        // matches. Otherwise they reuse the points built for an earlier row.
+                        // Group-15 rows build points only when the page has no file yet or the same
+                        // one. Otherwise they reuse the points built for an earlier row.
                         var dosya = row.Dosya;
                         if (string.IsNullOrEmpty(grafikObj.Name) || string.Equals(grafikObj.Name, dosya))
                         {
@@ -138,8 +138,8 @@ namespace Cyritia.Reports.Celik
                             }
                         }
 
-                        // Only points with this row's part size are kept, as copies, so that points an
-                        // earlier row reused keep that row's tags. Their order comes from SiraNo, not
+                        // Only points with this row's AnmaCap are kept, as copies, so that points an
+                        // earlier row reused keep that row's tags. Their order comes from DosyaSira, not
                         // from the row position as in the other branch.
                         var filtreli = gruplu.Where(x => x.Id == row.AnmaCap).Select(x => new DataPoint { Id = x.Id, Yuk = x.Yuk, Zaman = x.Zaman, DosyaPath = x.DosyaPath, Index = x.Index, RowIndex = x.RowIndex, OrgZaman = x.OrgZaman, Baseline = x.Baseline }).ToList();
                         foreach (DataPoint nokta in filtreli)
@@ -160,7 +160,7 @@ namespace Cyritia.Reports.Celik
                     if ((satirIndex + 1) % ReportSettings.Ayarlar.ChartBasinaDusenSatirSayisi == 0)
                     {
                         _grafikList.Add(grafikObj);
-                        // The new page keeps the drawing model so that group-15 rows on the next
+                        // The new page keeps the file name so that group-15 rows on the next
                         // page are still compared against it.
                         grafikObj = new ChartPageData(grafikObj.Name);
                         sayac++;

@@ -113,7 +113,7 @@ namespace Cyritia.Reports.Karot
 
         /// <summary>
         /// The constructor loads the report's rows, stores group averages on them and attaches the
-        /// equipment subreport.
+        /// rebound hammer subreport.
         /// </summary>
         public RptKarotBasincDeneyGrafiksiz(string raporNo)
         {

@@ -83,7 +83,7 @@ namespace Cyritia.Reports.Karot
                 var chart = list[i];
                 if (chart != null)
                 {
-                    // SingleOrDefault throws if two entries share this Tablo. When no entry
+                    // SingleOrDefault throws if two entries share this chart name. When no entry
                     // matches, the chart is hidden.
                     ChartPageData graf = _grafikList.SingleOrDefault(t => t.ChartName == chart.Name);
                     
