@@ -102,7 +102,7 @@ namespace Cyritia.Reports.Beton
 
         public override void ApplyAfterLayoutLoaded()
         {
-            var e = (DsGrafik.vwGrafikRow) default;
+            var row = (DsGrafik.vwGrafikRow) default;
             try
             {
                 // Sets the default text first, so a layout reload never keeps the small-batch text
@@ -110,11 +110,11 @@ namespace Cyritia.Reports.Beton
                 xrTableCell81.Text = ResourceStrings.GetMessage(36287);
                 if (dsGrafik.vwGrafik.Rows.Count > 0)
                 {
-                    e = dsGrafik.vwGrafik.Rows[0] as DsGrafik.vwGrafikRow;
-                    if (e != null)
+                    row = dsGrafik.vwGrafik.Rows[0] as DsGrafik.vwGrafikRow;
+                    if (row != null)
                     {
                         // Only the first row's batch size decides the text for the whole report.
-                        if (e.NumuneAdet < 30)
+                        if (row.NumuneAdet < 30)
                         {
                             xrTableCell81.Text = ResourceStrings.GetMessage(36308);
                         }
@@ -130,7 +130,7 @@ namespace Cyritia.Reports.Beton
             }
             catch (Exception ex)
             {
-                ErrorReporter.LogError(ex, this, e);
+                ErrorReporter.LogError(ex, this, row);
                 throw;
             }
         }

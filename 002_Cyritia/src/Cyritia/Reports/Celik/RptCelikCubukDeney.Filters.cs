@@ -27,7 +27,7 @@ namespace Cyritia.Reports.Celik
             {
                 try
                 {
-                    return point.Id == ConvertHelper.ToValue((object)row.AnmaCap);
+                    return point.Id == ConvertHelper.ToValue(row.AnmaCap);
                 }
                 catch (Exception ex)
                 {

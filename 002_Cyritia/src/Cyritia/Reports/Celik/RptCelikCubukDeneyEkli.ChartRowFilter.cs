@@ -18,7 +18,7 @@ namespace Cyritia.Reports.Celik
             /// </summary>
             public bool Matches(DataPoint t)
             {
-                return t.Id == ConvertHelper.ToValue((object)CurrentRow.AnmaCap);
+                return t.Id == ConvertHelper.ToValue(CurrentRow.AnmaCap);
             }
         }
     }
