@@ -10,7 +10,7 @@ namespace Cyritia.Reports.Beton
         #region Designer generated code
 
         /// <summary>
-        /// The layout in its plain form: the header with the QR code, barcode, logo and page label, a group header
+        /// The layout: the header with the QR code, barcode, logo and page label, a group header
         /// that repeats the charts on every page, one detail row per specimen, the Fck cells with the averages
         /// sub-report and the signature cells. The detail band stays hidden until the report's checks have passed.
         /// </summary>

@@ -10,7 +10,7 @@ namespace Cyritia.Reports.Beton
         #region Designer generated code
 
         /// <summary>
-        /// The layout in its plain form: the header with the QR code, barcode, logo and page label, one detail row per
+        /// The layout: the header with the QR code, barcode, logo and page label, one detail row per
         /// specimen, the Fck cells with the averages and charts sub-reports and the signature cells. The detail band
         /// stays hidden until the report's checks have passed.
         /// </summary>
