@@ -11,10 +11,6 @@ using DevExpress.XtraReports.UI;
 
 namespace Helpers
 {
-    internal static class MatchCache
-    {
-        public static Exception Invoke(string paramName, object actualValue, string message) { return new ArgumentOutOfRangeException(paramName, actualValue, message); }
-    }
 
     internal static class PulseCache
     {
@@ -89,10 +85,6 @@ namespace Helpers
         public static bool Get() { return Value; }
     }
 
-    internal static class DeltaHandler
-    {
-        public static double Get(ChartPageData page) { return page.Cap; }
-    }
 
     internal static class SharedHolder018
     {

@@ -2,6 +2,7 @@ using Helpers;
 using System;
 using System.Collections.Generic;
 using System.Data;
+using System.IO;
 using System.Linq;
 using System.Windows.Forms;
 namespace Helpers
@@ -63,7 +64,7 @@ namespace Helpers
                             // This throw is inside the try, so an unknown code is also given
                             // source context and logged by the catch below before it reaches the
                             // caller.
-                            throw MatchCache.Invoke(ResourceStrings.GetMessage(47561), format, ResourceStrings.GetMessage(47568));
+                            throw new ArgumentOutOfRangeException(ResourceStrings.GetMessage(47561), format, ResourceStrings.GetMessage(47568));
                         }
                 }
             }
@@ -73,7 +74,7 @@ namespace Helpers
                 // Every other code, including unknown ones, gets it.
                 if (format != 26)
                 {
-                    ExceptionDataSetter.Set(ex, PulseCache.Invoke(source), source);
+                    ExceptionDataSetter.Set(ex, Path.GetFileName(source), source);
                 }
                 Logger.WriteLog(ex);
                 // A bare rethrow keeps the original stack trace. The caller gets no list, and
@@ -124,7 +125,7 @@ namespace Helpers
                         }
                     default:
                         {
-                            throw MatchCache.Invoke(ResourceStrings.GetMessage(47561), format, ResourceStrings.GetMessage(47568));
+                            throw new ArgumentOutOfRangeException(ResourceStrings.GetMessage(47561), format, ResourceStrings.GetMessage(47568));
                         }
                 }
             }
@@ -133,7 +134,7 @@ namespace Helpers
                 // Code 26 is left without source context here too, matching LoadSeries.
                 if (format != 26)
                 {
-                    ExceptionDataSetter.Set(ex, PulseCache.Invoke(source), source);
+                    ExceptionDataSetter.Set(ex, Path.GetFileName(source), source);
                 }
                 Logger.WriteLog(ex);
                 throw;
@@ -167,14 +168,14 @@ namespace Helpers
                         }
                     default:
                         {
-                            throw MatchCache.Invoke(ResourceStrings.GetMessage(47561), format, ResourceStrings.GetMessage(47568));
+                            throw new ArgumentOutOfRangeException(ResourceStrings.GetMessage(47561), format, ResourceStrings.GetMessage(47568));
                         }
                 }
             }
             catch (Exception ex)
             {
                 // Unlike the two loaders, this catch attaches the source for every code.
-                ExceptionDataSetter.Set(ex, PulseCache.Invoke(source), source);
+                ExceptionDataSetter.Set(ex, Path.GetFileName(source), source);
                 Logger.WriteLog(ex);
                 throw;
             }

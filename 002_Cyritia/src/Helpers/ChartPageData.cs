@@ -217,7 +217,7 @@ namespace Helpers
         }
 
         /// <summary>
-        /// Computed on every read from DeltaHandler.Get(this) and never stored. This is the circle
+        /// Computed on every read from Cap and never stored. This is the circle
         /// area formula π·d²/4, so a value of 10 gives about 78.54 and a value of 0 gives 0.
         /// </summary>
         public double Area
@@ -226,7 +226,7 @@ namespace Helpers
             {
                 try
                 {
-                    return Math.PI * (DeltaHandler.Get(this) * DeltaHandler.Get(this)) / 4d;
+                    return Math.PI * (Cap * Cap) / 4d;
                 }
                 catch (Exception ex)
                 {
