@@ -3,6 +3,7 @@ using Sample = Helpers.DataPoint;
 using System.Collections.Generic;
 using System.IO;
 using System.Linq;
+using System.Text;
 
 namespace Helpers
 {
@@ -12,251 +13,248 @@ namespace Helpers
         /// A non-empty message marks failure; the returned text is then empty, and callers check
         /// the message, not the text.
         /// </summary>
-        private static string ReadFileText(string e, out string g)
+        private static string ReadFileText(string path, out string message)
         {
-            string o = default(string);
-            global::System.IO.IOException t = default(global::System.IO.IOException);
-            o = string.Empty;
-            g = string.Empty;
-            if (!Holder002.Invoke(e))
+            string text = string.Empty;
+            message = string.Empty;
+            if (!File.Exists(path))
             {
-                g = ResourceStrings.GetMessage(48192) + e;
+                message = ResourceStrings.GetMessage(48192) + path;
                 return string.Empty;
             }
-            object[] @as;
+            object[] args;
             try
             {
-                o = LocaleCache.Invoke(e, SharedHolder021.Invoke());
+                text = File.ReadAllText(path, Encoding.UTF8);
             }
-            catch (global::System.IO.FileNotFoundException)
+            catch (FileNotFoundException)
             {
-                g = ResourceStrings.GetMessage(48275) + e;
+                message = ResourceStrings.GetMessage(48275) + path;
             }
-            catch (global::System.IO.IOException el)
+            catch (IOException ex)
             {
-                t = el;
-                var en = ResourceStrings.GetMessage(48336);
-                @as = new object[4];
-                @as[0] = e;
-                @as[1] = SingletonHolder013.Invoke();
-                @as[2] = Holder086.Apply(t);
-                @as[3] = ResourceStrings.GetMessage(48411);
-                g = InstanceHolder109.Invoke(en, @as);
+                var format = ResourceStrings.GetMessage(48336);
+                args = new object[4];
+                args[0] = path;
+                args[1] = Environment.NewLine;
+                args[2] = ex.Message;
+                args[3] = ResourceStrings.GetMessage(48411);
+                message = string.Format(format, args);
             }
 
-            return o;
+            return text;
         }
 
-        private System.Collections.Generic.List<Sample> ParseEntries(string e, out string g)
+        private List<Sample> ParseEntries(string path, out string message)
         {
-            LabelMatcher ef;
-            LabelCapture eg = new LabelCapture();
-            eg.label = e;
-            g = "";
-            var o = new List<Sample>();
-            var t = ReadFileText(eg.label, out g);
-            if (string.IsNullOrEmpty(g) == false)
+            LabelMatcher matcher;
+            LabelCapture capture = new LabelCapture();
+            capture.label = path;
+            message = "";
+            var points = new List<Sample>();
+            var text = ReadFileText(capture.label, out message);
+            if (string.IsNullOrEmpty(message) == false)
             {
-                o.Clear();
-                return o;
+                points.Clear();
+                return points;
             }
 
-            var @as = t.Split(new string[] { SingletonHolder013.Invoke() }, StringSplitOptions.None);
-            Scale = (double)InstanceHolder95.Invoke(decimal.Divide(ConvertHelper.ToDecimal(@as[16].Replace(ResourceStrings.GetMessage(48426), "").Replace(ResourceStrings.GetMessage(48451), ResourceStrings.GetMessage(48454))), new decimal(10)));
+            var lines = text.Split(new string[] { Environment.NewLine }, StringSplitOptions.None);
+            Scale = (double)decimal.Divide(ConvertHelper.ToDecimal(lines[16].Replace(ResourceStrings.GetMessage(48426), "").Replace(ResourceStrings.GetMessage(48451), ResourceStrings.GetMessage(48454))), 10m);
             if (Scale <= 0d)
             {
-                g = ResourceStrings.GetMessage(48457);
-                o.Clear();
-                return o;
+                message = ResourceStrings.GetMessage(48457);
+                points.Clear();
+                return points;
             }
 
             // Records start at the 30th line, four tokens each.
-            var by = @as.Skip(30 - 1).ToArray();
-            int @do = 0;
-            while (@do < by.Length)
+            var tokens = lines.Skip(30 - 1).ToArray();
+            int index = 0;
+            while (index < tokens.Length)
             {
-                ef = new LabelMatcher();
-                ef.capture = eg;
-                ef.expectedIndex = ConvertHelper.ToInt32(by[@do]) + 1;
-                var lin = o.FirstOrDefault(ef.MatchesLabel);
-                if (@do % 4 == 0 && lin is null)
+                matcher = new LabelMatcher();
+                matcher.capture = capture;
+                matcher.expectedIndex = ConvertHelper.ToInt32(tokens[index]) + 1;
+                var zeroPoint = points.FirstOrDefault(matcher.MatchesLabel);
+                if (index % 4 == 0 && zeroPoint is null)
                 {
-                    o.Insert(0, new Sample() { Id = ef.expectedIndex, Yuk = 0d, Zaman = 0d, DosyaPath = eg.label });
+                    points.Insert(0, new Sample() { Id = matcher.expectedIndex, Yuk = 0d, Zaman = 0d, DosyaPath = capture.label });
                 }
 
                 // Only a record's first token starts a point: the third token is its position and
                 // the fourth its value, divided by the scale.
-                if (@do % 4 == 0)
+                if (index % 4 == 0)
                 {
-                    int? x1 = ConvertHelper.ToNullableInt32(by[@do]);
-                    if (x1.HasValue)
+                    int? number = ConvertHelper.ToNullableInt32(tokens[index]);
+                    if (number.HasValue)
                     {
-                        o.Add(new Sample() { Id = ef.expectedIndex, Yuk = ConvertHelper.ToDouble(by[@do + 3].Replace('.', ',')) / Scale, Zaman = ConvertHelper.ToDouble(by[@do + 2].Replace('.', ',')), DosyaPath = eg.label });
+                        points.Add(new Sample() { Id = matcher.expectedIndex, Yuk = ConvertHelper.ToDouble(tokens[index + 3].Replace('.', ',')) / Scale, Zaman = ConvertHelper.ToDouble(tokens[index + 2].Replace('.', ',')), DosyaPath = capture.label });
                     }
                 }
 
-                @do += 1;
+                index += 1;
             }
 
-            return o;
+            return points;
         }
 
-        private System.Collections.Generic.List<Sample> ParseLinearEntries(string e, out string g)
+        private List<Sample> ParseLinearEntries(string path, out string message)
         {
-            g = "";
-            var o = new List<Sample>();
-            var t = ReadFileText(e, out g);
-            if (string.IsNullOrEmpty(g) == false)
+            message = "";
+            var points = new List<Sample>();
+            var text = ReadFileText(path, out message);
+            if (string.IsNullOrEmpty(message) == false)
             {
-                o.Clear();
-                return o;
+                points.Clear();
+                return points;
             }
 
-            var @as = t.Split(new string[] { SingletonHolder013.Invoke() }, StringSplitOptions.None);
-            double by = ConvertHelper.ToDouble(InstanceHolder138.Apply(@as[4].Replace(ResourceStrings.GetMessage(48451), ResourceStrings.GetMessage(48454))));
-            double @do = ConvertHelper.ToDouble(InstanceHolder138.Apply(@as[5].Replace(ResourceStrings.GetMessage(48451), ResourceStrings.GetMessage(48454))));
-            double ec = ConvertHelper.ToDouble(InstanceHolder138.Apply(@as[6].Replace(ResourceStrings.GetMessage(48451), ResourceStrings.GetMessage(48454))));
+            var lines = text.Split(new string[] { Environment.NewLine }, StringSplitOptions.None);
+            double width = ConvertHelper.ToDouble(lines[4].Replace(ResourceStrings.GetMessage(48451), ResourceStrings.GetMessage(48454)).Trim());
+            double shape = ConvertHelper.ToDouble(lines[5].Replace(ResourceStrings.GetMessage(48451), ResourceStrings.GetMessage(48454)).Trim());
+            double height = ConvertHelper.ToDouble(lines[6].Replace(ResourceStrings.GetMessage(48451), ResourceStrings.GetMessage(48454)).Trim());
             // Below 1, the scale is a circle area from the first value, for example 10 gives
             // 3.1416 * 100 / 4 / 1000 = 0.0785; otherwise it is a product, for example 5 * 20 /
             // 1000 = 0.1.
-            if (@do < 1d)
+            if (shape < 1d)
             {
-                Scale = 3.141592653589793d * Math.Pow(by, 2) / 4 / 1000;
+                Scale = Math.PI * Math.Pow(width, 2) / 4 / 1000;
             }
             else
             {
-                Scale = by * ec / 1000;
+                Scale = width * height / 1000;
             }
 
             if (Scale <= 0d)
             {
-                g = ResourceStrings.GetMessage(48601);
-                o.Clear();
-                return o;
+                message = ResourceStrings.GetMessage(48601);
+                points.Clear();
+                return points;
             }
 
-            double ed = 0d;
-            var ee = @as.Skip(16 - 1).ToArray();
+            double position = 0d;
+            var readings = lines.Skip(16 - 1).ToArray();
             // The series opens with a zero point, and each reading sits 0.33 further along.
-            o.Add(new Sample() { Id = 1, Yuk = 0d, Zaman = 0d, DosyaPath = e });
-            foreach (string ef in ee)
+            points.Add(new Sample() { Id = 1, Yuk = 0d, Zaman = 0d, DosyaPath = path });
+            foreach (string reading in readings)
             {
-                o.Add(new Sample() { Id = 1, Yuk = ConvertHelper.ToDouble(ef.Replace('.', ',')) / Scale, Zaman = ed, DosyaPath = e });
-                ed += 0.33d;
+                points.Add(new Sample() { Id = 1, Yuk = ConvertHelper.ToDouble(reading.Replace('.', ',')) / Scale, Zaman = position, DosyaPath = path });
+                position += 0.33d;
             }
 
             // Drops the sample built from the element after the last separator; with no readings
             // this removes the zero point and leaves the list empty.
-            o.RemoveAt(o.Count - 1);
-            return o;
+            points.RemoveAt(points.Count - 1);
+            return points;
         }
 
-        private System.Collections.Generic.List<Sample> ParseGridEntries(string e, out string g)
+        private List<Sample> ParseGridEntries(string path, out string message)
         {
-            g = "";
-            var o = new List<Sample>();
-            var t = ReadFileText(e, out g);
-            if (string.IsNullOrEmpty(g) == false)
+            message = "";
+            var points = new List<Sample>();
+            var text = ReadFileText(path, out message);
+            if (string.IsNullOrEmpty(message) == false)
             {
-                o.Clear();
-                return o;
+                points.Clear();
+                return points;
             }
 
             // With separators removed, the text is a continuous run of 61-character records.
-            t = t.Replace(SingletonHolder013.Invoke(), "");
-            var @as = new List<string>();
-            int by = 1;
-            while (by < t.Length + 1)
+            text = text.Replace(Environment.NewLine, "");
+            var recordList = new List<string>();
+            int recordNo = 1;
+            while (recordNo < text.Length + 1)
             {
-                int @do;
-                if (by == 1)
+                int offset;
+                if (recordNo == 1)
                 {
-                    @do = 0;
+                    offset = 0;
                 }
                 else
                 {
-                    @do = (by - 1) * 61;
+                    offset = (recordNo - 1) * 61;
                 }
 
                 // Stops once the offset lands exactly on the end of the text.
-                if (@do == t.Length)
+                if (offset == text.Length)
                 {
                     break;
                 }
 
-                @as.Add(FilterCharacters(t.Substring(@do, 61).Replace("\0", string.Empty)));
-                by += 1;
+                recordList.Add(FilterCharacters(text.Substring(offset, 61).Replace("\0", string.Empty)));
+                recordNo += 1;
             }
 
-            var ec = @as.ToArray();
+            var records = recordList.ToArray();
             // The scale comes from record 305 divided by 1000.
-            Scale = (double)InstanceHolder95.Invoke(decimal.Divide(ConvertHelper.ToDecimal(ec[305 - 1].Replace(ResourceStrings.GetMessage(48451), ResourceStrings.GetMessage(48454))), new decimal(1000)));
+            Scale = (double)decimal.Divide(ConvertHelper.ToDecimal(records[305 - 1].Replace(ResourceStrings.GetMessage(48451), ResourceStrings.GetMessage(48454))), 1000m);
             if (Scale <= 0d)
             {
-                g = ResourceStrings.GetMessage(48745);
-                o.Clear();
-                return o;
+                message = ResourceStrings.GetMessage(48745);
+                points.Clear();
+                return points;
             }
 
-            var ed = new List<int>();
+            var channels = new List<int>();
             // Records 322 to 341 flag series 1 to 20, and subtracting 320 gives the number (index
             // 321 gives 1, index 340 gives 20).
-            int ee = 322 - 1;
-            while (ee < 341)
+            int flagIndex = 322 - 1;
+            while (flagIndex < 341)
             {
-                if (SlotHolder002.Invoke(InstanceHolder138.Apply(ec[ee]), ResourceStrings.GetMessage(48889)))
+                if (records[flagIndex].Trim() == ResourceStrings.GetMessage(48889))
                 {
-                    ed.Add(ee - 320);
+                    channels.Add(flagIndex - 320);
                 }
 
-                ee += 1;
+                flagIndex += 1;
             }
 
-            if (ed.Count == 0)
+            if (channels.Count == 0)
             {
-                g = ResourceStrings.GetMessage(48900);
-                o.Clear();
-                return o;
+                message = ResourceStrings.GetMessage(48900);
+                points.Clear();
+                return points;
             }
 
             // Readings below zero or above this limit from record 310 are left out.
-            double ef = ConvertHelper.ToDouble(ec[310 - 1].Replace(ResourceStrings.GetMessage(48451), ResourceStrings.GetMessage(48454)));
-            foreach (int eh in ed)
+            double limit = ConvertHelper.ToDouble(records[310 - 1].Replace(ResourceStrings.GetMessage(48451), ResourceStrings.GetMessage(48454)));
+            foreach (int channel in channels)
             {
-                int eg = -1;
-                o.Insert(0, new Sample() { Id = eh, Yuk = 0d, Zaman = 0d, DosyaPath = e });
+                int counter = -1;
+                points.Insert(0, new Sample() { Id = channel, Yuk = 0d, Zaman = 0d, DosyaPath = path });
                 // Series n reads the 1000 records from index 741 + (n - 1) * 1000, so series 1
                 // covers indexes 741 to 1740.
-                int ei = 742 - 1 + (eh - 1) * 1000;
-                while (ei < 741 + eh * 1000)
+                int recordIndex = 742 - 1 + (channel - 1) * 1000;
+                while (recordIndex < 741 + channel * 1000)
                 {
                     // The counter starts again for each series, so its positions run from 0 in
                     // steps of 0.15; past 1000 it wraps to 0.
-                    eg += 1;
-                    if (eg > 1000)
+                    counter += 1;
+                    if (counter > 1000)
                     {
-                        eg = 0;
+                        counter = 0;
                     }
 
-                    double ej = eg * 0.15d;
+                    double position = counter * 0.15d;
                     // A record matching this marker ends the current series before its 1000
                     // records.
-                    if (SlotHolder002.Invoke(InstanceHolder138.Apply(ec[ei]), ResourceStrings.GetMessage(49005)) == true)
+                    if (records[recordIndex].Trim() == ResourceStrings.GetMessage(49005))
                     {
                         break;
                     }
 
-                    double ek = ConvertHelper.ToDouble(ec[ei].Replace('.', ','));
-                    if (ek >= 0d && ek <= ef)
+                    double reading = ConvertHelper.ToDouble(records[recordIndex].Replace('.', ','));
+                    if (reading >= 0d && reading <= limit)
                     {
-                        o.Add(new Sample() { Id = eh, Yuk = ek, Zaman = ej, DosyaPath = e, Index = ei });
+                        points.Add(new Sample() { Id = channel, Yuk = reading, Zaman = position, DosyaPath = path, Index = recordIndex });
                     }
 
-                    ei += 1;
+                    recordIndex += 1;
                 }
             }
 
-            return o;
+            return points;
         }
     }
 }
