@@ -1,9 +1,10 @@
 using DevExpress.XtraCharts;
 using DevExpress.XtraPrinting;
-using FormsHelper;
 using System;
 using Sample = Helpers.DataPoint;
 using System.Collections.Generic;
+using System.Globalization;
+using System.IO;
 using System.Linq;
 using System.Windows.Forms;
 namespace Helpers {
@@ -26,37 +27,37 @@ namespace Helpers {
             error = null;
             try {
                 text = ReadFileText(path, out error);
-                if (!MapperProvider.Invoke(error)) {
-                    ExportSet.InvokeOn(result);
+                if (!string.IsNullOrEmpty(error)) {
+                    result.Clear();
                     return result;
                 }
-                lines = StyleMarker.InvokeOn(text, new[] { SingletonHolder013.Invoke() }, StringSplitOptions.None);
-                Scale = (double)InstanceHolder95.Invoke(GatewayReader.Invoke(ConvertHelper.ToDecimal(AuditProvider.InvokeOn(lines[74], ResourceStrings.GetMessage(48451), ResourceStrings.GetMessage(48454))), 10m));
+                lines = text.Split(new[] { Environment.NewLine }, StringSplitOptions.None);
+                Scale = (double)decimal.Divide(ConvertHelper.ToDecimal(lines[74].Replace(ResourceStrings.GetMessage(48451), ResourceStrings.GetMessage(48454))), 10m);
                 // The scale must be positive, because every first value is divided by it. A zero
                 // or negative scale stops parsing.
                 if (Scale <= 0d) {
                     error = ResourceStrings.GetMessage(52296);
-                    ExportSet.InvokeOn(result);
+                    result.Clear();
                     return result;
                 }
                 for (column = 74; column < 94; column++) {
-                    if (SlotHolder002.Invoke(InstanceHolder138.InvokeOn(lines[column]), ResourceStrings.GetMessage(49005))) {
+                    if (lines[column].Trim() == ResourceStrings.GetMessage(49005)) {
                         break;
                     }
-                    SlotHolder037.InvokeOn(channels, column - 73);
+                    channels.Add(column - 73);
                 }
-                if (SingletonHolder115.InvokeOn(channels) == 0) {
+                if (channels.Count == 0) {
                     error = ResourceStrings.GetMessage(52442);
-                    ExportSet.InvokeOn(result);
+                    result.Clear();
                     return result;
                 }
                 // Every line from 214 to 233 must pass the layout check. The first one that fails
                 // ends parsing, and the error names the path and that row.
                 for (row = 214; row < 234; row++) {
                     line = lines[row];
-                    if (!RequestBook.InvokeOn(line, ResourceStrings.GetMessage(49502))) {
-                        ExportSet.InvokeOn(result);
-                        error = SignatureCache.Invoke(ResourceStrings.GetMessage(52535), path, row);
+                    if (!line.Equals(ResourceStrings.GetMessage(49502))) {
+                        result.Clear();
+                        error = string.Format(ResourceStrings.GetMessage(52535), path, row);
                         return result;
                     }
                 }
@@ -72,38 +73,37 @@ namespace Helpers {
                 // found. This case throws, while the earlier checks return an empty list with an
                 // error.
                 if (dataStart == 0) {
-                    ExportSet.InvokeOn(result);
-                    exception = SlotHolder032.Invoke(ResourceStrings.GetMessage(52636));
-                    ExceptionDataSetter.SetData(exception, PulseCache.Invoke(path), path);
+                    result.Clear();
+                    exception = new Exception(ResourceStrings.GetMessage(52636));
+                    ExceptionDataSetter.SetData(exception, Path.GetFileName(path), path);
                     throw exception;
                 }
-                lineCount = (int)StringArrayLengthReader.GetLength(lines);
+                lineCount = lines.Length;
                 foreach (var item in channels) {
                     channel = item;
                     for (index = dataStart + (channel - 1) * 10000; index < dataStart + channel * 10000; index++, index++) {
                         // Reading past the split lines throws, with the path and the offending
                         // line index in the message.
                         if (index + 1 >= lineCount) {
-                            error = SignatureCache.Invoke(ResourceStrings.GetMessage(52751), PulseCache.Invoke(path), index);
-                            throw SlotHolder032.Invoke(error);
+                            error = string.Format(ResourceStrings.GetMessage(52751), Path.GetFileName(path), index);
+                            throw new Exception(error);
                         }
                         // A marker line in either half of a pair ends this channel's block early.
                         // Later channels still start at their fixed offsets.
-                        if (SlotHolder002.Invoke(InstanceHolder138.InvokeOn(lines[index]), ResourceStrings.GetMessage(49005))) {
+                        if (lines[index].Trim() == ResourceStrings.GetMessage(49005)) {
                             break;
                         }
-                        if (SlotHolder002.Invoke(InstanceHolder138.InvokeOn(lines[index + 1]), ResourceStrings.GetMessage(49005))) {
+                        if (lines[index + 1].Trim() == ResourceStrings.GetMessage(49005)) {
                             break;
                         }
-                        var target = result;
                         sample = new Sample();
-                        InstanceHolder110.InvokeOn(sample, channel);
+                        sample.Id = channel;
                         // The first value of the pair is divided by Scale. With Scale 10, a raw 25
                         // becomes 2.5. The second value is stored unscaled.
-                        SlotHolder065.InvokeOn(sample, ConvertHelper.ToDouble(BatchMarker.InvokeOn(lines[index], '.', ',')) / Scale);
-                        SlotHolder142.InvokeOn(sample, ConvertHelper.ToDouble(BatchMarker.InvokeOn(lines[index + 1], '.', ',')));
-                        InstanceHolder128.InvokeOn(sample, path);
-                        SearchCache.InvokeOn(target, sample);
+                        sample.Yuk = ConvertHelper.ToDouble(lines[index].Replace('.', ',')) / Scale;
+                        sample.Zaman = ConvertHelper.ToDouble(lines[index + 1].Replace('.', ','));
+                        sample.DosyaPath = path;
+                        result.Add(sample);
                     }
                 }
                 return result;
@@ -121,8 +121,8 @@ namespace Helpers {
         /// </summary>
         private static bool IsSeparator(char c) {
             try {
-                if (!SingletonHolder011.Invoke(c)) {
-                    return SharedHolder133.Invoke(c);
+                if (!char.IsLetterOrDigit(c)) {
+                    return char.IsPunctuation(c);
                 }
                 return true;
             }
@@ -133,7 +133,7 @@ namespace Helpers {
         }
         private static string RemoveChar(string text, char value) {
             try {
-                return Holder006.Invoke(text, SharedHolder036.Invoke(ref value, SingletonHolder049.Invoke()));
+                return string.Concat(text, value.ToString(CultureInfo.CurrentCulture));
             }
             catch (Exception ex) {
                 ErrorReporter.LogErrors(ex, text, value);
@@ -145,7 +145,7 @@ namespace Helpers {
         /// </summary>
         private static SeriesPoint ToSeriesPoint(Sample sample) {
             try {
-                return new SeriesPoint(TitleMarker.InvokeOn(sample), new double[] { DefaultHolder064.InvokeOn(sample) });
+                return new SeriesPoint(sample.Zaman, new double[] { sample.Yuk });
             }
             catch (Exception ex) {
                 ErrorReporter.LogError(ex, sample);
@@ -154,7 +154,7 @@ namespace Helpers {
         }
         private static double ReadArgument(Sample sample) {
             try {
-                return TitleMarker.InvokeOn(sample);
+                return sample.Zaman;
             }
             catch (Exception ex) {
                 ErrorReporter.LogError(ex, sample);
@@ -163,7 +163,7 @@ namespace Helpers {
         }
         private static double ReadValue(Sample sample) {
             try {
-                return DefaultHolder064.InvokeOn(sample);
+                return sample.Yuk;
             }
             catch (Exception ex) {
                 ErrorReporter.LogError(ex, sample);
@@ -172,7 +172,7 @@ namespace Helpers {
         }
         private static double ReadArgumentChecked(Sample sample) {
             try {
-                return TitleMarker.InvokeOn(sample);
+                return sample.Zaman;
             }
             catch (Exception ex) {
                 ErrorReporter.LogError(ex, sample);
@@ -181,7 +181,7 @@ namespace Helpers {
         }
         private static double ReadValueChecked(Sample sample) {
             try {
-                return DefaultHolder064.InvokeOn(sample);
+                return sample.Yuk;
             }
             catch (Exception ex) {
                 ErrorReporter.LogError(ex, sample);
@@ -190,7 +190,7 @@ namespace Helpers {
         }
         private static double ReadValueSafe(Sample sample) {
             try {
-                return DefaultHolder064.InvokeOn(sample);
+                return sample.Yuk;
             }
             catch (Exception ex) {
                 ErrorReporter.LogError(ex, sample);
@@ -199,7 +199,7 @@ namespace Helpers {
         }
         private static SeriesPoint ToLabeledPoint(Sample sample) {
             try {
-                return new SeriesPoint(TitleMarker.InvokeOn(sample), new double[] { DefaultHolder064.InvokeOn(sample) });
+                return new SeriesPoint(sample.Zaman, new double[] { sample.Yuk });
             }
             catch (Exception ex) {
                 ErrorReporter.LogError(ex, sample);
@@ -209,8 +209,8 @@ namespace Helpers {
         private static bool HasPositiveValue(DevExpress.Charts.Native.ISeriesPoint point) {
             try {
                 // A point with no values counts as not positive. Only the first value is tested.
-                if (StreamSet.InvokeOn(point) != null) {
-                    return StreamSet.InvokeOn(point)[0] > 0d;
+                if (point.Values != null) {
+                    return point.Values[0] > 0d;
                 }
                 return false;
             }
@@ -221,7 +221,7 @@ namespace Helpers {
         }
         private static string ReadLabel(Sample sample) {
             try {
-                return LayoutPool.InvokeOn(sample);
+                return sample.DosyaPath;
             }
             catch (Exception ex) {
                 ErrorReporter.LogError(ex, sample);
@@ -230,7 +230,7 @@ namespace Helpers {
         }
         private static string JoinWithSuffix(string text, string suffix) {
             try {
-                return Holder006.Invoke(text, SlotHolder060.Invoke(ResourceStrings.GetMessage(52856), PulseCache.Invoke(suffix)));
+                return string.Concat(text, string.Format(ResourceStrings.GetMessage(52856), Path.GetFileName(suffix)));
             }
             catch (Exception ex) {
                 ErrorReporter.LogErrors(ex, text, suffix);
@@ -239,7 +239,7 @@ namespace Helpers {
         }
         private static double ReadArgumentTrimmed(Sample sample) {
             try {
-                return TitleMarker.InvokeOn(sample);
+                return sample.Zaman;
             }
             catch (Exception ex) {
                 ErrorReporter.LogError(ex, sample);
@@ -248,7 +248,7 @@ namespace Helpers {
         }
         private static double ReadValueRounded(Sample sample) {
             try {
-                return DefaultHolder064.InvokeOn(sample);
+                return sample.Yuk;
             }
             catch (Exception ex) {
                 ErrorReporter.LogError(ex, sample);
@@ -257,7 +257,7 @@ namespace Helpers {
         }
         private static int ReadIndex(Sample sample) {
             try {
-                return SharedHolder084.InvokeOn(sample);
+                return sample.Id;
             }
             catch (Exception ex) {
                 ErrorReporter.LogError(ex, sample);
@@ -266,7 +266,7 @@ namespace Helpers {
         }
         private static bool IsPositive(Sample sample) {
             try {
-                return DefaultHolder064.InvokeOn(sample) > 0d;
+                return sample.Yuk > 0d;
             }
             catch (Exception ex) {
                 ErrorReporter.LogError(ex, sample);
@@ -275,7 +275,7 @@ namespace Helpers {
         }
         private static double ReadValueBase(Sample sample) {
             try {
-                return DefaultHolder064.InvokeOn(sample);
+                return sample.Yuk;
             }
             catch (Exception ex) {
                 ErrorReporter.LogError(ex, sample);
@@ -284,7 +284,7 @@ namespace Helpers {
         }
         private static double ReadValueScaled(Sample sample) {
             try {
-                return DefaultHolder064.InvokeOn(sample);
+                return sample.Yuk;
             }
             catch (Exception ex) {
                 ErrorReporter.LogError(ex, sample);
@@ -293,7 +293,7 @@ namespace Helpers {
         }
         private static int ReadCount(Sample sample) {
             try {
-                return SharedHolder141.InvokeOn(sample);
+                return sample.Index;
             }
             catch (Exception ex) {
                 ErrorReporter.LogError(ex, sample);
@@ -302,7 +302,7 @@ namespace Helpers {
         }
         private static int ReadCountSafe(Sample sample) {
             try {
-                return SharedHolder141.InvokeOn(sample);
+                return sample.Index;
             }
             catch (Exception ex) {
                 ErrorReporter.LogError(ex, sample);
@@ -312,7 +312,7 @@ namespace Helpers {
         private static bool IsBelowLimit(Sample sample) {
             try {
                 // The limit is strict, so a value of exactly 40 is not below it.
-                return DefaultHolder064.InvokeOn(sample) < 40d;
+                return sample.Yuk < 40d;
             }
             catch (Exception ex) {
                 ErrorReporter.LogError(ex, sample);
@@ -321,7 +321,7 @@ namespace Helpers {
         }
         private static double ReadArgumentSafe(Sample sample) {
             try {
-                return TitleMarker.InvokeOn(sample);
+                return sample.Zaman;
             }
             catch (Exception ex) {
                 ErrorReporter.LogError(ex, sample);
@@ -330,7 +330,7 @@ namespace Helpers {
         }
         private static int ReadCountChecked(Sample sample) {
             try {
-                return SharedHolder141.InvokeOn(sample);
+                return sample.Index;
             }
             catch (Exception ex) {
                 ErrorReporter.LogError(ex, sample);
@@ -339,7 +339,7 @@ namespace Helpers {
         }
         private static double ReadValueLimit(Sample sample) {
             try {
-                return DefaultHolder064.InvokeOn(sample);
+                return sample.Yuk;
             }
             catch (Exception ex) {
                 ErrorReporter.LogError(ex, sample);
@@ -348,7 +348,7 @@ namespace Helpers {
         }
         private static int ReadCountLimit(Sample sample) {
             try {
-                return SharedHolder141.InvokeOn(sample);
+                return sample.Index;
             }
             catch (Exception ex) {
                 ErrorReporter.LogError(ex, sample);
@@ -364,7 +364,7 @@ namespace Helpers {
             /// </summary>
             public bool Matches(Sample sample) {
                 try {
-                    return SharedHolder084.InvokeOn(sample) == SyncBook.Invoke(ref this.expectedPair) && Holder044.InvokeOn(sample) == InstanceHolder15.Invoke(ref this.expectedPair);
+                    return sample.Id == this.expectedPair.Key && sample.Index == this.expectedPair.Value;
                 }
                 catch (Exception ex) {
                     ErrorReporter.LogErrors(ex, this, sample);
@@ -381,7 +381,7 @@ namespace Helpers {
             /// </summary>
             public bool MatchesValid(Sample sample) {
                 try {
-                    return SharedHolder084.InvokeOn(sample) == SyncBook.Invoke(ref this.expectedPairValid) && Holder044.InvokeOn(sample) == InstanceHolder15.Invoke(ref this.expectedPairValid);
+                    return sample.Id == this.expectedPairValid.Key && sample.Index == this.expectedPairValid.Value;
                 }
                 catch (Exception ex) {
                     ErrorReporter.LogErrors(ex, this, sample);
@@ -405,7 +405,7 @@ namespace Helpers {
             /// </summary>
             public bool MatchesLabel(Sample sample) {
                 try {
-                    return SharedHolder084.InvokeOn(sample) == this.expectedIndex && DefaultHolder064.InvokeOn(sample) == 0d && TitleMarker.InvokeOn(sample) == 0d && SlotHolder002.Invoke(LayoutPool.InvokeOn(sample), capture.label);
+                    return sample.Id == this.expectedIndex && sample.Yuk == 0d && sample.Zaman == 0d && sample.DosyaPath == capture.label;
                 }
                 catch (Exception ex) {
                     ErrorReporter.LogErrors(ex, this, sample);
@@ -421,7 +421,7 @@ namespace Helpers {
                 try {
                     // True if any entry has a positive part and its other part equals target.
                     // thresholds must be assigned first.
-                    return this.thresholds.Any(p => InstanceHolder39.Invoke(ref p) > 0d && SingletonHolder024.Invoke(ref p) == target);
+                    return this.thresholds.Any(p => p.Value > 0d && p.Key == target);
                 }
                 catch (Exception ex) {
                     ErrorReporter.LogErrors(ex, this, target);
