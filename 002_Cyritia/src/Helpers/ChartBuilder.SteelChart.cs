@@ -50,7 +50,7 @@ namespace Helpers
                 series.ValueScaleType = ScaleType.Numerical;
                 series.ValueDataMembers.AddRange((new string[] { "/mg/m3" }));
                 int index = chart1.Series.Add(series);
-                // A point belongs to a line only when both its dxbh and jcxdm match the dictionary
+                // A point belongs to a line only when both its Id and Index match the dictionary
                 // pair.
                 var list = parameter.Points.Where(r => r.Id == item.Key && r.Index == item.Value).ToArray();
                 chart1.Series[index].Points.AddRange(list.Select(r => new SeriesPoint(r.Zaman, r.Yuk)).ToArray());
@@ -76,8 +76,8 @@ namespace Helpers
                 relativePosition.ConnectorLength = 10;
                 txA.ShapePosition = relativePosition;
             }
-            var dictDxbh = parameter.Points.Select(r => r.Id.ToString()).Distinct();
-            string labels = dictDxbh.Aggregate("", JoinWithSuffix);
+            var ids = parameter.Points.Select(r => r.Id.ToString()).Distinct();
+            string labels = ids.Aggregate("", JoinWithSuffix);
             labels = labels.Remove(labels.Length - 1);
             // Integer division: for a 5-character label string this is 5/2 + 9 = 11 spaces.
             string padding = "".PadLeft(labels.Length / 2 + PercentAxisTitle.Length, ' ');
@@ -97,7 +97,7 @@ namespace Helpers
             diagram.AxisX.Title.Alignment = StringAlignment.Center;
             diagram.AxisX.Title.Font = new Font(diagram.AxisX.Title.Font.FontFamily, 6f);
             diagram.AxisX.Title.Visibility = DefaultBoolean.True;
-            // One grid step (3) past the largest ysed: a maximum of 12 gives a range of 0 to 15.
+            // One grid step (3) past the largest elongation: a maximum of 12 gives a range of 0 to 15.
             diagram.AxisX.WholeRange.MaxValue = maxArgument + 3;
             diagram.AxisX.WholeRange.MinValue = 0;
             diagram.AxisX.NumericScaleOptions.GridSpacing = 3;
@@ -112,7 +112,7 @@ namespace Helpers
             diagram.AxisY.GridLines.Visible = true;
             diagram.AxisY.WholeRange.AlwaysShowZeroLevel = false;
             diagram.AxisY.WholeRange.Auto = false;
-            // One grid step (100) above the highest concentration: 250 gives 0 to 350.
+            // One grid step (100) above the highest stress: 250 gives 0 to 350.
             diagram.AxisY.WholeRange.SetMinMaxValues(0, maxValue + 100);
             diagram.AxisY.WholeRange.SideMarginsValue = 0;
             diagram.AxisY.NumericScaleOptions.GridSpacing = 100;
@@ -124,7 +124,7 @@ namespace Helpers
             secondaryAxisY.Title.Visibility = DefaultBoolean.True;
             secondaryAxisY.WholeRange.AlwaysShowZeroLevel = false;
             secondaryAxisY.WholeRange.Auto = false;
-            // With maxValue 250 and bjbz 40, the maximum is 250*40/1000 + 5 = 15.
+            // With maxValue 250 and an Area of 40, the maximum is 250*40/1000 + 5 = 15.
             secondaryAxisY.WholeRange.MaxValue = maxValue * parameter.Area / 1000 + 5;
             secondaryAxisY.WholeRange.MinValue = 0;
             diagram.AxisY.VisualRange.SideMarginsValue = 0.5;
