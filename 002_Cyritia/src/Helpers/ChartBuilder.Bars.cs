@@ -75,15 +75,15 @@ namespace Helpers
                 return dList;
             }
 
-            List<int> uselessDays = new List<int>();
+            List<int> groups = new List<int>();
             // Records 221–244 are the flags for groups 1–24.
             for (int i = 221; i < 245; i++)
             {
                 if (strPars[i].Trim().Equals(ResourceStrings.GetMessage(50327)))
-                    uselessDays.Add(i - 220);
+                    groups.Add(i - 220);
             }
 
-            if (uselessDays.Count() == 0)
+            if (groups.Count() == 0)
             {
                 WarrningOnly = "Графики не установлены!";
                 dList.Clear();
@@ -101,17 +101,17 @@ namespace Helpers
                 tn++;
             }
 
-            uselessDays = uselessDays.Where(barTable.HasThreshold).ToList();
-            if (uselessDays.Count == 0)
+            groups = groups.Where(barTable.HasThreshold).ToList();
+            if (groups.Count == 0)
             {
                 WarrningOnly = ResourceStrings.GetMessage(50429);
                 dList.Clear();
                 return dList;
             }
-            foreach (int dayOfMonth in uselessDays)
+            foreach (int groupNo in groups)
             {
                 DataPoint dMax = new DataPoint();
-                dMax.Id = dayOfMonth;
+                dMax.Id = groupNo;
                 dMax.Yuk = 0;
                 dMax.Zaman = 0;
                 dMax.DosyaPath = FileName;
@@ -120,7 +120,7 @@ namespace Helpers
                 dList.Insert(0, dMax);
                 // Group g owns records 725+(g−1)·1000 to 724+g·1000; group 2 spans 1725–2724. The
                 // end-marker record stops the group early.
-                for (int i = 725 + (dayOfMonth - 1) * 1000; i < 725 + dayOfMonth * 1000; i++)
+                for (int i = 725 + (groupNo - 1) * 1000; i < 725 + groupNo * 1000; i++)
                 {
                     if (strPars[i].Trim() == ResourceStrings.GetMessage(49005))
                         break;
@@ -129,10 +129,10 @@ namespace Helpers
                     // Negative readings and readings above the group's threshold are dropped.
                     if (vv >= 0)
                     {
-                        if (vv <= barTable.thresholds[dayOfMonth])
+                        if (vv <= barTable.thresholds[groupNo])
                         {
                             dMax = new DataPoint();
-                            dMax.Id = dayOfMonth;
+                            dMax.Id = groupNo;
                             dMax.Yuk = vv;
                             dMax.Zaman = 0;
                             dMax.DosyaPath = FileName;
@@ -148,7 +148,7 @@ namespace Helpers
                 BandGroup bandGroup = new BandGroup();
                 bandGroup.owner = barTable;
                 DataPoint[] positive = group.Where(IsPositive).ToArray();
-                // Only groups with positive points get offsets; the others keep mSecTicks 0.
+                // Only groups with positive points get offsets; the others keep Zaman 0.
                 if (positive.Any())
                 {
                     bandGroup.maxValue = group.Max(d => ReadValueBase(d));
