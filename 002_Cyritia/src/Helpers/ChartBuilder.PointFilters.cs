@@ -47,26 +47,26 @@ namespace Helpers
 
         private sealed class SectionContext
         {
-            public double TotalFlow;
+            public double Total;
 
-            public double MaxVelocity;
+            public double MaxZaman;
 
             public int FirstIndex;
 
-            public double MaxDischarge;
+            public double MaxYuk;
 
             public int LastIndex;
 
-            public double Items;
+            public double Limit;
 
             public bool MatchesFirstFilter(DataPoint point)
             {
-                return point.Yuk > Items;
+                return point.Yuk > Limit;
             }
 
             public bool MatchesSecondFilter(DataPoint point)
             {
-                return point.Zaman > TotalFlow;
+                return point.Zaman > Total;
             }
 
             /// <summary>
@@ -74,7 +74,7 @@ namespace Helpers
             /// </summary>
             public bool IsFirstCandidate(DataPoint point)
             {
-                return point.Zaman == MaxVelocity;
+                return point.Zaman == MaxZaman;
             }
 
             public bool MatchesFirstIndex(DataPoint point)
@@ -84,7 +84,7 @@ namespace Helpers
 
             public bool IsLastCandidate(DataPoint point)
             {
-                return point.Yuk == MaxDischarge;
+                return point.Yuk == MaxYuk;
             }
 
             public bool MatchesLastIndex(DataPoint point)
@@ -100,7 +100,7 @@ namespace Helpers
 
             public bool MatchesFinalFilter(DataPoint point)
             {
-                return point.Yuk > Items;
+                return point.Yuk > Limit;
             }
         }
 

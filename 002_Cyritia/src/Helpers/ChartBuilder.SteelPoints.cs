@@ -82,7 +82,7 @@ namespace Helpers
         private static List<DataPoint> CalculateSections(string filePath, int frequency, double percent, double diameter, double extraValue, double limit, decimal total, out string message)
         {
             SectionContext context = new SectionContext();
-            context.Items = limit;
+            context.Limit = limit;
             if (total == 0m)
             {
                 message = ResourceStrings.GetMessage(51345);
@@ -144,7 +144,7 @@ namespace Helpers
                 points.Add(point);
             }
 
-            context.TotalFlow = Convert.ToDouble(total);
+            context.Total = Convert.ToDouble(total);
             if (isValidRow == null)
             {
                 isValidRow = new Predicate<DataPoint>(IsBelowLimit);
@@ -155,8 +155,8 @@ namespace Helpers
             points.RemoveAll(context.MatchesFirstFilter);
             points.RemoveAll(context.MatchesSecondFilter);
 
-            // Equals TotalFlow × 100 / percent.
-            double baseline = context.TotalFlow / (ratio - 1d);
+            // Equals Total × 100 / percent.
+            double baseline = context.Total / (ratio - 1d);
             int index = 0;
             foreach (DataPoint point in points)
             {
@@ -165,7 +165,7 @@ namespace Helpers
                 // With total 50 and percent 25, the baseline is 200. A value of 100 gives 300 /
                 // 250 × 1.25 = 1.5, so the result is 50.0. A value equal to the total always gives
                 // exactly the percent.
-                point.Zaman = (baseline + point.Zaman) / (baseline + context.TotalFlow) * ratio;
+                point.Zaman = (baseline + point.Zaman) / (baseline + context.Total) * ratio;
                 if (point.Zaman > 1d)
                 {
                     point.Zaman = (point.Zaman - 1d) * 100d;
@@ -179,12 +179,12 @@ namespace Helpers
             }
 
             // The delegate is created on first use and reused after that.
-            if (getDeviation == null)
+            if (getZaman == null)
             {
-                getDeviation = new Func<DataPoint, double>(ReadArgumentSafe);
+                getZaman = new Func<DataPoint, double>(ReadArgumentSafe);
             }
             // Max throws if no points remain.
-            context.MaxVelocity = points.Max(getDeviation);
+            context.MaxZaman = points.Max(getZaman);
 
             if (getCategoryIndex == null)
             {
@@ -198,11 +198,11 @@ namespace Helpers
                 points.RemoveAll(context.MatchesFirstIndex);
             }
 
-            if (dischargeSelector == null)
+            if (getYuk == null)
             {
-                dischargeSelector = new Func<DataPoint, double>(ReadValueLimit);
+                getYuk = new Func<DataPoint, double>(ReadValueLimit);
             }
-            context.MaxDischarge = points.Max(dischargeSelector);
+            context.MaxYuk = points.Max(getYuk);
 
             if (getOrder == null)
             {

@@ -13,9 +13,9 @@ namespace Helpers
         private double Scale;
         // Delegates of CalculateSections, made on first use.
         private static Predicate<DataPoint> isValidRow;
-        private static Func<DataPoint, double> getDeviation;
+        private static Func<DataPoint, double> getZaman;
         private static Func<DataPoint, int> getCategoryIndex;
-        private static Func<DataPoint, double> dischargeSelector;
+        private static Func<DataPoint, double> getYuk;
         private static Func<DataPoint, int> getOrder;
         public List<DataPoint> LoadSeries(int format, string source, out string message)
         {
