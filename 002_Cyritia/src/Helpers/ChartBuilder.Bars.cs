@@ -143,7 +143,7 @@ namespace Helpers
                 }
             }
 
-            foreach (var group in dList.GroupBy(d => ReadIndex(d)))
+            foreach (var group in dList.GroupBy(d => ReadId(d)))
             {
                 BandGroup bandGroup = new BandGroup();
                 bandGroup.owner = barTable;
@@ -153,8 +153,8 @@ namespace Helpers
                 {
                     bandGroup.maxValue = group.Max(d => ReadValueBase(d));
                     bandGroup.minValue = positive.Min(d => ReadValueScaled(d));
-                    int maxVal = group.Where(bandGroup.IsMaxPoint).Max(d => ReadCount(d));
-                    int minVal = group.Where(bandGroup.IsMinPoint).Min(d => ReadCountSafe(d));
+                    int maxVal = group.Where(bandGroup.IsMaxPoint).Max(d => ReadIndex(d));
+                    int minVal = group.Where(bandGroup.IsMinPoint).Min(d => ReadIndexSafe(d));
                     double valDiff = 0.15;
                     var difVal = maxVal - minVal;
                     // The offset step is 15% of the count spread per point. Spread 40−20 over 10

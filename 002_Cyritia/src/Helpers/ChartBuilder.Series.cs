@@ -255,7 +255,7 @@ namespace Helpers {
                 throw;
             }
         }
-        private static int ReadIndex(Sample sample) {
+        private static int ReadId(Sample sample) {
             try {
                 return sample.Id;
             }
@@ -291,7 +291,7 @@ namespace Helpers {
                 throw;
             }
         }
-        private static int ReadCount(Sample sample) {
+        private static int ReadIndex(Sample sample) {
             try {
                 return sample.Index;
             }
@@ -300,7 +300,7 @@ namespace Helpers {
                 throw;
             }
         }
-        private static int ReadCountSafe(Sample sample) {
+        private static int ReadIndexSafe(Sample sample) {
             try {
                 return sample.Index;
             }
@@ -328,7 +328,7 @@ namespace Helpers {
                 throw;
             }
         }
-        private static int ReadCountChecked(Sample sample) {
+        private static int ReadIndexChecked(Sample sample) {
             try {
                 return sample.Index;
             }
@@ -346,7 +346,7 @@ namespace Helpers {
                 throw;
             }
         }
-        private static int ReadCountLimit(Sample sample) {
+        private static int ReadIndexLimit(Sample sample) {
             try {
                 return sample.Index;
             }

@@ -188,7 +188,7 @@ namespace Helpers
 
             if (getCategoryIndex == null)
             {
-                getCategoryIndex = new Func<DataPoint, int>(ReadCountChecked);
+                getCategoryIndex = new Func<DataPoint, int>(ReadIndexChecked);
             }
             context.FirstIndex = points.Where(context.IsFirstCandidate).Select(getCategoryIndex).FirstOrDefault();
             // A FirstIndex of 0 covers both no candidate and a candidate at index 0. In either
@@ -206,7 +206,7 @@ namespace Helpers
 
             if (getOrder == null)
             {
-                getOrder = new Func<DataPoint, int>(ReadCountLimit);
+                getOrder = new Func<DataPoint, int>(ReadIndexLimit);
             }
             // Last throws if no point is a last candidate.
             context.LastIndex = points.Where(context.IsLastCandidate).Select(getOrder).Last();
