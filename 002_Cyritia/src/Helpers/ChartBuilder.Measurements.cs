@@ -88,15 +88,15 @@ namespace Helpers
 
 				List<Sample> m_Measuerments = null; 
 				string sWorkingString = null;
-				List<string> sListHours = null;            
+				List<string> sListRecords = null;            
                 Int32 iIndex = 0, iStartIndex = 0;
-                String[] arrStrHours = null;
-				List<Int32> arriFoundLegend = null;
-				Int32 iIndex1 = 0, iOffsetCounter = 0, iFrequencyIndex = 0;
-				double dFrequency = 0;
+                String[] arrStrRecords = null;
+				List<Int32> arriChannels = null;
+				Int32 iIndex1 = 0, iOffsetCounter = 0, iThresholdIndex = 0;
+				double dThreshold = 0;
 				Exception exception = null;
-				Int32 iPointCounter = -1, iCombination = 0, iValueIndex = 0;
-				double dIndex = 0, dConcentration = 0;
+				Int32 iPointCounter = -1, iChannel = 0, iValueIndex = 0;
+				double dPosition = 0, dReading = 0;
 				Sample m_OnlineResult1 = null, m_Header = null;
 				sExecutionMessage = null;
          
@@ -113,7 +113,7 @@ namespace Helpers
 				}
 
 				sWorkingString = sWorkingString.Replace(Environment.NewLine, "");
-				sListHours = new List<string>();
+				sListRecords = new List<string>();
 				iIndex = 1;
 				while (iIndex < sWorkingString.Length + 1)
 				{
@@ -133,25 +133,25 @@ namespace Helpers
 						break;
 					}
 
-                    sListHours.Add(FilterCharacters(sWorkingString.Substring(iStartIndex, 61).Replace("\0", string.Empty)));
+                    sListRecords.Add(FilterCharacters(sWorkingString.Substring(iStartIndex, 61).Replace("\0", string.Empty)));
 
 					iIndex++;
 				}
-				arrStrHours = sListHours.ToArray();
-				arriFoundLegend = new List<Int32>();
+				arrStrRecords = sListRecords.ToArray();
+				arriChannels = new List<Int32>();
 				// Records 200 to 223 are the 24 channel slots; a slot holding the marker text
 				// makes channel iIndex1 - 199 (1 to 24) active.
 				for (iIndex1 = 200; iIndex1 < 224; iIndex1++)
 				{
 
-					if (arrStrHours[iIndex1].Trim() == ResourceStrings.GetMessage(48889))
+					if (arrStrRecords[iIndex1].Trim() == ResourceStrings.GetMessage(48889))
 					{
-						arriFoundLegend.Add(iIndex1 - 199);
+						arriChannels.Add(iIndex1 - 199);
 						// Scale is taken from the record 29 slots after the first active channel
 						// of this file.
-						if (arriFoundLegend.Count == 1)
+						if (arriChannels.Count == 1)
 						{
-							Scale = Convert.ToDouble(arrStrHours[iIndex1 + 29].Replace(ResourceStrings.GetMessage(48451), ResourceStrings.GetMessage(48454))) / 1000;
+							Scale = Convert.ToDouble(arrStrRecords[iIndex1 + 29].Replace(ResourceStrings.GetMessage(48451), ResourceStrings.GetMessage(48454))) / 1000;
 						}
 					}
 
@@ -162,7 +162,7 @@ namespace Helpers
 					m_Measuerments.Clear();
 					return m_Measuerments;
 				}
-				if (arriFoundLegend.Count == 0)
+				if (arriChannels.Count == 0)
 				{
                     sExecutionMessage = ResourceStrings.GetMessage(52069);
 					m_Measuerments.Clear();
@@ -172,15 +172,15 @@ namespace Helpers
 				iOffsetCounter = 0;
                 // Thresholds sit in every 20th record from 224 to 684, one per channel, and the
                 // key maps back to channel 1 to 24: 224 gives 1, and 244 gives 244 - 223 - 19 = 2.
-                for (iFrequencyIndex = 224; iFrequencyIndex < 685; iFrequencyIndex += 20)
+                for (iThresholdIndex = 224; iThresholdIndex < 685; iThresholdIndex += 20)
 				{
-					dFrequency = Convert.ToDouble(arrStrHours[iFrequencyIndex].Replace(ResourceStrings.GetMessage(48451), ResourceStrings.GetMessage(48454)));
-					thresholds[iFrequencyIndex - 223 - iOffsetCounter * 19] = dFrequency;
+					dThreshold = Convert.ToDouble(arrStrRecords[iThresholdIndex].Replace(ResourceStrings.GetMessage(48451), ResourceStrings.GetMessage(48454)));
+					thresholds[iThresholdIndex - 223 - iOffsetCounter * 19] = dThreshold;
 					iOffsetCounter++;
 				}
 				// Data with channel 2 or 3 active is rejected as a whole, and the message is
 				// logged with the file path.
-				if (arriFoundLegend.Any(Set => (Set.Equals(2) || Set.Equals(3))))
+				if (arriChannels.Any(Set => (Set.Equals(2) || Set.Equals(3))))
 				{
                     sExecutionMessage = ResourceStrings.GetMessage(52162);
 					m_Measuerments.Clear();
@@ -190,9 +190,9 @@ namespace Helpers
 					return m_Measuerments;
 				}
 
-                foreach (int Combination in arriFoundLegend)
+                foreach (int Channel in arriChannels)
 				{
-					iCombination = Combination;
+					iChannel = Channel;
 					iPointCounter = -1;
 
 					// A zero-valued sample carrying only the channel number opens each channel's
@@ -201,12 +201,12 @@ namespace Helpers
 					m_Header.Yuk = 0;
 					m_Header.Zaman = 0;
 					m_Header.DosyaPath = sFormattedString;
-					m_Header.Id = iCombination;
+					m_Header.Id = iChannel;
 					m_Measuerments.Add(m_Header);
 
                     // Each channel owns a block of 1000 records starting at record 704; channel 2
                     // starts at 1704.
-                    for (iValueIndex = 704 + (iCombination - 1) * 1000; iValueIndex < 704 + iCombination * 1000; iValueIndex++)
+                    for (iValueIndex = 704 + (iChannel - 1) * 1000; iValueIndex < 704 + iChannel * 1000; iValueIndex++)
 					{
 						// The counter starts again for each channel, so each channel's x positions
 						// run from 0 at 0.265 per point. It wraps to 0 once it passes 1000.
@@ -215,26 +215,26 @@ namespace Helpers
 						{
 							iPointCounter = 0;
 						}
-						dIndex = iPointCounter * 0.265;
+						dPosition = iPointCounter * 0.265;
 
 						// The end-marker text stops the channel before its block is full.
-						if (arrStrHours[iValueIndex].Trim() == ResourceStrings.GetMessage(49005))
+						if (arrStrRecords[iValueIndex].Trim() == ResourceStrings.GetMessage(49005))
 						{
 							break;
 						}
 
-						dConcentration = Convert.ToDouble(arrStrHours[iValueIndex].Replace('.', ','));
+						dReading = Convert.ToDouble(arrStrRecords[iValueIndex].Replace('.', ','));
 						// Negative values and values above the channel's threshold are dropped,
 						// but they still advance the point counter, leaving a gap on the x axis.
-						if (dConcentration >= 0)
+						if (dReading >= 0)
 						{
-							if (dConcentration <= thresholds[iCombination])
+							if (dReading <= thresholds[iChannel])
 							{
 								m_OnlineResult1 = new Sample();
 								
-								m_OnlineResult1.Id = iCombination;
-								m_OnlineResult1.Yuk = dConcentration / Scale;
-								m_OnlineResult1.Zaman = dIndex;
+								m_OnlineResult1.Id = iChannel;
+								m_OnlineResult1.Yuk = dReading / Scale;
+								m_OnlineResult1.Zaman = dPosition;
 								m_OnlineResult1.DosyaPath = sFormattedString;
 								// Index keeps the record position of the value.
 								m_OnlineResult1.Index = iValueIndex;
@@ -253,21 +253,21 @@ namespace Helpers
                                                 sExecutionMessage, 
                                                 m_Measuerments,
                                                 sWorkingString, 
-                                                sListHours,
+                                                sListRecords,
                                                 iIndex, 
                                                 iStartIndex, 
-                                                arrStrHours,
-                                                arriFoundLegend,
+                                                arrStrRecords,
+                                                arriChannels,
                                                 iIndex1,
                                                 iOffsetCounter,
-                                                iFrequencyIndex,
-                                                dFrequency,
+                                                iThresholdIndex,
+                                                dThreshold,
                                                 exception,
                                                 iPointCounter,
-                                                iCombination,
+                                                iChannel,
                                                 iValueIndex,
-                                                dIndex,
-                                                dConcentration,
+                                                dPosition,
+                                                dReading,
                                                 m_OnlineResult1,
                                                 m_Header
                                             };
