@@ -21,8 +21,7 @@ namespace Helpers
         {
             try
             {
-                int kind = format;
-                switch (kind)
+                switch (format)
                 {
                     // Codes 13, 19 and 21 share one parser.
                     case 13:
@@ -91,8 +90,7 @@ namespace Helpers
         {
             try
             {
-                int kind = format;
-                switch (kind)
+                switch (format)
                 {
                     case 4:
                         {
@@ -144,8 +142,7 @@ namespace Helpers
         {
             try
             {
-                int kind = format;
-                switch (kind)
+                switch (format)
                 {
                     case 13:
                         {
