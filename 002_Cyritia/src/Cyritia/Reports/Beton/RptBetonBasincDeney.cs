@@ -4,7 +4,6 @@ using System.Data;
 using System.Linq;
 using DevExpress.XtraPrinting.BarCode;
 using DevExpress.XtraReports.UI;
-using FormsHelper;
 using Helpers;
 using Cyritia.DataSets;
 using Cyritia.DataSets.DsGrafikTableAdapters;
