@@ -131,7 +131,7 @@ namespace Helpers {
                 throw;
             }
         }
-        private static string RemoveChar(string text, char value) {
+        private static string AppendChar(string text, char value) {
             try {
                 return string.Concat(text, value.ToString(CultureInfo.CurrentCulture));
             }

@@ -183,9 +183,9 @@ namespace Helpers
         }
         private static string FilterCharacters(string text)
         {
-            // Keeps only the characters IsSeparator accepts and folds them with RemoveChar, seeded
+            // Keeps only the characters IsSeparator accepts and folds them with AppendChar, seeded
             // from resource 47607. Empty text returns the seed unchanged, and null text throws.
-            return text.Where<char>(IsSeparator).Aggregate<char, string>(ResourceStrings.GetMessage(47607), RemoveChar);
+            return text.Where<char>(IsSeparator).Aggregate<char, string>(ResourceStrings.GetMessage(47607), AppendChar);
         }
     }
 }
